@@ -1,0 +1,50 @@
+Partial Class frm5Hand21
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents StatusBar As StatusStrip
+    Friend WithEvents HelpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuAbout As ToolStripMenuItem
+    Friend WithEvents mnuRegistration As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents lblGameName As Label
+    Friend WithEvents lblPartOf As Label
+    Friend WithEvents lblZalbeVanPresents As Label
+    Friend WithEvents cmdExit As Button
+    Friend WithEvents cmdPause As Button
+    Friend WithEvents cmdTakeScore As Button
+    Friend WithEvents cmdPlay As Button
+    Friend WithEvents Stack1a As PictureBox
+    Friend WithEvents Stack2a As System.Windows.Forms.PictureBox
+    Friend WithEvents Stack3a As System.Windows.Forms.PictureBox
+    Friend WithEvents Stack4a As System.Windows.Forms.PictureBox
+    Friend WithEvents Stack5a As System.Windows.Forms.PictureBox
+    Friend WithEvents cmdHit1 As System.Windows.Forms.Button
+    Friend WithEvents cmdHit2 As System.Windows.Forms.Button
+    Friend WithEvents cmdHit3 As System.Windows.Forms.Button
+    Friend WithEvents cmdHit4 As System.Windows.Forms.Button
+    Friend WithEvents cmdHit5 As System.Windows.Forms.Button
+    Friend WithEvents GameToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GameToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents mnuPlay As ToolStripMenuItem
+    Friend WithEvents mnuPause As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents mnuExit As ToolStripMenuItem
+    Friend WithEvents HighScoresToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuClearHighScores As ToolStripMenuItem
+    Friend WithEvents mnuViewHighScores As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents mnuVisitTheHighScoreWebSite As ToolStripMenuItem
+    Friend WithEvents mnuPlaySounds As ToolStripMenuItem
+    Friend WithEvents mnuDeck As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents mnuGameOptions As ToolStripMenuItem
+    Friend WithEvents mnuSaveFile As ToolStripMenuItem
+    Friend WithEvents mnuOpenFile As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents mnuRules As ToolStripMenuItem
+    Friend WithEvents UpCard1 As PictureBox
+    Friend WithEvents Deck1 As PictureBox
+    Friend WithEvents Deck2 As PictureBox
+    Friend WithEvents Deck3 As PictureBox
+End Class

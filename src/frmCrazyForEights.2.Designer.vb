@@ -1,0 +1,57 @@
+Partial Class frmCrazyForEights
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents statusMakeBonus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents statusCardTotald As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents statusTimerInfo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents GameToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPause As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSaveFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpenFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAstronaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBlueCheckers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuIsland As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGoldenRod As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFrog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMagenta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClouds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRose As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSandDune As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFish As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTurquoise As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlaySounds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGameOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HighScoresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClearHighScores As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewHighScores As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuVisitTheHighScoreWebSite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegistration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRules As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblMessage As System.Windows.Forms.Label
+    Friend WithEvents lblTimeRemaining As System.Windows.Forms.Label
+    Friend WithEvents lblZalbeVanPresents As System.Windows.Forms.Label
+    Friend WithEvents lblGameName As System.Windows.Forms.Label
+    Friend WithEvents cmdExit As System.Windows.Forms.Button
+    Friend WithEvents cmdPause As System.Windows.Forms.Button
+    Friend WithEvents cmdPlay As System.Windows.Forms.Button
+    Friend WithEvents TimerBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents picDecorative1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblScore As System.Windows.Forms.Label
+    Friend WithEvents lblHighScore As System.Windows.Forms.Label
+    Friend WithEvents lblPartOf As System.Windows.Forms.Label
+    Friend WithEvents picSplashScreen3 As System.Windows.Forms.PictureBox
+End Class

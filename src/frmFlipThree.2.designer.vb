@@ -1,0 +1,49 @@
+Partial Class frmFlipThree
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents statusMakeBonus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mnuRules As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegistration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Pile1 As System.Windows.Forms.PictureBox
+    Friend WithEvents tmrLogoTimer As System.Windows.Forms.Timer
+    Friend WithEvents Pile2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pile3 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblRemaining As System.Windows.Forms.Label
+    Friend WithEvents dlgSaveFile As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents dlgOpenFile As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents lblRound As System.Windows.Forms.Label
+    Friend WithEvents tmrGameTimer As System.Windows.Forms.Timer
+    Friend WithEvents tmrEndBlinkTimer As System.Windows.Forms.Timer
+    Friend WithEvents tmrStartBlinkTimer As System.Windows.Forms.Timer
+    Friend WithEvents mnuVisitTheHighScoreWebSite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPause As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGoldenRod As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents statusCardTotald As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents GameToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpenFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents statusTimerInfo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mnuBlueCheckers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAstronaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuIsland As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFrog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMagenta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClouds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRose As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSandDune As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFish As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTurquoise As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlaySounds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+End Class

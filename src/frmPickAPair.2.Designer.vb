@@ -1,0 +1,53 @@
+Partial Class frmPickAPair
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblRuns As System.Windows.Forms.Label
+    Friend WithEvents lblPairs As System.Windows.Forms.Label
+    Friend WithEvents lblScoreMessage As System.Windows.Forms.Label
+    Friend WithEvents FieldCard10 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard11 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard12 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard13 As System.Windows.Forms.PictureBox
+    Friend WithEvents cmdTakeScore As System.Windows.Forms.Button
+    Friend WithEvents lblRemaining As System.Windows.Forms.Label
+    Friend WithEvents lblRound As System.Windows.Forms.Label
+    Friend WithEvents picSplashScreen3 As System.Windows.Forms.PictureBox
+    Friend WithEvents picSplashScreen5 As System.Windows.Forms.PictureBox
+    Friend WithEvents picSplashScreen4 As System.Windows.Forms.PictureBox
+    Friend WithEvents picSplashScreen2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picSplashScreen1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picDecorative1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblScore As System.Windows.Forms.Label
+    Friend WithEvents lblHighScore As System.Windows.Forms.Label
+    Friend WithEvents TimerBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents cmdExit As System.Windows.Forms.Button
+    Friend WithEvents cmdPause As System.Windows.Forms.Button
+    Friend WithEvents cmdPlay As System.Windows.Forms.Button
+    Friend WithEvents lblMessage As System.Windows.Forms.Label
+    Friend WithEvents lblTimeRemaining As System.Windows.Forms.Label
+    Friend WithEvents lblZalbeVanPresents As System.Windows.Forms.Label
+    Friend WithEvents lblPartOf As System.Windows.Forms.Label
+    Friend WithEvents FieldCard9 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard7 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard6 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard8 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard4 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblGameName As System.Windows.Forms.Label
+    Friend WithEvents FieldCard3 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard2 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard1 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard5 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard14 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard23 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard19 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard20 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard21 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard22 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard18 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard16 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard15 As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldCard17 As System.Windows.Forms.PictureBox
+    Friend WithEvents Deck1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Deck2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Deck3 As System.Windows.Forms.PictureBox
+End Class

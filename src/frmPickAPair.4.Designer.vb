@@ -1,0 +1,55 @@
+Partial Class frmPickAPair
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Upcard28 As System.Windows.Forms.PictureBox
+    Friend WithEvents Upcard27 As System.Windows.Forms.PictureBox
+    Friend WithEvents UpCard29 As System.Windows.Forms.PictureBox
+    Friend WithEvents tmrEndBlinkTimer As System.Windows.Forms.Timer
+    Friend WithEvents tmrLogoTimer As System.Windows.Forms.Timer
+    Friend WithEvents tmrGameTimer As System.Windows.Forms.Timer
+    Friend WithEvents dlgOpenFile As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents statusMakeBonus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents statusCardTotald As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents statusTimerInfo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tmrScoreMessageTimer As System.Windows.Forms.Timer
+    Friend WithEvents dlgSaveFile As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents tmrSmileyTimer As System.Windows.Forms.Timer
+    Friend WithEvents tmrStartBlinkTimer As System.Windows.Forms.Timer
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents GameToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPause As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSaveFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpenFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAstronaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBlueCheckers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuIsland As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGoldenRod As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFrog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMagenta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClouds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRose As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSandDune As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFish As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTurquoise As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlaySounds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGameOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HighScoresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClearHighScores As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewHighScores As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuVisitTheHighScoreWebSite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegistration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRules As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+End Class

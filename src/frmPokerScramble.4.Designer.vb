@@ -1,0 +1,57 @@
+Partial Class frmPokerScramble
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Deck32 As PictureBox
+    Friend WithEvents Deck33 As PictureBox
+    Friend WithEvents Deck34 As PictureBox
+    Friend WithEvents Deck35 As PictureBox
+    Friend WithEvents Deck36 As PictureBox
+    Friend WithEvents Deck37 As PictureBox
+    Friend WithEvents Deck38 As PictureBox
+    Friend WithEvents Deck39 As PictureBox
+    Friend WithEvents Deck40 As PictureBox
+    Friend WithEvents Deck41 As PictureBox
+    Friend WithEvents Deck42 As PictureBox
+    Friend WithEvents Deck43 As PictureBox
+    Friend WithEvents Deck44 As PictureBox
+    Friend WithEvents Deck45 As PictureBox
+    Friend WithEvents Deck46 As PictureBox
+    Friend WithEvents Deck47 As PictureBox
+    Friend WithEvents Deck48 As PictureBox
+    Friend WithEvents Deck49 As PictureBox
+    Friend WithEvents Deck50 As PictureBox
+    Friend WithEvents Deck51 As PictureBox
+    Friend WithEvents Deck52 As PictureBox
+    Friend WithEvents Upcard11 As PictureBox
+    Friend WithEvents FieldCard10 As PictureBox
+    Friend WithEvents FieldCard9 As PictureBox
+    Friend WithEvents FieldCard7 As PictureBox
+    Friend WithEvents FieldCard6 As PictureBox
+    Friend WithEvents FieldCard8 As PictureBox
+    Friend WithEvents FieldCard15 As PictureBox
+    Friend WithEvents FieldCard14 As PictureBox
+    Friend WithEvents FieldCard12 As PictureBox
+    Friend WithEvents FieldCard11 As PictureBox
+    Friend WithEvents FieldCard13 As PictureBox
+    Friend WithEvents FieldCard20 As PictureBox
+    Friend WithEvents FieldCard19 As PictureBox
+    Friend WithEvents FieldCard17 As PictureBox
+    Friend WithEvents FieldCard16 As PictureBox
+    Friend WithEvents FieldCard18 As PictureBox
+    Friend WithEvents FieldCard25 As PictureBox
+    Friend WithEvents FieldCard24 As PictureBox
+    Friend WithEvents FieldCard22 As PictureBox
+    Friend WithEvents FieldCard21 As PictureBox
+    Friend WithEvents FieldCard23 As PictureBox
+    Friend WithEvents lblCol5 As Label
+    Friend WithEvents lblCol4 As Label
+    Friend WithEvents lblCol3 As Label
+    Friend WithEvents lblCol2 As Label
+    Friend WithEvents lblCol1 As Label
+    Friend WithEvents lblRow1 As Label
+    Friend WithEvents lblRow2 As Label
+    Friend WithEvents lblRow3 As Label
+    Friend WithEvents lblRow4 As Label
+    Friend WithEvents lblRow5 As Label
+    Friend WithEvents lblPointsEarned As Label
+End Class

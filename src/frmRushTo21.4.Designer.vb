@@ -1,0 +1,56 @@
+Partial Class frmRushTo21
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlaySounds As ToolStripMenuItem
+    Friend WithEvents GameToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuDeck As ToolStripMenuItem
+    Friend WithEvents mnuAstronaut As ToolStripMenuItem
+    Friend WithEvents mnuBlueCheckers As ToolStripMenuItem
+    Friend WithEvents mnuIsland As ToolStripMenuItem
+    Friend WithEvents mnuGoldenrod As ToolStripMenuItem
+    Friend WithEvents mnuFrog As ToolStripMenuItem
+    Friend WithEvents mnuMagenta As ToolStripMenuItem
+    Friend WithEvents mnuClouds As ToolStripMenuItem
+    Friend WithEvents mnuRose As ToolStripMenuItem
+    Friend WithEvents mnuSandDune As ToolStripMenuItem
+    Friend WithEvents mnuCar As ToolStripMenuItem
+    Friend WithEvents mnuFish As ToolStripMenuItem
+    Friend WithEvents mnuTurquoise As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents mnuGameOptions As ToolStripMenuItem
+    Friend WithEvents HighScoresToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuClearHighScores As ToolStripMenuItem
+    Friend WithEvents mnuViewHighScores As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents mnuVisitTheHighScoreWebSite As ToolStripMenuItem
+    Friend WithEvents mnuRules As ToolStripMenuItem
+    Friend WithEvents mnuPlay As ToolStripMenuItem
+    Friend WithEvents mnuPause As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents mnuSaveFile As ToolStripMenuItem
+    Friend WithEvents mnuOpenFile As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents mnuExit As ToolStripMenuItem
+    Friend WithEvents StatusBar As StatusStrip
+    Friend WithEvents statusMakeBonus As ToolStripStatusLabel
+    Friend WithEvents statusCardTotald As ToolStripStatusLabel
+    Friend WithEvents statusTimerInfo As ToolStripStatusLabel
+    Friend WithEvents tmrLogoTimer As Timer
+    Friend WithEvents tmrStartBlinkTimer As Timer
+    Friend WithEvents tmrEndBlinkTimer As Timer
+    Friend WithEvents dlgOpenFile As OpenFileDialog
+    Friend WithEvents dlgSaveFile As SaveFileDialog
+    Friend WithEvents tmrGameTimer As Timer
+    Friend WithEvents lblCardsUsed As Label
+    Friend WithEvents lblTwentyOnes As Label
+    Friend WithEvents TwentyOneBar As ProgressBar
+    Friend WithEvents lblBonus As Label
+    Friend WithEvents lblTwentyOneTimer As Label
+    Friend WithEvents lblMultiplier As Label
+    Friend WithEvents UpCard1 As PictureBox
+    Friend WithEvents UpCard2 As PictureBox
+    Friend WithEvents UpCard3 As PictureBox
+    Friend WithEvents UpCard4 As PictureBox
+    Friend WithEvents UpCard5 As PictureBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmTriplePeaks
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FieldCard19 As PictureBox
+    Friend WithEvents FieldCard20 As PictureBox
+    Friend WithEvents FieldCard21 As PictureBox
+    Friend WithEvents FieldCard22 As PictureBox
+    Friend WithEvents FieldCard18 As PictureBox
+    Friend WithEvents FieldCard16 As PictureBox
+    Friend WithEvents FieldCard15 As PictureBox
+    Friend WithEvents FieldCard17 As PictureBox
+    Friend WithEvents FieldCard14 As PictureBox
+    Friend WithEvents FieldCard10 As PictureBox
+    Friend WithEvents FieldCard11 As PictureBox
+    Friend WithEvents FieldCard12 As PictureBox
+    Friend WithEvents FieldCard13 As PictureBox
+    Friend WithEvents FieldCard9 As PictureBox
+    Friend WithEvents FieldCard7 As PictureBox
+    Friend WithEvents FieldCard6 As PictureBox
+    Friend WithEvents FieldCard8 As PictureBox
+    Friend WithEvents FieldCard5 As PictureBox
+    Friend WithEvents FieldCard4 As PictureBox
+    Friend WithEvents FieldCard3 As PictureBox
+    Friend WithEvents FieldCard2 As PictureBox
+    Friend WithEvents FieldCard1 As PictureBox
+    Friend WithEvents lblCurrentRun As Label
+    Friend WithEvents cmdTakeScore As Button
+    Friend WithEvents lblRemaining As Label
+    Friend WithEvents lblRound As Label
+    Friend WithEvents picSplashScreen3 As PictureBox
+    Friend WithEvents picSplashScreen5 As PictureBox
+    Friend WithEvents picSplashScreen4 As PictureBox
+    Friend WithEvents picSplashScreen2 As PictureBox
+    Friend WithEvents picSplashScreen1 As PictureBox
+    Friend WithEvents picDecorative1 As PictureBox
+    Friend WithEvents lblScore As Label
+    Friend WithEvents lblHighScore As Label
+    Friend WithEvents TimerBar As ProgressBar
+    Friend WithEvents cmdExit As Button
+    Friend WithEvents cmdPause As Button
+    Friend WithEvents cmdPlay As Button
+    Friend WithEvents lblTimeRemaining As Label
+    Friend WithEvents lblZalbeVanPresents As Label
+    Friend WithEvents lblPartOf As Label
+    Friend WithEvents lblGameName As Label
+    Friend WithEvents lblMessage As Label
+    Friend WithEvents FieldCard24 As PictureBox
+    Friend WithEvents FieldCard25 As PictureBox
+    Friend WithEvents FieldCard26 As PictureBox
+End Class

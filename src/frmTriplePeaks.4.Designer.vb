@@ -1,0 +1,54 @@
+Partial Class frmTriplePeaks
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Upcard15 As PictureBox
+    Friend WithEvents Upcard16 As PictureBox
+    Friend WithEvents Upcard17 As PictureBox
+    Friend WithEvents Upcard18 As PictureBox
+    Friend WithEvents Upcard19 As PictureBox
+    Friend WithEvents Upcard20 As PictureBox
+    Friend WithEvents Upcard21 As PictureBox
+    Friend WithEvents Upcard22 As PictureBox
+    Friend WithEvents Upcard23 As PictureBox
+    Friend WithEvents Upcard24 As PictureBox
+    Friend WithEvents Upcard25 As PictureBox
+    Friend WithEvents Upcard26 As PictureBox
+    Friend WithEvents Upcard27 As PictureBox
+    Friend WithEvents Upcard28 As PictureBox
+    Friend WithEvents UpCard29 As PictureBox
+    Friend WithEvents UpCard37 As PictureBox
+    Friend WithEvents UpCard36 As PictureBox
+    Friend WithEvents UpCard35 As PictureBox
+    Friend WithEvents UpCard34 As PictureBox
+    Friend WithEvents UpCard33 As PictureBox
+    Friend WithEvents UpCard32 As PictureBox
+    Friend WithEvents UpCard31 As PictureBox
+    Friend WithEvents UpCard30 As PictureBox
+    Friend WithEvents UpCard38 As PictureBox
+    Friend WithEvents UpCard39 As PictureBox
+    Friend WithEvents UpCard40 As PictureBox
+    Friend WithEvents UpCard41 As PictureBox
+    Friend WithEvents UpCard42 As PictureBox
+    Friend WithEvents UpCard43 As PictureBox
+    Friend WithEvents UpCard44 As PictureBox
+    Friend WithEvents UpCard45 As PictureBox
+    Friend WithEvents UpCard46 As PictureBox
+    Friend WithEvents UpCard47 As PictureBox
+    Friend WithEvents UpCard48 As PictureBox
+    Friend WithEvents UpCard49 As PictureBox
+    Friend WithEvents UpCard50 As PictureBox
+    Friend WithEvents UpCard51 As PictureBox
+    Friend WithEvents UpCard52 As PictureBox
+    Friend WithEvents lblNextCardValue As Label
+    Friend WithEvents lblPeak1Complete As Label
+    Friend WithEvents lblPeak2Complete As Label
+    Friend WithEvents lblPeak3Complete As Label
+    Friend WithEvents lblLongRun As Label
+    Friend WithEvents tmrLongRunTimer As Timer
+    Friend WithEvents tmrScoringLabelTimer As Timer
+    Friend WithEvents lblTip As Label
+    Friend WithEvents lblGameTip As Label
+    Friend WithEvents picPeakImage As PictureBox
+    Friend WithEvents mnuShowBackgroundImage As ToolStripMenuItem
+    Friend WithEvents Deck0 As PictureBox
+End Class

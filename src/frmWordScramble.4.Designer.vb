@@ -1,0 +1,56 @@
+Partial Class frmWordScramble
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents btnY As System.Windows.Forms.Button
+    Public WithEvents btnX As System.Windows.Forms.Button
+    Public WithEvents btnW As System.Windows.Forms.Button
+    Public WithEvents btnV As System.Windows.Forms.Button
+    Public WithEvents btnU As System.Windows.Forms.Button
+    Public WithEvents btnT As System.Windows.Forms.Button
+    Public WithEvents btnS As System.Windows.Forms.Button
+    Public WithEvents btnR As System.Windows.Forms.Button
+    Public WithEvents btnQ As System.Windows.Forms.Button
+    Public WithEvents btnP As System.Windows.Forms.Button
+    Public WithEvents btnO As System.Windows.Forms.Button
+    Public WithEvents btnN As System.Windows.Forms.Button
+    Public WithEvents btnM As System.Windows.Forms.Button
+    Public WithEvents btnL As System.Windows.Forms.Button
+    Public WithEvents btnK As System.Windows.Forms.Button
+    Public WithEvents btnJ As System.Windows.Forms.Button
+    Public WithEvents btnI As System.Windows.Forms.Button
+    Public WithEvents btnH As System.Windows.Forms.Button
+    Public WithEvents btnG As System.Windows.Forms.Button
+    Public WithEvents btnF As System.Windows.Forms.Button
+    Public WithEvents btnE As System.Windows.Forms.Button
+    Public WithEvents btnD As System.Windows.Forms.Button
+    Public WithEvents btnC As System.Windows.Forms.Button
+    Public WithEvents btnB As System.Windows.Forms.Button
+    Public WithEvents btnA As System.Windows.Forms.Button
+    Friend WithEvents lblRound As System.Windows.Forms.Label
+    Friend WithEvents cmdExit As System.Windows.Forms.Button
+    Friend WithEvents cmdSolveIt As System.Windows.Forms.Button
+    Friend WithEvents cmdPause As System.Windows.Forms.Button
+    Friend WithEvents picDecorative1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblScore As System.Windows.Forms.Label
+    Friend WithEvents lblHighScore As System.Windows.Forms.Label
+    Friend WithEvents TimerBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents cmdPlay As System.Windows.Forms.Button
+    Friend WithEvents lblTimeRemaining As System.Windows.Forms.Label
+    Friend WithEvents lblZalbeVanPresents As System.Windows.Forms.Label
+    Friend WithEvents lblPartOf As System.Windows.Forms.Label
+    Friend WithEvents lblTip As System.Windows.Forms.Label
+    Friend WithEvents lblGameName As System.Windows.Forms.Label
+    Friend WithEvents lblGameTip As System.Windows.Forms.Label
+    Friend WithEvents tmrGuessTimer As System.Windows.Forms.Timer
+    Friend WithEvents TopicSelectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFamousPhrases As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMisc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMusic As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPeopleAndNames As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlaces As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRandom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSports As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTVAndMovies As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblInformation As System.Windows.Forms.Label
+    Friend WithEvents mnuSolveIt As ToolStripMenuItem
+End Class
