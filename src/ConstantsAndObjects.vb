@@ -119,7 +119,7 @@ Module ConstantsAndObjects
 
                 ' Slot 0 gets the empty image but no value, and objCardImageArray(0) stays
                 ' Nothing. DecrementCard can move the cursor onto this slot.
-                objCardArray(0).CardImage = My.Resources.DalralinEmpty
+                objCardArray(0).CardImage = My.Resources.PhydeauxEmpty
                 btmpBlackBack = My.Resources._1C
                 ' The Go 4 Elevens deck holds ranks 1 to 10 in each suit followed by three more
                 ' rank-1 cards. That gives 52 cards with 16 aces and no face cards, matching the
@@ -304,7 +304,7 @@ Module ConstantsAndObjects
                 btmpCardBackPicArray(8) = My.Resources.Back8
                 btmpCardBackPicArray(9) = My.Resources.Back9
                 btmpCardBackPicArray(g_intDeckTypeAstronaut) = My.Resources.Back10
-                btmpCardBackPicArray(11) = My.Resources.DalralinTransparentBackRectangle
+                btmpCardBackPicArray(11) = My.Resources.PhydeauxTransparentBackRectangle
                 btmpCardBackPicArray(g_intDeckTypeCar) = My.Resources.Back12
 
                 ' Snapshot of the face images in unshuffled slot order. It is taken before any
@@ -624,6 +624,24 @@ Module ConstantsAndObjects
     Public Const g_intDeckTypeAstronaut As Integer = 10
     Public Const g_intDeckTypeGoldenRod As Integer = 11
     Public Const g_intDeckTypeCar As Integer = 12
+    ''' <summary>
+    ''' The deck styles by name, with the values of the g_intDeckType constants above; Deck is
+    ''' the turquoise back.
+    ''' </summary>
+    Public Enum DeckTypes
+        Clouds = g_intDeckTypeClouds
+        Deck = g_intDeckTypeTurquoise
+        Fish = g_intDeckTypeFish
+        Frog = g_intDeckTypeFrog
+        Rose = g_intDeckTypeRose
+        Island = g_intDeckTypeIsland
+        BlueCheckers = g_intDeckTypeBlueCheckered
+        Magenta = g_intDeckTypeMagenta
+        SandDune = g_intDeckTypeSandDune
+        Astronaut = g_intDeckTypeAstronaut
+        GoldenRod = g_intDeckTypeGoldenRod
+        Car = g_intDeckTypeCar
+    End Enum
     ''' <summary>
     ''' Equals g_intDeckTypeGoldenRod, 11, the index CreateDeck fills with the transparent rectangle
     ''' back.

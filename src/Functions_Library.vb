@@ -12,14 +12,37 @@ Module Functions_Library
 
         Friend Declare Auto Function LoadLibraryEx Lib "kernel32.dll" (fname As String, dummy As Integer, flags As Integer) As IntPtr
         ''' <summary>
-        ''' Without Auto these Declare statements marshal strings as ANSI, matching the A-suffixed
-        ''' entry points named in Alias; OpenWebAddress uses FindExecutable and ShellExecute.
+        ''' OpenWebAddress uses FindExecutable and ShellExecute.
         ''' </summary>
-        Friend Declare Function FindExecutable Lib "shell32.dll" Alias "FindExecutableA" (ByVal lpFile As String, ByVal lpDirectory As String, ByVal lpResult As String) As Integer
-        Friend Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
-        Friend Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+        ' FindExecutable, ShellExecute, Sleep and sndPlaySound stand in for the Windows API here,
+        ' whose DLLs this system lacks. FindExecutable gives the program that opens web pages
+        ' (xdg-open on the PATH) and a value above 32, else 31, Windows' "no association".
+        Friend Shared Function FindExecutable(ByVal lpFile As String, ByVal lpDirectory As String, ByVal lpResult As String) As Integer
+            For Each strDir As String In Split(Environ("PATH"), System.IO.Path.PathSeparator)
+                If strDir <> "" AndAlso System.IO.File.Exists(System.IO.Path.Combine(strDir, "xdg-open")) Then Return 42
+            Next
+            Return 31
+        End Function
+        ' Starts that program with the address: above 32 when it starts, else 2 (file not found).
+        Friend Shared Function ShellExecute(ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+            Try
+                Process.Start("xdg-open", """" & lpFile & """")
+                Return 42
+            Catch ex As Exception
+                Return 2
+            End Try
+        End Function
+        ' The calling thread waits, as with the Windows call.
+        Friend Shared Sub Sleep(ByVal dwMilliseconds As Long)
+            Threading.Thread.Sleep(CInt(dwMilliseconds))
+        End Sub
         Friend Declare Function BitBlt Lib "gdi32" (ByVal hDestDC As Long, ByVal X As Long, ByVal Y As Long, ByVal intWidth As Long, ByVal intHeight As Long, ByVal hSrcDC As Long, ByVal xSrc As Long, ByVal ySrc As Long, ByVal dwRop As Long) As Long
-        Public Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Long) As Long
+        Public Const SND_ASYNC As Integer = 1
+        ' There is no sound device here: nothing is played, and the call returns 0 as Windows does
+        ' when no sound is played.
+        Public Shared Function sndPlaySound(ByVal lpszSoundName As String, ByVal uFlags As Long) As Long
+            Return 0
+        End Function
     End Class
 
     'Returns a random number within a predefined range.

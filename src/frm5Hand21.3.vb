@@ -121,7 +121,7 @@ Partial Public Class frm5Hand21
 
             Me.statusMakeBonus.Text = My.Resources.strWelcomeTo & " 5 Hand 21"
 
-            Me.statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            Me.statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
 
             Me.statusTimerInfo.Text = ""
             ' This ticks the menu item of the saved card-back design. A value outside 1 to 12

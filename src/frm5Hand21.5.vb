@@ -161,9 +161,9 @@ Partial Public Class frm5Hand21
             ' pictures disappear one by one only as long as CardNumber moves by one between calls.
             Select Case 52 - GameDeck.CurrentCard.CardNumber
                 ' With none remaining nothing is hidden. Instead Deck28 takes the image of
-                ' GameDeck's first card, Item(0).
+                ' GameDeck's first card, GameDeck(0).
                 Case 0
-                    Deck28.Image = GameDeck.Item(0).CardImage
+                    Deck28.Image = GameDeck(0).CardImage
                 ' From here down, each count hides the picture numbered one higher, from Deck52 at
                 ' 51 to Deck2 at 1.
                 Case 51

@@ -199,7 +199,7 @@ Partial Public Class frm5Hand21
 
                 ' Reset the game info
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " 5 Hand 21"
-                statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
                 StatusBar.Refresh()
                 ShowScoreTable(False)

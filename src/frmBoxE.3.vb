@@ -161,7 +161,7 @@ Partial Public Class frmBoxE
             End Try
 
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Box E"
-            statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
 
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents

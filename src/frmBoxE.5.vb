@@ -305,7 +305,7 @@ Partial Public Class frmBoxE
                 lblGridSize.Visible = False
                 picDecorative1.Visible = False
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " Box E"
-                statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
                 StatusBar.Refresh()
                 PlayingSurface.Visible = False

@@ -92,7 +92,7 @@ Partial Public Class frmCrazyForEights
             picDecorative1.Image = My.Resources.PhydeauxWithOutCards
 
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Crazy for Eights"
-            statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
 
             ' Cleared so the status bar holds no timer text while the welcome screen is up.
             statusTimerInfo.Text = ""

@@ -372,7 +372,7 @@ Partial Public Class frmCrazyForEights
                     TimerBar.Visible = False
                     picDecorative1.Visible = False
                     statusMakeBonus.Text = My.Resources.strWelcomeTo & " Crazy for Eights"
-                    statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                    statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                     statusTimerInfo.Text = ""
                     StatusBar.Refresh()
                     tmrGameTimer.Enabled = False

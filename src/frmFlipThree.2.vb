@@ -36,7 +36,7 @@ Partial Public Class frmFlipThree
             intPlayCount = CInt(GetSetting("ZalbeVan's Game Suite", "Stats", "Flip Three Playcount", CStr(1)))
 
             'create a standard deck
-            CreateDeck(False)
+            GameDeck.CreateDeck(False)
             'should I play sounds
             mnuPlaySounds.Checked = CBool(GetSetting("ZalbeVan's Game Suite", "General", "Play Sounds", CStr(True)))
             ' Copying the menu's checked state into the shared g_bPlaySounds keeps the flag and
@@ -112,7 +112,7 @@ Partial Public Class frmFlipThree
 
             picDecorative1.Image = My.Resources.PhydeauxWithOutCards
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Flip Three"
-            statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
 
             ' Only the menu item matching g_intDeckType is checked; a value not in this list
@@ -226,11 +226,11 @@ Partial Public Class frmFlipThree
                     objSplashScreenObject.LogoYDiff(i) = CInt(Int(10 * Rnd()) + 1)
                 Next i
                 ' load the splash screen logos 
-                picSplashScreen1.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " H")
-                picSplashScreen2.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " S")
-                picSplashScreen3.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " C")
-                picSplashScreen4.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " D")
-                picSplashScreen5.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " H")
+                picSplashScreen1.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " H")
+                picSplashScreen2.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " S")
+                picSplashScreen3.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " C")
+                picSplashScreen4.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " D")
+                picSplashScreen5.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " H")
             End If
             ' tell the timer to display
             tmrLogoTimer.Enabled = Show

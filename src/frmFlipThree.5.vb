@@ -357,7 +357,7 @@ Partial Public Class frmFlipThree
                 picDecorative1.Visible = False
 
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " Flip Three"
-                statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
 
                 StatusBar.Refresh()

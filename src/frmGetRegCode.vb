@@ -43,7 +43,7 @@ Public Class frmGetRegCode
         Try
 
             'see if input is correct.
-            If Val(Me.txtRegCode.Text) + Val(Right(g_strUserRegCode, (Len(g_strUserRegCode) - 4))) = 3141592 Then
+            If Val(Me.txtRegCode.Text) + Val(Strings.Right(g_strUserRegCode, (Len(g_strUserRegCode) - 4))) = 3141592 Then
 
                 MsgBox(My.Resources.strYourCopyOf & " ZalbeVan's Game Suite " & My.Resources.strIsNowRegisteredThanks, MsgBoxStyle.Information, "ZalbeVan's Game Suite")
 

@@ -48,10 +48,10 @@ Partial Public Class frmGoForElevens
                 g_bPlayingAGame = True
 
                 'create a new deck
-                CreateDeck(True)
+                GameDeck.CreateDeck(True)
 
                 'shuffle the deck
-                ShuffleDeck(0)
+                GameDeck.ShuffleDeck(0)
 
                 'initialized current round
                 intRound = 1
@@ -62,7 +62,7 @@ Partial Public Class frmGoForElevens
                 lblScore.Text = My.Resources.strCurrentScore & ": 0"
 
                 'hook up current deck design 
-                CurrentDesign = g_intDeckType
+                GameDeck.CurrentDesign = g_intDeckType
 
                 ' EndGame leaves this button captioned as Replay, so a new game puts the Take
                 ' Score caption back.
@@ -174,7 +174,7 @@ Partial Public Class frmGoForElevens
                 picDecorative1.Visible = False
 
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " Go 4 Elevens"
-                statusCardTotal.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotal.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
                 StatusStrip1.Refresh()
 
@@ -319,7 +319,7 @@ Partial Public Class frmGoForElevens
     ''' </summary>
     Private Sub UpdateCardsRemaining()
         Try
-            lblRemaining.Text = My.Resources.strCards & ": " & (52 - CurrentCard.CardNumber).ToString
+            lblRemaining.Text = My.Resources.strCards & ": " & (52 - GameDeck.CurrentCard.CardNumber).ToString
         Catch ex As Exception
             oLogWriter.WriteLine("Error in UpdateCardsRemaining: " & ex.Message)
             oLogWriter.Flush()
@@ -398,7 +398,7 @@ Partial Public Class frmGoForElevens
 
                             ' Stock boxes show only the card back and do not use up deck cards.
                             objPicBox.Visible = True
-                            objPicBox.Image = CurrentDesignImage
+                            objPicBox.Image = GameDeck.CurrentDesignImage
 
                         Case "UPCARD1", "FIELDCARD1", "FIELDCARD2", "FIELDCARD3", _
                                 "FIELDCARD4", "FIELDCARD5", _
@@ -411,12 +411,12 @@ Partial Public Class frmGoForElevens
                             ' Each face-up box takes the current card's image, and Tag keeps its
                             ' value. IncrementCard then moves to the next card, so every face-up
                             ' box gets a different card.
-                            objPicBox.Image = CurrentCard.CardImage
-                            objPicBox.Tag = CurrentCard.CardValue
+                            objPicBox.Image = GameDeck.CurrentCard.CardImage
+                            objPicBox.Tag = GameDeck.CurrentCard.CardValue
                             objPicBox.Visible = True
 
                             'increment the current card
-                            IncrementCard()
+                            GameDeck.IncrementCard()
 
 
                             ' The 25 ms pause and the immediate repaint make the cards appear one

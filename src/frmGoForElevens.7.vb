@@ -141,7 +141,7 @@ Partial Public Class frmGoForElevens
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents
             lblPartOf.Text = My.Resources.strPartOf & " ZalbeVan's Game Suite " & My.Resources.strVersion & " 9.1"
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Go 4 Elevens"
-            statusCardTotal.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotal.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
             cmdPlay.Text = My.Resources.strPlayCMD
             cmdPause.Text = My.Resources.strPauseCMD

@@ -35,14 +35,10 @@ Public Class frmMain
             ' one run to the next.
             Randomize()
 
-            g_strAppPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
+            ' The CodeBase URI (file:///...) is turned into a local path on every system.
+            g_strAppPath = System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
             If Strings.Right(g_strAppPath, 1) <> "\" Then
                 g_strAppPath = g_strAppPath & "\"
-            End If
-            ' Only the URI form is stripped; a path that does not start with file:\ is kept as it
-            ' is.
-            If Strings.Left(g_strAppPath, 6) = "file:\" Then
-                g_strAppPath = Strings.Right(g_strAppPath, g_strAppPath.Length - 6)
             End If
 
             g_strSoundFilePath = g_strAppPath & "Sounds\"

@@ -137,7 +137,7 @@ Partial Public Class frmPickAPair
             ' argument is returned when the key does not exist yet, so the first run starts with a
             ' play count of 1.
             intPlayCount = CInt(GetSetting("ZalbeVan's Game Suite", "Stats", "Pick a Pair Playcount", CStr(1)))
-            CreateDeck(False)
+            GameDeck.CreateDeck(False)
             'play sounds
             mnuPlaySounds.Checked = CBool(GetSetting("ZalbeVan's Game Suite", "General", "Play Sounds", CStr(True)))  ' the default is true because I am setting play sounds to default to on the first time
             g_bPlaySounds = mnuPlaySounds.Checked
@@ -172,7 +172,7 @@ Partial Public Class frmPickAPair
             intTipNumber = CInt(GetSetting("ZalbeVan's Game Suite", "Pick a Pair Tips", "Tip Number", CStr(1)))
             picDecorative1.Image = My.Resources.PhydeauxWithOutCards
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Pick a Pair"
-            statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
             ' The current deck type is turned into a single checked deck menu item. A value not
             ' listed here leaves every item in this list unchecked.
@@ -293,11 +293,11 @@ Partial Public Class frmPickAPair
                 Next intMessageCounter
 
                 ' populate the five random cards
-                picSplashScreen1.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " H")
-                picSplashScreen2.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " S")
-                picSplashScreen3.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " C")
-                picSplashScreen4.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " D")
-                picSplashScreen5.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " H")
+                picSplashScreen1.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " H")
+                picSplashScreen2.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " S")
+                picSplashScreen3.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " C")
+                picSplashScreen4.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " D")
+                picSplashScreen5.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString() & " H")
             End If
 
             ' turns the splash screen timer on or off

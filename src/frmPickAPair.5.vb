@@ -565,7 +565,7 @@ Partial Public Class frmPickAPair
                 picDecorative1.Visible = False
 
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " Pick a Pair"
-                statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
                 StatusBar.Refresh()
 

@@ -35,19 +35,12 @@ Partial Public Class frmPickAPair
         intDefaultTimeRemainingPoints As Integer = 100 , dDefaultBonusRoundScore As integer = 80000, _
         dDefaultFieldCompletionBonus as integer=10000
     ''' <summary>
-    ''' Every field here is given no initial value, so the Integers and Doubles start at zero and
-    ''' the Booleans at False until code assigns them; nothing in these declarations copies the
-    ''' Public Const defaults into intPairPoints, intRunPoints, intTimeLimit or the other point
-    ''' fields. Under Option Strict On the Integer defaults can be assigned to the Double fields,
-    ''' such as dFieldCompletionBonus from dDefaultFieldCompletionBonus, because that conversion
-    ''' widens, but a Double such as dScore needs an explicit conversion before it can be stored in
-    ''' an Integer.
+    ''' Every field here is given no initial value, so the Integers start at zero and bMouseIsDown
+    ''' at False until code assigns them. The game's other fields (round, seeds, score, point
+    ''' values and flags) are declared in the other parts of this class.
     ''' </summary>
-    Private intCardsUsed, intRound, intTimeLimit, intCurrentUpCard, intTipNumber, intRunCounter, intPairCounter,
-        intPlayCount, intCurrentUpCardCount, intCardRemainingPoints, intTimeRemainingPoints, intPairPoints,
-        intRunPoints As Integer, dRnd1Seed,
-        dRnd2Seed, dRnd3Seed, dScore, dScoreforBonus As Double, bOpenedSavedGame, bMouseIsDown, bGamePaused, bReplay,
-        bShowBackgroundImage As Boolean, dFieldCompletionBonus as Double
+    Private intCardsUsed, intCurrentUpCard, intTipNumber, intRunCounter, intPairCounter,
+        intCurrentUpCardCount As Integer, bMouseIsDown As Boolean
     ''' <summary>
     ''' GameDeck and objSplashScreenObject are Nothing until assigned, and UpCardStack is declared
     ''' without bounds, so it stays Nothing until it is given an array with ReDim or by assignment;

@@ -24,7 +24,7 @@ Partial Public Class frmPokerScramble
         Try
             'Configure form
             Text = "Poker Scramble"
-            Icon = My.Resources.Dalralin
+            Icon = My.Resources.Phydeaux
             ' The cursor goes back to Default only at the end of the Try block, after the optional
             ' warning dialog closes.
             Cursor = Cursors.WaitCursor
@@ -80,10 +80,10 @@ Partial Public Class frmPokerScramble
             ' it.
             intTipNumber = CInt(GetSetting("ZalbeVan's Game Suite",
                 "Poker Scramble Tips", "Tip Number", 1))
-            picDecorative1.Image = My.Resources.DalralinWithOutCards
+            picDecorative1.Image = My.Resources.PhydeauxWithOutCards
             statusMakeBonus.Text = My.Resources.strWelcomeTo &
                 " Poker Scramble"
-            statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
             'Load Deck Setting
             Select Case g_intDeckType

@@ -658,7 +658,7 @@ Partial Public Class frmPokerScramble
 
                 'Clear Status Bar
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " Poker Scramble"
-                statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
                 StatusBar.Refresh()
 

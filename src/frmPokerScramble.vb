@@ -71,8 +71,6 @@ Partial Public Class frmPokerScramble
     '  Red Button Mouse Move
     Dim bMouseIsDown As Boolean
     Dim bReplay As Boolean
-    Dim dRnd2Seed As Double
-    Dim dRnd3Seed As Double
     ''' <summary>
     ''' dScore is a Double while intRoundScore is an Integer, so adding a round total to it widens
     ''' implicitly; going back from Double to Integer needs an explicit conversion such as CInt,
@@ -80,7 +78,6 @@ Partial Public Class frmPokerScramble
     ''' range.
     ''' </summary>
     Dim dScore As Double                        '     THE ACTUAL SCORE OF THE GAME
-    Dim dScoreforBonus As Double                    '     THE REQUIRED SCORE FOR BONUSES
     ''' <summary>
     ''' GameDeck is Nothing until an instance is assigned, so any member access on it before then
     ''' throws NullReferenceException.
@@ -92,7 +89,6 @@ Partial Public Class frmPokerScramble
     ''' 0, so a comparison between them means nothing until the allowance has been set.
     ''' </summary>
     Dim intCardsSkipped As Integer                  '     NUMBER OF CARDS SKIPPED
-    Dim intCardSkipsAllowed As Integer                  '     NUMBER OF CARDS ALLOWED TO SKIP
     Dim intCardsUsed As Integer                     '     NUMBER OF CARDS USED BY USER TO CONSTRUCT FIELD
     ''' <summary>
     ''' intCurrentUpCard and intCurrentUpCardCount are distinct fields with nearly the same name;
@@ -100,15 +96,12 @@ Partial Public Class frmPokerScramble
     ''' </summary>
     Dim intCurrentUpCard As Integer                     '     HOLDS THE CURRENT UPCARDS COUNT
     Dim intOverwrites As Integer                        '     HOLDS THE NUMBER OF OVERWRITES LEFT
-    Dim intPlayCount As Integer                     '     TOTAL NUMBER OF TIMES GAME HAS BEEN PLAYED
     ''' <summary>
     ''' intRound begins at 0, so the first round number depends on whether code increments it before
     ''' or after showing it.
     ''' </summary>
     Dim intRound As Integer                     '     NUMBER OF TIMES THE WHOLE DECK HAS BEEN CHECKED FOR SKIPS AND SCORES
     Dim intRoundScore As Integer                        '     HOLDS THE ROUND SCORE TOTAL UNTIL THE ROUND IS OVER
-    Dim intTimeLimit As Integer                         '     CURRENT TIME LIMIT FOR EACH GAME. SET BY MENU SELECTION OR WHEN GAME IS LOADED FROM FILE
-    Dim intTipNumber As Integer             '     HOLDS THE ARBITRARILY CHOSEN NUMBER FOR SELECTING A TIP FROM TIPSTRING
     Dim intCurrentUpCardCount As Integer        '     HOLDS THE INITIAL NUMBER OF CARDS THAT THE DECK IS TO BE INITIALIZED WITH
     ''' <summary>
     ''' objSplashScreenObject is Nothing until it is created, just like GameDeck.

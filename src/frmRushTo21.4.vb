@@ -37,7 +37,7 @@ Partial Public Class frmRushTo21
             ' box.
             intPlayCount = GetSetting("ZalbeVan's Game Suite", "Stats", "Rush to 21 Playcount", 1)
 
-            Call CreateDeck(False)
+            Call GameDeck.CreateDeck(False)
 
             ' The menu check and the global sound flag are set from the same stored value, so they
             ' agree when the form opens.
@@ -109,7 +109,7 @@ Partial Public Class frmRushTo21
 
             picDecorative1.Image = My.Resources.PhydeauxWithOutCards
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Rush to 21"
-            statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
 
             ' Maps the stored deck design number to its menu item. A number outside 1 to 12
@@ -349,13 +349,13 @@ Partial Public Class frmRushTo21
                 End With
 
                 'randomoze a start image
-                picSplashScreen1.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "H")
+                picSplashScreen1.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "H")
                 ' Each image key is the number drawn by GetRandomNumber, then a space, then a suit
                 ' letter, such as "12 S". The five cards use the suits H, S, C, D and H again.
-                picSplashScreen2.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "S")
-                picSplashScreen3.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "C")
-                picSplashScreen4.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "D")
-                picSplashScreen5.Image = GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "H")
+                picSplashScreen2.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "S")
+                picSplashScreen3.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "C")
+                picSplashScreen4.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "D")
+                picSplashScreen5.Image = GameDeck.GetACardImage(GetRandomNumber(1, 13, 0).ToString & " " & "H")
             End If
 
             ' Enabling the timer is what starts tmrLogoTimer_Tick moving the cards. Disabling it

@@ -333,7 +333,7 @@ Partial Public Class frmRushTo21
 
                 'Update status
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " Rush to 21"
-                statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
                 ' Refresh repaints the status bar now instead of waiting for the message loop.
                 StatusBar.Refresh()

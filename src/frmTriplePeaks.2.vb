@@ -77,7 +77,7 @@ Partial Public Class frmTriplePeaks
             intTipNumber = GetSetting("ZalbeVan's Game Suite", "Triple Peaks Tips", "Tip Number", CStr(1))
             picDecorative1.Image = My.Resources.PhydeauxWithOutCards
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Triple Peaks"
-            statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
             ' Maps the global deck number to its menu item. No value checks mnuTurquoise, and a
             ' number outside 1 to 12 leaves every deck item unchecked.

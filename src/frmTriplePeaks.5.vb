@@ -513,7 +513,7 @@ Partial Public Class frmTriplePeaks
                 TimerBar.Visible = False
                 picDecorative1.Visible = False
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " Triple Peaks"
-                statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
                 StatusBar.Refresh()
                 ' The game timer is disabled here, so no further countdown ticks can call

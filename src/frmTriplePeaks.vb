@@ -79,7 +79,7 @@ Partial Public Class frmTriplePeaks
 
     'Object Variables
 
-    Private GameDeck As Deck
+    Private GameDeck As New Deck
 
     'Integer Variables
 

@@ -203,7 +203,7 @@ Partial Public Class frmWordScramble
             picDecorative1.Image = My.Resources.PhydeauxWithOutCards
 
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Word Scramble"
-            statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+            statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
 
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents

@@ -80,7 +80,7 @@ Partial Public Class frmWordScramble
                 statusMakeBonus.Text = My.Resources.strWelcomeTo & " Word Scramble"
                 ' Status bar text goes back to the welcome messages, and the timer panel is
                 ' emptied.
-                statusCardTotald.Text = My.Resources.strVisitTheWebSiteGaugeSkills
+                statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
                 statusTimerInfo.Text = ""
                 StatusBar.Refresh()
                 'reset phrase group frame

@@ -45,7 +45,7 @@ Partial Public Class frmWordScramble
 					' 0 reads the phrase's first character into the first label.
 					For i As Short = 0 To Len(strCurrentGamePhrase) - 1
 						alblPhraseLabels.Item(i).ForeColor = _
-						System.Drawing.ColorTranslator.FromOle(CInt(vbRed))
+						Color.Red
 						' Labels holding a single space mark gaps between words and are left as
 						' they are. Every other label gets its letter in upper case.
 						If alblPhraseLabels.Item(i).Text <> " " Then
