@@ -26,7 +26,7 @@ Module Functions_Library
         ' Starts that program with the address: above 32 when it starts, else 2 (file not found).
         Friend Shared Function ShellExecute(ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
             Try
-                Process.Start("xdg-open", """" & lpFile & """")
+                Process.Start(New ProcessStartInfo("xdg-open", """" & lpFile & """") With {.UseShellExecute = False})
                 Return 42
             Catch ex As Exception
                 Return 2
@@ -236,7 +236,7 @@ Module Functions_Library
                 For I As Integer = 0 To 49
                     ' The in-memory table is then rebuilt with the same comma split as
                     ' LoadHighScores.
-                    Dim currentSettings = GetSetting("ZalbeVan's Game Suite", strGameName, "High Score " & Trim(Str(I)), strDefaultHighScore)
+                    Dim currentSettings = GetSetting("ZalbeVan's Game Suite", strGameName & " High Scores", "High Score " & Trim(Str(I)), strDefaultHighScore)
                     HighScores.PlayerName(I) = Left(currentSettings, InStr(1, currentSettings, ",") - 1)
                     currentSettings = Trim(Right(currentSettings, Len(currentSettings) - InStr(1, currentSettings, ",")))
                     HighScores.ScoreDate(I) = Left(currentSettings, InStr(1, currentSettings, ",") - 1)

@@ -16,7 +16,7 @@ Public Class frmExpired
         ' Any exception here is swallowed, so the form still opens with the texts set before the
         ' failure.
         Try
-            Me.Text = "TimWin's Game Suite " & My.Resources.strInfo
+            Me.Text = "ZalbeVan's Game Suite " & My.Resources.strInfo
             Me.Icon = My.Resources.Phydeaux
 
             oLogWriter.WriteLine("Opening " & Me.Text & " dialog")
@@ -25,7 +25,7 @@ Public Class frmExpired
             Me.cmdOK.Text = My.Resources.strINeedToRegisterCMD
 
             ' Two vbCrLf leave a blank line before the thank-you text.
-            Me.lblExpiredInfo.Text = My.Resources.strExpiredInfo1 & " TimWin's Game Suite " & My.Resources.strExpiredInfo2 & vbCrLf & vbCrLf & My.Resources.strThankYou
+            Me.lblExpiredInfo.Text = My.Resources.strExpiredInfo1 & " ZalbeVan's Game Suite " & My.Resources.strExpiredInfo2 & vbCrLf & vbCrLf & My.Resources.strThankYou
         Catch ex As Exception
 
         End Try

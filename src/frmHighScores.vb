@@ -181,14 +181,10 @@ Public Class frmHighScores
     End Sub
 
     Private Sub ClearListItems()
-        Dim LVItem As ListViewItem
-
         Try
             ' Emptying the list first keeps PopulateHighScoreList from appending a second set of
             ' fifty rows.
-            For Each LVItem In HighScoreList.Items
-                LVItem.Remove()
-            Next
+            HighScoreList.Items.Clear()
         Catch ex As Exception
             oLogWriter.WriteLine("Error in ClearListItems: " & ex.Message)
             oLogWriter.Flush()

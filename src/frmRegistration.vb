@@ -59,7 +59,7 @@ Public Class frmRegistration
                 ' Str puts a leading space before non-negative numbers, so Str(45) gives " 45" and
                 ' Trim makes it "45".
                 lblRegistrationInfo.Text = My.Resources.strThisTrialVersionHasExpiredRegistrationIsOnly _
-                & " $9.95" _
+                & " $9.95 " _
                     & My.Resources.strAndWillAllowYouUnlimitedUse & " ZalbeVan's Game Suite." & vbNewLine _
                 & vbNewLine & My.Resources.strThisIsSessionNumber & " " & Trim(Str(nPlayCount)) & "."
                 cmdPlayTrial.Text = My.Resources.strCancelCMD
