@@ -14,7 +14,7 @@ Partial Public Class frmRushTo21
     ''' options are written with SaveSetting, which stores them under the current user's Visual
     ''' Basic settings area of the registry.
     ''' </summary>
-    Private Sub frmRushTo21_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmRushTo21_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
 
             If (g_bPlayingAGame = True) Then
@@ -461,7 +461,7 @@ Partial Public Class frmRushTo21
     ''' Clicking the button or any picture of stack one places the offered card there. The card's
     ''' value is adjusted for aces and added to the stack total, and then one outcome applies: a
     ''' bust calls TakeScore; an exact twenty-one clears the stack and scores; a five-card stack
-    ''' clears and scores a bonus; otherwise the card simply scores. In every case the next card is
+    ''' clears and scores a bonus; otherwise the card simply scores. Unless it busts, the next card is
     ''' then dealt.
     ''' </summary>
     Private Sub cmdHit1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHit1.Click, Stack1a.Click, Stack1b.Click, Stack1c.Click, Stack1d.Click, Stack1e.Click
@@ -576,17 +576,18 @@ Partial Public Class frmRushTo21
                 picDecorative1.Refresh()
                 bBusted = True
                 ' Sleep blocks the UI thread for half a second so the busted display is seen
-                ' before TakeScore runs. Afterwards execution still continues to the flip and deal
-                ' at the end of this method.
+                ' before TakeScore runs.
                 MyAPI.Sleep(500)
                 TakeScore() 'simulate a push of the take score button. the reason for this is
                 'so that you do not repeat code in this sub after the bust occurs
+                Exit Sub
 
             ElseIf intTotalColumn1 = 21 Then
                 'if the stack total comes to 21 then congradulate the user
                 'by turning his stack over, giving him a twenty one reward
 
                 Stack1a.Image = My.Resources.PhydeauxEmpty
+                Stack1a.Tag = ""
                 ' Clearing sets bPopulated1 back to False, so the next card on this stack goes
                 ' into Stack1a again with a zero total and no aces.
                 Stack1b.Visible = False
@@ -616,6 +617,7 @@ Partial Public Class frmRushTo21
                     ' and unlike the twenty-one branch it does not call UpdateScoreLabels.
                     If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_Tone, 1)
                     Stack1a.Image = My.Resources.PhydeauxEmpty
+                    Stack1a.Tag = ""
                     Stack1b.Visible = False
                     Stack1c.Visible = False
                     Stack1d.Visible = False
@@ -655,7 +657,7 @@ Partial Public Class frmRushTo21
                 End If
             End If
 
-            ' Reached after every branch, including after TakeScore on a bust, so the deck always
+            ' Reached after every branch but a bust, so the deck always
             ' advances once per placed card.
             FlipACard(Deck0, Deck1, GameDeck, True)
 

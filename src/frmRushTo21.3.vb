@@ -86,11 +86,13 @@ Partial Public Class frmRushTo21
                 ' the UI thread for 500 ms before TakeScore runs.
                 MyAPI.Sleep(500)
                 TakeScore()
+                Exit Sub
             ElseIf intTotalColumn2 = 21 Then
                 ' Reaching 21 returns the column to its empty state: Stack2a shows the empty
                 ' image, the other slots are hidden, and the populated flag, total and ace count
                 ' are all zeroed. The next card played here then starts a fresh column.
                 Stack2a.Image = My.Resources.PhydeauxEmpty
+                Stack2a.Tag = ""
                 Stack2b.Visible = False
                 Stack2c.Visible = False
                 Stack2d.Visible = False
@@ -108,6 +110,7 @@ Partial Public Class frmRushTo21
             ElseIf Stack2e.Visible Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_Tone, 1)
                 Stack2a.Image = My.Resources.PhydeauxEmpty
+                Stack2a.Tag = ""
                 Stack2b.Visible = False
                 Stack2c.Visible = False
                 Stack2d.Visible = False
@@ -225,8 +228,10 @@ Partial Public Class frmRushTo21
                 ' TakeScore.
                 MyAPI.Sleep(500)
                 TakeScore()
+                Exit Sub
             ElseIf intTotalColumn3 = 21 Then
                 Stack3a.Image = My.Resources.PhydeauxEmpty
+                Stack3a.Tag = ""
                 Stack3b.Visible = False
                 Stack3c.Visible = False
                 Stack3d.Visible = False
@@ -242,6 +247,7 @@ Partial Public Class frmRushTo21
             ElseIf Stack3e.Visible Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_Tone, 1)
                 Stack3a.Image = My.Resources.PhydeauxEmpty
+                Stack3a.Tag = ""
                 Stack3b.Visible = False
                 Stack3c.Visible = False
                 Stack3d.Visible = False
@@ -352,8 +358,10 @@ Partial Public Class frmRushTo21
                 bBusted = True
                 MyAPI.Sleep(500)
                 TakeScore()
+                Exit Sub
             ElseIf intTotalColumn4 = 21 Then
                 Stack4a.Image = My.Resources.PhydeauxEmpty
+                Stack4a.Tag = ""
                 Stack4b.Visible = False
                 Stack4c.Visible = False
                 Stack4d.Visible = False
@@ -369,6 +377,7 @@ Partial Public Class frmRushTo21
             ElseIf Stack4e.Visible Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_Tone, 1)
                 Stack4a.Image = My.Resources.PhydeauxEmpty
+                Stack4a.Tag = ""
                 Stack4b.Visible = False
                 Stack4c.Visible = False
                 Stack4d.Visible = False

@@ -12,7 +12,7 @@ Partial Public Class frmRushTo21
     ''' the given default when nothing has been saved. The returned strings are converted implicitly
     ''' into the numeric and Boolean variables.
     ''' </summary>
-    Private Sub frmRushTo21_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmRushTo21_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Text = "Rush to 21"
             Me.Icon = My.Resources.Phydeaux
@@ -138,7 +138,7 @@ Partial Public Class frmRushTo21
                 Case 9
                     mnuSandDune.Checked = True
                 Case 2
-                    mnuDeck.Checked = True
+                    mnuTurquoise.Checked = True
             End Select
 
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents
@@ -528,8 +528,7 @@ Partial Public Class frmRushTo21
     End Sub
 
     ''' <summary>
-    ''' Unchecks all thirteen deck design items, including mnuTurquoise, which the load-time mapping
-    ''' never checks.
+    ''' Unchecks all thirteen deck design items.
     ''' </summary>
     Private Sub ClearDeckMenuChecks()
         Try

@@ -746,6 +746,12 @@ Partial Public Class frmRushTo21
         ' its message can be read. It then returns Phydeaux to idle and restarts blinking.
         Try
 
+            'A bust costs 100 points
+            If bBusted Then
+                dScore -= 100
+                lblScore.Text = My.Resources.strScore & ": " & Format(dScore, "###,###,###")
+            End If
+
             'Here if the handler is giving the bonus score for making a 21.
 
             If intTwentyOneCounter <> 0 Then
@@ -785,13 +791,13 @@ Partial Public Class frmRushTo21
 
             End If
 
-            ' Only a fully used deck earns this bonus; at 51 cards nothing is added. The 100,000
-            ' is added after any 21 bonus above.
+            ' Only a fully used deck earns this bonus; at 51 cards nothing is added. It is added
+            ' after any 21 bonus above.
             If intCardsUsed = 52 Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_Applause, 1)
-                dScore += 100000
+                dScore += dDeckCompletionPoints
                 lblScore.Text = My.Resources.strScore & ": " & Format(dScore, "###,###,###")
-                lblMessage.Text = My.Resources.strDeckCompletionBonus & ": " & Format(lDefaultDeckCompletionPoints, "###,###").ToString
+                lblMessage.Text = My.Resources.strDeckCompletionBonus & ": " & Format(dDeckCompletionPoints, "###,###").ToString
                 lblMessage.Visible = True
                 lblMessage.Refresh()
                 lblScore.Refresh()

@@ -291,7 +291,7 @@ Partial Public Class frmRushTo21
         bMouseIsDown = False
     End Sub
 
-    Private Sub frmRushTo21_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub frmRushTo21_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' Minimizing the window during an active, unpaused game calls cmdPause_Click to pause it.
         If Me.WindowState = FormWindowState.Minimized And g_bPlayingAGame And Not bGamePaused Then
             cmdPause_Click(sender, e)

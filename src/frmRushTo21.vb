@@ -61,7 +61,7 @@ Partial Public Class frmRushTo21
     ''' </summary>
     Private dScore As Double
     Private dScoreforBonus As Double
-    Private GameDeck As ConstantsAndObjects.Deck
+    Private GameDeck As New ConstantsAndObjects.Deck
     Private intAceCount1 As Integer
     Private intAceCount2 As Integer
     Private intAceCount3 As Integer
