@@ -127,7 +127,7 @@ Public Class RushTo21Tests
     End Sub
 
     ''' <summary>Starts a game whose first round deals as the seed says.</summary>
-    Private Shared Sub Play(g As frmRushTo21, Optional dSeed As Double = -3)
+    Private Shared Sub Play(g As frmRushTo21, Optional dSeed As Double = -43)
         Rnd(dSeed)
         g.cmdPlay.PerformClick()
     End Sub
@@ -394,8 +394,9 @@ Public Class RushTo21Tests
 
     <Fact>
     Public Sub ExitAsksWhilePlayingAndSavesWhatTheNextOpenReads()
-        Dim oMain = StartMenu()
+        Dim oMain = StartMenu(), oGame As frmRushTo21 = Nothing
         Rush(oMain, Sub(g)
+                        oGame = g
                         Play(g)
                         ExpectMessage(DialogResult.No)
                         g.Close()
@@ -405,6 +406,7 @@ Public Class RushTo21Tests
                         g.cmdExit.PerformClick()
                         Assert.False(g.Visible)
                     End Sub)
+        Assert.False(oGame.tmrLogoTimer.Enabled)
         Assert.Equal("2", GetSetting(App, "Stats", "Rush to 21 Playcount"))
         Assert.Equal("90", GetSetting(App, Opts, "Time Limit"))
         Assert.Equal("3", GetSetting(App, "Rush to 21 Tips", "Tip Number"))
