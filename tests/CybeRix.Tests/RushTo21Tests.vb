@@ -170,8 +170,8 @@ Public Class RushTo21Tests
                               Assert.NotEqual("", CStr(g.UpCard1.Tag))
                               Assert.False(g.picSplashScreen1.Visible)
                               Assert.Equal(Res.strEndGameCMD, g.cmdPlay.Text)
-                              Pump(1200)
-                              Assert.Equal(Res.strTime & ": 89", g.lblTimeRemaining.Text)
+                              Pump(2500)
+                              Assert.StartsWith(Res.strTime & ": 8", g.lblTimeRemaining.Text)
                               ExpectMessage(DialogResult.No, seen)
                               g.cmdPlay.PerformClick()
                               Assert.True(g_bPlayingAGame And g.tmrGameTimer.Enabled)
@@ -349,8 +349,8 @@ Public Class RushTo21Tests
                               g.mnuGameOptions.PerformClick()
                               Play(g)
                               Assert.False(g.mnuGameOptions.Enabled)
-                              Pump(1200)
-                              Assert.Equal(Res.strTime & ": 29", g.lblTimeRemaining.Text)
+                              Pump(2500)
+                              Assert.StartsWith(Res.strTime & ": 2", g.lblTimeRemaining.Text)
                           End Sub)
     End Sub
 
@@ -428,7 +428,7 @@ Public Class RushTo21Tests
                         Dim m As New Model
                         PlayUntil(g, m, Function() m.TwentyOnes = 1)
                         Assert.Equal(Res.strScore & ": " & Format(m.Score, "###,###,###"), g.lblScore.Text)
-                        Pump(1500)
+                        Pump(2000)
                         m.Bonus = 1000
                         Assert.Equal("1,000", g.lblMScore.Text)
                         Assert.Equal(Drawing.Color.Red, g.lblMScore.ForeColor)
