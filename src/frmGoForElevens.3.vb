@@ -431,6 +431,8 @@ Partial Public Class frmGoForElevens
 
 
             Next
+            ' The last dealt card stays the current one, so the next draw shows the card after it.
+            GameDeck.DecrementCard()
 
         Catch ex As Exception
             oLogWriter.WriteLine("Error in Deal: " & ex.Message)

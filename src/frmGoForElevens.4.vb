@@ -459,7 +459,6 @@ Partial Public Class frmGoForElevens
                         sender.Borderstyle = BorderStyle.FixedSingle
                         sender.BackColor = Color.Brown
                         sender.Padding = New Padding(5) '5 pixel padding on each edge
-                        UpdateElevensCount()
                         If g_bPlaySounds = True Then
                             MyAPI.sndPlaySound(Aud_DealOne, 1)
                         End If

@@ -91,7 +91,6 @@ Partial Public Class frmGoForElevens
                         sender.Borderstyle = BorderStyle.FixedSingle
                         sender.BackColor = Color.Brown
                         sender.Padding = New Padding(5)
-                        UpdateElevensCount()
                         If g_bPlaySounds = True Then
                             Functions_Library.MyAPI.sndPlaySound(Aud_DealOne, 1)
                         End If

@@ -159,11 +159,11 @@ Partial Public Class frmGoForElevens
                 FieldCard20.Image = GameDeck.CurrentDesignImage
                 FieldCard21.Image = GameDeck.CurrentDesignImage
                 FieldCard22.Image = GameDeck.CurrentDesignImage
-            Else 'Change the text of the command buttons and start the timer.
+            Else 'Change the text of the command buttons and restart the timer if the first eleven had started it.
                 cmdPause.Text = My.Resources.strPauseCMD
                 mnuPause.Text = My.Resources.strPauseCMD
                 cmdTakeScore.Enabled = True
-                tmrGameTimer.Enabled = True
+                tmrGameTimer.Enabled = intElevens > 0
                 bGamePaused = False
                 ' UpdateCardTotal replaces the paused message in lblCardTotal. Each field card's
                 ' face is then rebuilt from the key kept in its Tag.
@@ -357,11 +357,11 @@ Partial Public Class frmGoForElevens
                     dRnd2Seed = -Rnd() 'Randomly pick a seed for the round.
                     Rnd(dRnd2Seed) 'And then seed the game.
                 End If
-                ' Reseeding comes before InitializeRound, ShuffleDeck and Deal, so whatever they
-                ' draw from Rnd follows the seeded sequence.
-                InitializeRound()
+                ' Reseeding comes before ShuffleDeck and Deal, so whatever they draw from Rnd
+                ' follows the seeded sequence.
                 GameDeck.ShuffleDeck(0)
                 Deal()
+                InitializeRound()
             ElseIf intScore >= lScoreforBonus And intRound = 3 Then
                 ShowFieldCards(False)
                 Dim frmBonus As New frmNextRound
@@ -382,9 +382,9 @@ Partial Public Class frmGoForElevens
                     dRnd3Seed = -Rnd() 'Randomly pick a seed for the round.
                     Rnd(dRnd3Seed) 'And then seed the game.
                 End If
-                InitializeRound()
                 GameDeck.ShuffleDeck(0)
                 Deal()
+                InitializeRound()
             Else
                 ' The replay and saved-game flags are cleared so the next game picks fresh seeds
                 ' unless Replay sets bReplay again.

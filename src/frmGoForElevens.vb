@@ -75,8 +75,7 @@ Partial Public Class frmGoForElevens
     '###############
     Private bGamePaused As Boolean
     ''' <summary>
-    ''' Until they are assigned, the Boolean flags start False, the Integer counters start at 0 and
-    ''' GameDeck is Nothing.
+    ''' Until they are assigned, the Boolean flags start False and the Integer counters start at 0.
     ''' </summary>
     Private bOpenedSavedGame As Boolean
     Private bReplay As Boolean
@@ -86,7 +85,7 @@ Partial Public Class frmGoForElevens
     Private dRnd1Seed As Double
     Private dRnd2Seed As Double
     Private dRnd3Seed As Double
-    Private GameDeck As ConstantsAndObjects.Deck
+    Private GameDeck As New ConstantsAndObjects.Deck
     Private intCurrentUpCardCount As Integer
     Private intElevens As Integer
     Private intPlayCount As Integer
@@ -103,15 +102,13 @@ Partial Public Class frmGoForElevens
     ''' </summary>
     Private objSplashScreenObject As ConstantsAndObjects.SplashScreenObject
     ''' <summary>
-    ''' ToolTip1 is declared without WithEvents, so no Handles clause can target it, and it stays
-    ''' Nothing until it is created.
+    ''' ToolTip1 is declared without WithEvents, so no Handles clause can target it.
     ''' </summary>
-    Private ToolTip1 As ToolTip
+    Private ToolTip1 As New ToolTip
     ''' <summary>
-    ''' The array is declared without bounds, so it is Nothing until it is given a ReDim or an
-    ''' assignment. Reading Length or an element before that throws NullReferenceException.
+    ''' One slot for each card of the deck; the pile uses slots 1 and up.
     ''' </summary>
-    Private UpCardStack() As ConstantsAndObjects.Card
+    Private UpCardStack(52) As ConstantsAndObjects.Card
 
     ''' <summary>
     ''' These score and limit values are Integer and start at zero. VB checks integer overflow by

@@ -240,7 +240,7 @@ Public Class frmGoForElevensOptions
         ' SaveSetting writes under the current user's VB and VBA Program Settings registry key.
         ' CStr(True) stores the text "True", and both flags are set whatever their current values
         ' are.
-        SaveSetting("TimWin's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring On", CStr(True))
-        SaveSetting("TimWin's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring Off", CStr(True))
+        SaveSetting("ZalbeVan's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring On", CStr(True))
+        SaveSetting("ZalbeVan's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring Off", CStr(True))
     End Sub
 End Class
