@@ -4,9 +4,8 @@ Imports System.Reflection
 ''' <summary>Go 4 Elevens from the menu through Play Trial: each job of the game, then the rules they rest on.</summary>
 Public Class GoForElevensTests
     ''' <summary>
-    ''' Opens the game through Play Trial, answering the custom-options notice when seen is given, and
-    ''' runs play from the game's own message loop: Mono fires no Timer's Tick inside its own Tick, so
-    ''' dialogs opened by play could not be answered from inside the harness's step.
+    ''' Opens the game through Play Trial, answering the custom-options notice when seen is given; play
+    ''' runs from the game's own message loop (not inside a step), checks no error was logged.
     ''' </summary>
     Private Shared Function Open(oMain As frmMain, play As Action(Of frmGoForElevens), Optional seen As List(Of String) = Nothing) As frmGoForElevens
         Dim oError As Exception = Nothing
