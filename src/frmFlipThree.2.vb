@@ -5,7 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class frmFlipThree
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmFlipThree_Load(sender As Object, e As EventArgs)
+    Private Sub frmFlipThree_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'This sub is called when the form is loaded
         Try
             'set the text to be displayed in the title bar
@@ -141,7 +141,7 @@ Partial Public Class frmFlipThree
                 Case DeckTypes.SandDune
                     mnuSandDune.Checked = True
                 Case DeckTypes.Deck
-                    mnuDeck.Checked = True
+                    mnuTurquoise.Checked = True
             End Select
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents
             lblPartOf.Text = My.Resources.strPartOf & " ZalbeVan's Game Suite " & My.Resources.strVersion & " 9.1"

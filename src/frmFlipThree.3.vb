@@ -389,7 +389,7 @@ Partial Public Class frmFlipThree
     ''' the close if the player declines; otherwise it saves the scores, window size, play count,
     ''' options and tip position to the registry.
     ''' </summary>
-    Private Sub frmFlipThree_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub frmFlipThree_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Dim intCount As Integer
 
         Try

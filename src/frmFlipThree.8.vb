@@ -142,7 +142,7 @@ Partial Public Class frmFlipThree
     ''' Pauses only when the form is minimized during a game that is not already paused. The
     ''' bGamePaused check keeps repeated size-change events from calling the pause handler again.
     ''' </summary>
-    Private Sub frmFlipThree_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmFlipThree_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         'Si la fenêtre devient minimisée
         If Me.WindowState = FormWindowState.Minimized And g_bPlayingAGame = True And bGamePaused = False Then
             cmdPause_Click(sender, e)

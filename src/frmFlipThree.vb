@@ -62,10 +62,9 @@ Partial Public Class frmFlipThree
     ''' </summary>
     Private dDeckCompletionPoints, dRnd1Seed, dRnd2Seed, dRnd3Seed, dScore, dScoreforBonus As Double
     ''' <summary>
-    ''' GameDeck is Nothing until something assigns it, so any member access on it before then
-    ''' throws a NullReferenceException.
+    ''' GameDeck is created with the form, so Load can build its cards at once.
     ''' </summary>
-    Private GameDeck As Deck
+    Private GameDeck As New Deck
     ''' <summary>
     ''' All of these Integer fields start at 0. An Integer overflows past 2,147,483,647, which under
     ''' default project settings throws an OverflowException rather than wrapping.
@@ -73,7 +72,7 @@ Partial Public Class frmFlipThree
     Private intCardDeductionPoints, intCardsUsed, intFlush, intFlushPoints, intRunPoints, intPlayCount, intRound As Integer
     Private intRuns, intTimeLimit, intTimeRemainingPoints, intTipNumber, intTriplePoints, intTriples As Integer
     ''' <summary>
-    ''' objSplashScreenObject is Nothing until it is assigned, just like GameDeck.
+    ''' objSplashScreenObject is Nothing until it is assigned.
     ''' </summary>
     Private objSplashScreenObject As SplashScreenObject
 

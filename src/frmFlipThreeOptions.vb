@@ -310,9 +310,9 @@ Public Class frmFlipThreeOptions
     ''' </summary>
     Private Sub cmdResetWarnings_Click(sender As Object, e As EventArgs) Handles cmdResetWarnings.Click
 
-        SaveSetting("TimWin's Game Suite", "Flip Three Warnings", "Custom Scoring On", True)
-        SaveSetting("TimWin's Game Suite", "Flip Three Warnings", "Custom Scoring Off", True)
-        SaveSetting("TimWin's Game Suite", "Flip Three Warnings", "No Legal Moves Remain", True)
+        SaveSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "Custom Scoring On", True)
+        SaveSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "Custom Scoring Off", True)
+        SaveSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "No Legal Moves Remain", True)
 
     End Sub
 
