@@ -8,7 +8,7 @@ Partial Public Class frm5Hand21
     ''' saved. Otherwise the play count, high scores, window size, tip position and options are
     ''' written in turn, and a success line is logged.
     ''' </summary>
-    Private Sub frm5Hand21_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frm5Hand21_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
 
             'Increment playcount counter
@@ -20,34 +20,34 @@ Partial Public Class frm5Hand21
             End If
             ' With intPlayCount at 7 this stores "8". Because the field is not changed, a second
             ' close of the same form instance would write "8" again.
-            SaveSetting("TimWin's Game Suite", "Stats", "5 Hand 21 Playcount", CStr(intPlayCount + 1))
+            SaveSetting("ZalbeVan's Game Suite", "Stats", "5 Hand 21 Playcount", CStr(intPlayCount + 1))
             'save high scores recorded in array
             For I As Integer = 0 To 49
                 ' Str puts a leading space in front of non-negative numbers and Trim removes it,
                 ' so I = 3 gives the key "High Score 3". Each value joins the name, date and score
                 ' with commas, in that order.
                 SaveSetting(
-                    "TimWin's Game Suite",
+                    "ZalbeVan's Game Suite",
                     "5 Hand 21 High Scores",
                     "High Score " & Trim(Str(I)),
                     HighScores.PlayerName(I) & "," & HighScores.ScoreDate(I) & "," & HighScores.Score(I)
                 )
             Next
             ' Width and Height are the outer size of the whole form in pixels, borders included.
-            SaveSetting("TimWin's Game Suite", "Window Size", "5 Hand 21 Width", CStr(Me.Width))
-            SaveSetting("TimWin's Game Suite", "Window Size", "5 Hand 21 Height", CStr(Me.Height))
+            SaveSetting("ZalbeVan's Game Suite", "Window Size", "5 Hand 21 Width", CStr(Me.Width))
+            SaveSetting("ZalbeVan's Game Suite", "Window Size", "5 Hand 21 Height", CStr(Me.Height))
 
             'save tip number
-            SaveSetting("TimWin's Game Suite", "5 Hand 21 Tips", "Tip Number", CStr(intTipNumber))
+            SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Tips", "Tip Number", CStr(intTipNumber))
 
             'Save options settings 
-            SaveSetting("TimWin's Game Suite", "5 Hand 21 Options", "Card Pass Limit", CStr(intCardPassLimit))
+            SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Options", "Card Pass Limit", CStr(intCardPassLimit))
             ' CStr formats with the current culture, so under some cultures a Double such as 2.5
             ' in the next line is stored as "2,5".
-            SaveSetting("TimWin's Game Suite", "5 Hand 21 Options", "Time Limit", CStr(intTimeLimit))
-            SaveSetting("TimWin's Game Suite", "5 Hand 21 Options", "Score For Bonus", CStr(dScoreforBonus))
-            SaveSetting("TimWin's Game Suite", "5 Hand 21 Options", "Time Bonus Max", CStr(intTimeBonusHigh))
-            SaveSetting("TimWin's Game Suite", "5 Hand 21 Options", "Time Bonus Min", CStr(intTimeBonusLow))
+            SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Options", "Time Limit", CStr(intTimeLimit))
+            SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Options", "Score For Bonus", CStr(dScoreforBonus))
+            SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Options", "Time Bonus Max", CStr(intTimeBonusHigh))
+            SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Options", "Time Bonus Min", CStr(intTimeBonusLow))
             ' This line is reached only after every save has succeeded, and Flush writes it out at
             ' once.
             oLogWriter.WriteLine("Successfull close of 5 Hand 21")

@@ -8,7 +8,7 @@ Partial Public Class frm5Hand21
     ''' defaults. Any exception is written to the log and not rethrown, so the form still opens, but
     ''' the steps after the one that failed are skipped.
     ''' </summary>
-    Private Sub frm5Hand21_Load(sender As Object, e As System.EventArgs)
+    Private Sub frm5Hand21_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         Try
 
@@ -150,7 +150,7 @@ Partial Public Class frm5Hand21
                 Case 9
                     mnuSandDune.Checked = True
                 Case 2
-                    mnuDeck.Checked = True
+                    mnuTurquoise.Checked = True
             End Select
 
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents

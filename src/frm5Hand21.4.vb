@@ -154,6 +154,7 @@ Partial Public Class frm5Hand21
             lblCardTotal.Visible = True
             lblCardValue.Visible = True
 
+            intTimeBonus = intTimeBonusHigh
             lblTimeBonus.Text = My.Resources.strTimeBonus & vbCrLf & intTimeBonusHigh.ToString
             lblTimeBonus.Visible = True
 

@@ -15,7 +15,7 @@ Partial Public Class frm5Hand21
         ' the next card into UpCard1 and hide one deck picture through UpdateDeckCards. The five
         ' handlers share intCurrentCardValue, UpCard1, GameDeck, bBusted, picDecorative1 and the
         ' blink timers. Each column keeps its own total, ace count, populated flag and score
-        ' timer, and a bust in any column calls TakeScore.
+        ' timer, and a bust in any column calls TakeScore and leaves the handler.
         Try
             ' Clicks while paused are dropped before anything is drawn, so no card leaves the deck
             ' and no total changes.
@@ -120,6 +120,7 @@ Partial Public Class frm5Hand21
                 bBusted = True
                 MyAPI.Sleep(500)
                 TakeScore()
+                Exit Sub
             ElseIf intTotalColumn1 = 21 Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_ChimeUp, 1)
                 picDecorative1.Image = My.Resources.PhydeauxWithCards
@@ -128,7 +129,7 @@ Partial Public Class frm5Hand21
             Else
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_DealOne, 1)
             End If
-            ' The score timer for this column starts on every deal, whether or not it busted.
+            ' The score timer for this column starts on every deal that did not bust.
             tmrMoveScore1.Enabled = True
             ' Increment and flip next card
             GameDeck.IncrementCard()
@@ -368,6 +369,7 @@ Partial Public Class frm5Hand21
                 bBusted = True
                 MyAPI.Sleep(500)
                 TakeScore()
+                Exit Sub
             ElseIf intTotalColumn2 = 21 Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_ChimeUp, 1)
                 picDecorative1.Image = My.Resources.PhydeauxWithCards
@@ -480,6 +482,7 @@ Partial Public Class frm5Hand21
                 ' TakeScore runs before the deck is advanced, so GameDeck.CurrentCard is still the
                 ' card that busted the column.
                 TakeScore()
+                Exit Sub
             ElseIf intTotalColumn3 = 21 Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_ChimeUp, 1)
                 picDecorative1.Image = My.Resources.PhydeauxWithCards
@@ -590,6 +593,7 @@ Partial Public Class frm5Hand21
                 bBusted = True
                 MyAPI.Sleep(500)
                 TakeScore()
+                Exit Sub
             ElseIf intTotalColumn4 = 21 Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_ChimeUp, 1)
                 picDecorative1.Image = My.Resources.PhydeauxWithCards
@@ -700,6 +704,7 @@ Partial Public Class frm5Hand21
                 bBusted = True
                 MyAPI.Sleep(500)
                 TakeScore()
+                Exit Sub
             ElseIf intTotalColumn5 = 21 Then
                 If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_ChimeUp, 1)
                 picDecorative1.Image = My.Resources.PhydeauxWithCards

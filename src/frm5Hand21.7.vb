@@ -335,7 +335,7 @@ Partial Public Class frm5Hand21
     ''' Pauses a running, unpaused game when the window is minimised, so the game timers do not run
     ''' while the board cannot be seen.
     ''' </summary>
-    Private Sub frm5Hand21_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm5Hand21_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         If Me.WindowState = FormWindowState.Minimized And g_bPlayingAGame And Not bGamePaused Then
             Call cmdPause_Click(sender, e)
         End If
@@ -501,7 +501,7 @@ Partial Public Class frm5Hand21
     ''' running and not paused. The cursor is set late-bound through sender, so every handled
     ''' control needs a Cursor property.
     ''' </summary>
-    Private Sub cmdButton_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHit1.MouseEnter, cmdHit2.MouseEnter, cmdHit3.MouseEnter, cmdHit4.MouseEnter, cmdHit5.MouseEnter, cmdPass.MouseEnter, cmdTakeScore.MouseEnter, Stack1a.MouseEnter, Stack1b.MouseEnter, Stack1c.MouseEnter, Stack1d.MouseEnter, Stack1e.MouseEnter, Stack2b.MouseEnter, Stack2c.MouseEnter, Stack2d.MouseEnter, Stack2e.MouseEnter, Stack2a.MouseEnter, Stack3b.MouseEnter, Stack3c.MouseEnter, Stack3d.MouseEnter, Stack3e.MouseEnter, Stack3a.MouseEnter, Stack4b.MouseEnter, Stack4c.MouseEnter, Stack4d.MouseEnter, Stack4e.MouseEnter, Stack4a.MouseEnter, Stack5b.MouseEnter, Stack5c.MouseEnter, Stack5d.MouseEnter, Stack5a.MouseEnter, Stack5e.Click
+    Private Sub cmdButton_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHit1.MouseEnter, cmdHit2.MouseEnter, cmdHit3.MouseEnter, cmdHit4.MouseEnter, cmdHit5.MouseEnter, cmdPass.MouseEnter, cmdTakeScore.MouseEnter, Stack1a.MouseEnter, Stack1b.MouseEnter, Stack1c.MouseEnter, Stack1d.MouseEnter, Stack1e.MouseEnter, Stack2b.MouseEnter, Stack2c.MouseEnter, Stack2d.MouseEnter, Stack2e.MouseEnter, Stack2a.MouseEnter, Stack3b.MouseEnter, Stack3c.MouseEnter, Stack3d.MouseEnter, Stack3e.MouseEnter, Stack3a.MouseEnter, Stack4b.MouseEnter, Stack4c.MouseEnter, Stack4d.MouseEnter, Stack4e.MouseEnter, Stack4a.MouseEnter, Stack5b.MouseEnter, Stack5c.MouseEnter, Stack5d.MouseEnter, Stack5a.MouseEnter, Stack5e.MouseEnter
         If g_bPlayingAGame And Not bGamePaused Then
             sender.cursor = Cursors.Hand
         Else

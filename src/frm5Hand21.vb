@@ -8,6 +8,18 @@ Imports Microsoft.Office.Interop
 Partial Public Class frm5Hand21
     Inherits System.Windows.Forms.Form
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
@@ -56,10 +68,10 @@ Partial Public Class frm5Hand21
     Friend WithEvents Deck0 As PictureBox
 
     'class level variables
-    Dim GameDeck As ConstantsAndObjects.Deck
+    Dim GameDeck As New ConstantsAndObjects.Deck()
     ''' <summary>
     ''' Class-level Dim fields are Private and start at their type defaults: 0 for the numbers,
-    ''' False for the Booleans, and Nothing for GameDeck and objSplashScreenObject.
+    ''' False for the Booleans, and an empty objSplashScreenObject.
     ''' </summary>
     Dim dScore As Double
     Dim intCardPoints As Integer
@@ -104,10 +116,6 @@ Partial Public Class frm5Hand21
     Dim bPopulated5 As Boolean
     Dim bMouseIsDown As Boolean
     Dim intTipNumber As Integer
-    ''' <summary>
-    ''' Like GameDeck, this field is Nothing until assigned, so reaching any member through it
-    ''' before then throws NullReferenceException.
-    ''' </summary>
     Dim objSplashScreenObject As ConstantsAndObjects.SplashScreenObject
 
     Dim dRnd1Seed As Double
