@@ -2,17 +2,18 @@ Imports System.Reflection
 
 ''' <summary>5 Hand 21 from the menu through Play Trial: each job of the game, then the rules they rest on.</summary>
 Public Class FiveHand21Tests
-    ' Mono fires no Timer's Tick inside its own Tick, so the harness cannot answer a dialog opened
-    ' from inside a step; this second timer runs the harness's tick there.
-    Private Shared WithEvents Pacer As New Timer With {.Interval = 40, .Enabled = True}
-    Private Shared Sub Pacer_Tick(sender As Object, e As EventArgs) Handles Pacer.Tick
-        GetType(Harness).GetMethod("Ticker_Tick", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {sender, e})
-    End Sub
-
     Private Shared Sub Play(act As Action(Of frm5Hand21), Optional before As Action = Nothing)
         Dim oMain = StartMenu()
         If before IsNot Nothing Then before()
-        PlayTrial(Of frm5Hand21)(oMain, oMain.cmd5Hand21, act)
+        PlayTrial(Of frm5Hand21)(oMain, oMain.cmd5Hand21, Sub(g)
+                                                              Try
+                                                                  act(g)
+                                                              Catch
+                                                                  ' Closing asks first while a game runs.
+                                                                  If g_bPlayingAGame Then ExpectMessage(DialogResult.Yes)
+                                                                  Throw
+                                                              End Try
+                                                          End Sub)
         oMain.Close()
     End Sub
 
@@ -68,7 +69,9 @@ Public Class FiveHand21Tests
 
     <Fact>
     Public Sub OpenReadsTheSavedHighScoresAndDefaultsAndShowsTheSplashAndATip()
+        Dim game As frm5Hand21 = Nothing
         Play(Sub(g)
+                 game = g
                  Assert.Equal("5 Hand 21 - " & Res.strTrialEdition, g.lblGameName.Text)
                  Assert.Equal(Res.strHighScore & ": 5,000", g.lblHighScore.Text)
                  Assert.Equal(808, g.Width)
@@ -77,6 +80,8 @@ Public Class FiveHand21Tests
                  Assert.True(g.picSplashScreen1.Visible AndAlso g.tmrLogoTimer.Enabled)
                  Assert.True(g.mnuGoldenRod.Checked AndAlso g.mnuPlaySounds.Checked AndAlso g.cmdPlay.Enabled)
              End Sub, Sub() SaveSetting(g_strAppName, "5 Hand 21 High Scores", "High Score 0", "Ann,1/2/2020,5000"))
+        ' Closed and disposed, the game's timers stop.
+        Assert.False(game.tmrLogoTimer.Enabled)
     End Sub
 
     <Fact>
@@ -125,6 +130,8 @@ Public Class FiveHand21Tests
                  Assert.Equal(DragDropEffects.Move, drag.Effect)
                  Raise(g.Stack3a, "OnDragDrop", drag)
                  Assert.Equal(CStr(AddCard(tag, t(2), soft(2))), g.lblTotal3.Text)
+                 Raise(g.Stack5e, "OnMouseEnter", EventArgs.Empty)
+                 Assert.Equal(Cursors.Hand, g.Stack5e.Cursor)
                  n(0) = 1 : n(1) = 1 : n(2) = 1
                  ' Fill the columns in turn, five cards at most each, until a card busts one.
                  Dim col = 0
