@@ -482,12 +482,12 @@ Partial Public Class frm5Hand21
                 cmdPause.Text = My.Resources.strPauseCMD
                 mnuPause.Text = My.Resources.strPauseCMD
                 cmdTakeScore.Enabled = True
-                cmdHit1.Enabled = True
-                cmdHit2.Enabled = True
-                cmdHit3.Enabled = True
-                cmdHit4.Enabled = True
-                cmdHit5.Enabled = True
-                cmdPass.Enabled = True
+                cmdHit1.Enabled = cmdHit1.Text <> My.Resources.strLocked
+                cmdHit2.Enabled = cmdHit2.Text <> My.Resources.strLocked
+                cmdHit3.Enabled = cmdHit3.Text <> My.Resources.strLocked
+                cmdHit4.Enabled = cmdHit4.Text <> My.Resources.strLocked
+                cmdHit5.Enabled = cmdHit5.Text <> My.Resources.strLocked
+                cmdPass.Enabled = intPassedCardCount < intCardPassLimit
                 bGamePaused = False
                 lblMessage.Visible = False
                 ' Each card face is rebuilt from the slot's Tag through GetACardImage. The Tag,

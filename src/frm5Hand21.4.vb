@@ -288,7 +288,7 @@ Partial Public Class frm5Hand21
             mnuPlay.Text = My.Resources.strEndGameCMD
 
             cmdPass.Text = My.Resources.strPassCMD
-            cmdPass.Enabled = True
+            cmdPass.Enabled = intPassedCardCount < intCardPassLimit
             cmdPass.Visible = True
 
             ' A final Refresh paints the reset layout at once, because the caller may go straight

@@ -17,9 +17,9 @@ Partial Public Class frm5Hand21
         ' blink timers. Each column keeps its own total, ace count, populated flag and score
         ' timer, and a bust in any column calls TakeScore and leaves the handler.
         Try
-            ' Clicks while paused are dropped before anything is drawn, so no card leaves the deck
-            ' and no total changes.
-            If bGamePaused = True Then Exit Sub
+            ' Clicks while paused or on a locked column are dropped before anything is drawn, so no
+            ' card leaves the deck and no total changes.
+            If bGamePaused = True Or Not cmdHit1.Enabled Then Exit Sub
             ' FlipACard runs first. The value scored below is read from GameDeck.CurrentCard,
             ' which these handlers only advance at their end, so the placed image and the scored
             ' value come from the same deck position.
@@ -285,7 +285,7 @@ Partial Public Class frm5Hand21
     ''' </summary>
     Private Sub cmdHit2_Click(sender As Object, e As EventArgs) Handles cmdHit2.Click, Stack2a.Click, Stack2b.Click, Stack2c.Click, Stack2d.Click, Stack2e.Click
         Try
-            If bGamePaused = True Then Exit Sub
+            If bGamePaused = True Or Not cmdHit2.Enabled Then Exit Sub
             FlipACard(Deck0, Deck1, GameDeck, True)
             ' bPopulated2 marks Stack2a as filled, because that picture's visibility is never
             ' changed here.
@@ -400,7 +400,7 @@ Partial Public Class frm5Hand21
     ''' </summary>
     Private Sub cmdHit3_Click(sender As Object, e As EventArgs) Handles cmdHit3.Click, Stack3a.Click, Stack3b.Click, Stack3c.Click, Stack3d.Click, Stack3e.Click
         Try
-            If bGamePaused = True Then Exit Sub
+            If bGamePaused = True Or Not cmdHit3.Enabled Then Exit Sub
             FlipACard(Deck0, Deck1, GameDeck, True)
             ' Stack3a's filled state comes from bPopulated3, and later slots are taken in order as
             ' the first hidden picture.
@@ -514,7 +514,7 @@ Partial Public Class frm5Hand21
     ''' </summary>
     Private Sub cmdHit4_Click(sender As Object, e As EventArgs) Handles cmdHit4.Click, Stack4a.Click, Stack4b.Click, Stack4c.Click, Stack4d.Click, Stack4e.Click
         Try
-            If bGamePaused = True Then Exit Sub
+            If bGamePaused = True Or Not cmdHit4.Enabled Then Exit Sub
             FlipACard(Deck0, Deck1, GameDeck, True)
             ' bPopulated4 tracks Stack4a because that slot is never made visible here.
             If bPopulated4 = False Then
@@ -626,7 +626,7 @@ Partial Public Class frm5Hand21
     ''' </summary>
     Private Sub cmdHit5_Click(sender As Object, e As EventArgs) Handles cmdHit5.Click, Stack5a.Click, Stack5b.Click, Stack5c.Click, Stack5d.Click, Stack5e.Click
         Try
-            If bGamePaused = True Then Exit Sub
+            If bGamePaused = True Or Not cmdHit5.Enabled Then Exit Sub
             FlipACard(Deck0, Deck1, GameDeck, True)
             ' bPopulated5 tracks Stack5a, and slots b to e are filled as the first hidden one.
             If bPopulated5 = False Then

@@ -113,6 +113,7 @@ Public Class FiveHand21Tests
         Play(Sub(g)
                  Dim hits = {g.cmdHit1, g.cmdHit2, g.cmdHit3, g.cmdHit4, g.cmdHit5}
                  Dim totals = {g.lblTotal1, g.lblTotal2, g.lblTotal3, g.lblTotal4, g.lblTotal5}
+                 Dim stacks = {g.Stack1a, g.Stack2a, g.Stack3a, g.Stack4a, g.Stack5a}
                  Dim t(4), soft(4), n(4) As Integer
                  Dim seen As New List(Of String)
                  g.cmdPlay.PerformClick()
@@ -137,8 +138,13 @@ Public Class FiveHand21Tests
                  Dim col = 0
                  Do
                      If n(col) = 5 Then
+                         ' A full column is locked: a click on it places nothing.
                          Assert.False(hits(col).Enabled)
                          Assert.Equal(Res.strLocked, hits(col).Text)
+                         tag = g.UpCard1.Tag
+                         Raise(stacks(col), "OnClick", EventArgs.Empty)
+                         Assert.Equal(CStr(t(col)), totals(col).Text)
+                         Assert.Equal(tag, g.UpCard1.Tag)
                          col += 1
                      End If
                      tag = g.UpCard1.Tag
@@ -170,6 +176,9 @@ Public Class FiveHand21Tests
                  Assert.Same(img, g.UpCard2.Image)
                  Assert.True(g.UpCard2.Visible)
                  Assert.NotEqual(tag, g.UpCard1.Tag)
+                 Assert.False(g.cmdPass.Enabled)
+                 g.cmdPause.PerformClick()
+                 g.cmdPause.PerformClick()
                  Assert.False(g.cmdPass.Enabled)
                  Assert.Equal(Res.strGiveUpCMD, g.cmdTakeScore.Text)
                  NextRound(seen)
@@ -292,9 +301,10 @@ Public Class FiveHand21Tests
                  Dim custom As Action(Of frm5Hand21Options) = Sub(o)
                                                                   o.cboTimeLimitScore.SelectedIndex = 0
                                                                   o.cboScoreForBonus.SelectedIndex = 6
+                                                                  o.cboCardPassLimit.SelectedIndex = 0
                                                                   o.cmdOK.PerformClick()
                                                               End Sub
-                 ' OK applies 30 seconds a round and 400,000 for the bonus round.
+                 ' OK applies 30 seconds a round, 400,000 for the bonus round and no pass.
                  Expect(custom)
                  notice()
                  g.mnuGameOptions.PerformClick()
@@ -306,6 +316,7 @@ Public Class FiveHand21Tests
                                      End Sub)
                  g.mnuRules.PerformClick()
                  Assert.Contains("each lasting 30 seconds. If you earn more than 400,000 points", seen(1))
+                 Assert.Contains("You are allowed to pass 0 card(s) per round.", seen(1))
                  ' Cancel keeps them; the notice can be silenced.
                  Expect(Of frm5Hand21Options)(Sub(o)
                                                   Assert.Equal("30 " & Res.strSeconds, o.cboTimeLimitScore.Text)
@@ -337,6 +348,7 @@ Public Class FiveHand21Tests
                  g.mnuGameOptions.PerformClick()
                  g.cmdPlay.PerformClick()
                  Assert.Contains("400,000", g.statusMakeBonus.Text)
+                 Assert.False(g.cmdPass.Enabled)
                  NextRound(seen)
                  SetColumns(g, 21, 21, 21, 21, 21)
                  PumpUntil(Function() g.lblRound.Text = Res.strRound & ": 2")
