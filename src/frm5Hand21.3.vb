@@ -8,7 +8,7 @@ Partial Public Class frm5Hand21
     ''' defaults. Any exception is written to the log and not rethrown, so the form still opens, but
     ''' the steps after the one that failed are skipped.
     ''' </summary>
-    Private Sub frm5Hand21_Load(sender As Object, e As System.EventArgs)
+    Private Sub frm5Hand21_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         Try
 
@@ -150,7 +150,7 @@ Partial Public Class frm5Hand21
                 Case 9
                     mnuSandDune.Checked = True
                 Case 2
-                    mnuDeck.Checked = True
+                    mnuTurquoise.Checked = True
             End Select
 
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents
@@ -482,12 +482,12 @@ Partial Public Class frm5Hand21
                 cmdPause.Text = My.Resources.strPauseCMD
                 mnuPause.Text = My.Resources.strPauseCMD
                 cmdTakeScore.Enabled = True
-                cmdHit1.Enabled = True
-                cmdHit2.Enabled = True
-                cmdHit3.Enabled = True
-                cmdHit4.Enabled = True
-                cmdHit5.Enabled = True
-                cmdPass.Enabled = True
+                cmdHit1.Enabled = cmdHit1.Text <> My.Resources.strLocked
+                cmdHit2.Enabled = cmdHit2.Text <> My.Resources.strLocked
+                cmdHit3.Enabled = cmdHit3.Text <> My.Resources.strLocked
+                cmdHit4.Enabled = cmdHit4.Text <> My.Resources.strLocked
+                cmdHit5.Enabled = cmdHit5.Text <> My.Resources.strLocked
+                cmdPass.Enabled = intPassedCardCount < intCardPassLimit
                 bGamePaused = False
                 lblMessage.Visible = False
                 ' Each card face is rebuilt from the slot's Tag through GetACardImage. The Tag,

@@ -154,6 +154,7 @@ Partial Public Class frm5Hand21
             lblCardTotal.Visible = True
             lblCardValue.Visible = True
 
+            intTimeBonus = intTimeBonusHigh
             lblTimeBonus.Text = My.Resources.strTimeBonus & vbCrLf & intTimeBonusHigh.ToString
             lblTimeBonus.Visible = True
 
@@ -287,7 +288,7 @@ Partial Public Class frm5Hand21
             mnuPlay.Text = My.Resources.strEndGameCMD
 
             cmdPass.Text = My.Resources.strPassCMD
-            cmdPass.Enabled = True
+            cmdPass.Enabled = intPassedCardCount < intCardPassLimit
             cmdPass.Visible = True
 
             ' A final Refresh paints the reset layout at once, because the caller may go straight
