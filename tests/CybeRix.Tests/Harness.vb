@@ -101,6 +101,8 @@ Public Module Harness
         Expect(Of T)(Sub(g)
                          Try
                              play(g)
+                         Catch ex As Exception
+                             Fail(ex)
                          Finally
                              If g.Visible Then g.Close()
                          End Try
