@@ -12,11 +12,9 @@ Public Class clsBoard
     ''' </summary>
     Public aBoxArray(,) As clsBox
     ''' <summary>
-    ''' Becomes True the first time a column-mode slide is reported or column 0 is found empty.
-    ''' While it is True, RemoveGroup does not report an empty column 0 separately.
-    ''' InitializeBoardArray resets it.
+    ''' The form this board was made for, which receives each cleared-column bonus.
     ''' </summary>
-    Dim bColumnZeroEmpty As Boolean
+    Public GameForm As frmBoxE
     ''' <summary>
     ''' Chooses how RemoveGroup closes gaps after gravity: False shifts each row to the right on its
     ''' own, True shifts whole columns to the right.
@@ -72,7 +70,6 @@ Public Class clsBoard
             intSpacing = Spacing
             intMinimumGroupSize = GroupSize
             intClearedColumns = 0
-            bColumnZeroEmpty = False
             MovesRemaining = True
 
             sBoxSize = BoxSize
@@ -461,39 +458,30 @@ Public Class clsBoard
                                 End If
                             Next
                         Loop
-                        If aBoxArray(intRowsToCheck, intRows).Color = ConstantsAndObjects.BoxColor.BlankBox Then
-                            intClearedColumnsCount = intClearedColumnsCount + 1
-                        End If
                     Next
-                    ' Example: 1 column reported before and 3 blank now gives two ClearedAColumn
-                    ' calls, and the stored count becomes 3.
-                    If intClearedColumns < intClearedColumnsCount Then      'if there are newly cleared columns, report each one.
-                        For intClearedBoxesOn = 1 To intClearedColumnsCount - intClearedColumns
-                            ClearedAColumn()
-                        Next
-                        intClearedColumns = intClearedColumnsCount
-                    End If
                 Else
-                    ' Each SlideGroup call is reported once through ClearedAColumn. The While loop
-                    ' ends because each slide moves the nearest filled column on the left one step
-                    ' closer, until it lands in this column.
+                    ' The While loop ends because each slide moves the nearest filled column on the
+                    ' left one step closer, until it lands in this column.
                     For intClearedBoxesOn = intColumns To 1 Step -1     'start on the right most column
                         If ThereIsContentToTheLeft(intClearedBoxesOn) Then
                             While Not ColumnHasContent(intClearedBoxesOn, intRows)      'slide everything from the left to the right until this column has content.
-                                ClearedAColumn()
-                                If Not bColumnZeroEmpty Then
-                                    bColumnZeroEmpty = True
-                                End If
                                 SlideGroup(intClearedBoxesOn)
                             End While
                         End If
                     Next
-                    ' Column 0 is never a slide destination, so an empty column 0 is reported
-                    ' here, once, unless a slide above has already set bColumnZeroEmpty.
-                    If Not bColumnZeroEmpty And aBoxArray(0, intRows).IsEmpty Then
-                        ClearedAColumn()
-                        bColumnZeroEmpty = True
+                End If
+                For intRowsToCheck = 0 To intColumns
+                    If aBoxArray(intRowsToCheck, intRows).Color = ConstantsAndObjects.BoxColor.BlankBox Then
+                        intClearedColumnsCount = intClearedColumnsCount + 1
                     End If
+                Next
+                ' Example: 1 column reported before and 3 blank now gives two ClearedAColumn
+                ' calls, and the stored count becomes 3.
+                If intClearedColumns < intClearedColumnsCount Then      'if there are newly cleared columns, report each one.
+                    For intClearedBoxesOn = 1 To intClearedColumnsCount - intClearedColumns
+                        ClearedAColumn()
+                    Next
+                    intClearedColumns = intClearedColumnsCount
                 End If
 
                 Dim bi As Integer
@@ -660,7 +648,7 @@ Public Class clsBoard
     ''' Passes each cleared column on to frmBoxE. RemoveGroup may call it several times in one move.
     ''' </summary>
     Private Sub ClearedAColumn()
-        frmBoxE.ClearedAColumn()
+        GameForm.ClearedAColumn()
     End Sub
 
     ''' <summary>
@@ -689,7 +677,7 @@ Public Class clsBoard
             Next Repeats
             LooseAllBoxes()
             picControl.Invalidate()
-            frmBoxE.Refresh()
+            GameForm.Refresh()
             ValidMoveRemaining(picControl)
             HighliteBoxes = New Collection
             ClearSelection(rectgTempInvalidationRect)

@@ -18,7 +18,7 @@ Partial Public Class frmBoxE
 
             ' The board and splash objects are created first because the splash set-up near the
             ' end sizes its arrays on objSplashScreenObject.
-            objGameBoard = New clsBoard
+            objGameBoard = New clsBoard With {.GameForm = Me}
             objSplashScreenObject = New SplashScreenObject
 
             oLogWriter.WriteLine("Opening " & Me.Text & " dialog")

@@ -187,6 +187,7 @@ Partial Public Class frmBoxE
                 Rnd(CSng(dRnd1Seed))
             End If
             g_bPlayingAGame = True
+            bGamePaused = False
             ' The round, spacing, color count and column count must be set before InitializeRound,
             ' which builds the board from them.
             intRound = 1
@@ -197,9 +198,9 @@ Partial Public Class frmBoxE
             ' For example, a target of 40000 shows as "40,000" in the status text between the two
             ' resource phrases.
             statusMakeBonus.Text = My.Resources.Resources.strMakeXForBonus1 & " " & Format(dScoreForNextRound, "#,###,###") & " " & My.Resources.Resources.strMakeXForBonus2
+            dScore = 0
             lblScore.Text = My.Resources.Resources.strCurrentScore & ": " & Format(dScore, "###,###,##0")
             intRound = 1
-            dScore = 0
             PlayingSurface.Visible = True
         Catch Exc As Exception
             oLogWriter.WriteLine("Error in PlayGame: " & Exc.Message)
@@ -362,11 +363,13 @@ Partial Public Class frmBoxE
                 ' The modal dialog holds play until the player confirms, and the game timer stays
                 ' off until then.
                 frmTest.ShowDialog()
-                ' A replay or saved game reseeds from dRnd2Seed. Otherwise, each round from 2 to
-                ' 30 draws a fresh negative seed into its matching field before reseeding. Rounds
-                ' past 30 match no case and keep using the running sequence.
+                ' A replay or saved game reseeds from the stored seed of this round. Otherwise,
+                ' each round from 2 to 30 draws a fresh negative seed into its matching field
+                ' before reseeding. Rounds past 30 match no case and keep using the running sequence.
                 If bReplay = True Or bOpenedSavedGame = True Then
-                    Rnd(CSng(dRnd2Seed))
+                    Rnd(CSng(Choose(intRound - 1, dRnd2Seed, dRnd3Seed, dRnd4Seed, dRnd5Seed, dRnd6Seed, dRnd7Seed, dRnd8Seed, dRnd9Seed, dRnd10Seed, dRnd11Seed,
+                        dRnd12Seed, dRnd13Seed, dRnd14Seed, dRnd15Seed, dRnd16Seed, dRnd17Seed, dRnd18Seed, dRnd19Seed, dRnd20Seed, dRnd21Seed,
+                        dRnd22Seed, dRnd23Seed, dRnd24Seed, dRnd25Seed, dRnd26Seed, dRnd27Seed, dRnd28Seed, dRnd29Seed, dRnd30Seed)))
                 Else
                     Select Case intRound                               'Next random number.
                         Case 2
@@ -468,9 +471,9 @@ Partial Public Class frmBoxE
                         End If
                     End If
                     ' A color is added when the round just finished is a multiple of intAddAColor.
-                    ' With 3, colors are added entering rounds 4, 7, 10 and so on. The test runs
-                    ' before the increment, so the count can reach 11 at most.
-                    If ((intRound - 1) Mod intAddAColor = 0) And intColorCount <= 10 Then
+                    ' With 3, colors are added entering rounds 4, 7, 10 and so on, until all ten
+                    ' colors are in use.
+                    If ((intRound - 1) Mod intAddAColor = 0) And intColorCount < 10 Then
                         intColorCount = intColorCount + 1      'Add a color every x rounds.
                     End If
                 End If

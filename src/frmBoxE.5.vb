@@ -33,7 +33,6 @@ Partial Public Class frmBoxE
             ' The board's cleared percentage is set back to 0 so the grid label's "0%" matches the
             ' board state.
             objGameBoard.PercentCleared = 0
-            lblGridSize.Text = My.Resources.strGridSize & ": " & intColumns.ToString() & " X " & intRows.ToString() & ", " & My.Resources.strPercentComplete & ": 0%"
             ' The round target is held as a whole number; the label on the next line still formats
             ' the Double value.
             dPointsForNextRound = CLng(dScoreForNextRound)
@@ -59,8 +58,6 @@ Partial Public Class frmBoxE
             objGameBoard.DropColumns = bDropBoxes
             lblMessage.Visible = False
             intJumblesTaken = 0
-            ' AutoJumble is switched on every round, whatever the options form last set it to.
-            bAutoJumble = True
 
             'the playing surface width depends on how many columns there are, and we have to allow for the spacing between the boxes
             PlayingSurface.Width = Me.Width - cmdPlay.Width - 70
@@ -74,6 +71,7 @@ Partial Public Class frmBoxE
             ' Must run after intBoxSize is known and before InitializeBoardArray, because the
             ' array is sized from intRows.
             CalculateRows() 'ChangeGridSize may have changed this, adjust the number of rows for the board size
+            lblGridSize.Text = My.Resources.strGridSize & ": " & intColumns.ToString() & " X " & intRows.ToString() & ", " & My.Resources.strPercentComplete & ": 0%"
 
             'Redimension and initialize the Game Board array for this round
             objGameBoard.InitializeBoardArray(intColumns - 1, intRows - 1, intBoxSize, intColorCount, intSpacing, intGroupSize)

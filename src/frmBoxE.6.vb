@@ -473,7 +473,7 @@ Partial Public Class frmBoxE
                 Do While objGameBoard.MovesRemaining = False
                     'Take Score if no moves remain (unless auto-jumble is selected).
 
-                    If bAutoJumble = True And objGameBoard.PercentCleared <> 100 And objGameBoard.BoxesRemaining >= intGroupSize Then
+                    If bAutoJumble = True And intJumblesTaken < intJumblesAllowed And objGameBoard.PercentCleared <> 100 And objGameBoard.BoxesRemaining >= intGroupSize Then
 
                         'Jumble.
                         lblInfo.Text = My.Resources.strAutoJumbleTaken
@@ -492,6 +492,7 @@ Partial Public Class frmBoxE
 
                         'No moves remain because the board is clear.
                         TakeScore()
+                        Exit Do
 
                     Else
 
@@ -551,6 +552,10 @@ Partial Public Class frmBoxE
                     End If ' .BoxesRemaining < intGroupSize
 
                 Loop 'Box.MovesRemaining = False
+
+                ' The group now under the pointer is found again, so the label shows its value.
+                objGameBoard.FindBoxCollection(x, y, PlayingSurface, box)
+                PlayingSurface.Invalidate(box)
 
             End If 'g_bPlayingAGame
 

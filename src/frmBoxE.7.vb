@@ -82,7 +82,7 @@ Partial Public Class frmBoxE
 
     ''' <summary>
     ''' Shared by the button and the menu item. The jumble is counted before it runs, so with 3
-    ''' allowed, the third jumble disables both controls and turns off auto-jumble.
+    ''' allowed, the third jumble disables both controls.
     ''' </summary>
     Private Sub cmdJumble_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdJumble.Click, mnuJumble.Click
         Try
@@ -90,7 +90,6 @@ Partial Public Class frmBoxE
             intJumblesTaken += 1
             objGameBoard.Jumble(intColorCount, PlayingSurface)
             If intJumblesAllowed <= intJumblesTaken Then
-                bAutoJumble = False
                 cmdJumble.Enabled = False
                 mnuJumble.Enabled = False
             End If
@@ -130,11 +129,11 @@ Partial Public Class frmBoxE
                     PlayingSurface.Image = Image.FromFile(strBackGroundImage)
                 End If
             Catch ex As Exception
-                MsgBox(My.Resources.strErrorLoadingBackgroundImage, MsgBoxStyle.Exclamation, "TimWin's Game Suite")
+                MsgBox(My.Resources.strErrorLoadingBackgroundImage, MsgBoxStyle.Exclamation, "ZalbeVan's Game Suite")
             End Try
         End If
         ' The menu's checked state is saved as text, whichever branch ran.
-        SaveSetting("TimWin's Game Suite", "Box E Options", "Show Background", CStr(mnuShowBackgroundImage.Checked))
+        SaveSetting("ZalbeVan's Game Suite", "Box E Options", "Show Background", CStr(mnuShowBackgroundImage.Checked))
     End Sub
 
     ''' <summary>
@@ -231,8 +230,9 @@ Partial Public Class frmBoxE
                 Else
                     PlayingSurface.BackgroundImageLayout = ImageLayout.Zoom
                 End If
-                ' The full path is saved as the custom background setting.
-                SaveSetting("TimWin's Game Suite", "Box E Options", "Custom Background", dlgOpenFile.FileName)
+                ' The full path is kept and saved as the custom background setting.
+                strBackGroundImage = dlgOpenFile.FileName
+                SaveSetting("ZalbeVan's Game Suite", "Box E Options", "Custom Background", strBackGroundImage)
             End If
         Catch ex As Exception
             oLogWriter.WriteLine("Error in mnuOpenFile_Click: " & ex.Message)
