@@ -537,7 +537,7 @@ Public Class frmBoxEOptions
     ''' Fires whenever the selection text changes, including when Load or cmdDefault assigns Text,
     ''' so the field and the round label follow the list.
     ''' </summary>
-    Private Sub cboAddAColumn_TextChanged(sender As Object, e As EventArgs) Handles cboAddAColumn.TextChanged
+    Private Sub cboAddAColumn_TextChanged(sender As Object, e As EventArgs) Handles cboAddAColumn.TextChanged, cboAddAColumn.SelectedIndexChanged
         ' Val skips blanks, reads the leading number and stops at the parenthesis. The default
         ' item's text therefore gives 1, the same as a plain "1", and "4" gives 4. CInt turns
         ' Val's Double into the Integer field.
@@ -550,7 +550,7 @@ Public Class frmBoxEOptions
         End If
     End Sub
 
-    Private Sub cboAddAColor_TextChanged(sender As Object, e As EventArgs) Handles cboAddAColor.TextChanged
+    Private Sub cboAddAColor_TextChanged(sender As Object, e As EventArgs) Handles cboAddAColor.TextChanged, cboAddAColor.SelectedIndexChanged
         ' Same parsing as cboAddAColumn_TextChanged. The default item yields 3, which selects the
         ' plural word.
         intAddAColorEachRound = CInt(Val(Me.cboAddAColor.Text))
