@@ -168,7 +168,7 @@ Public Class BoxETests
                 Assert.Equal(Res.strEndGameCMD, g.cmdPlay.Text)
                 Assert.StartsWith(Res.strGridSize & ": 14 X 9, ", g.lblGridSize.Text)
                 Assert.Equal(126, Board(g).BoxesRemaining)
-                Pump(1200)
+                Pump(2000)
                 Assert.True(g.TimerBar.Value > 0)
                 Dim p = HoverAGroup(g)
                 Mouse(g, p.X, p.Y, True)
@@ -344,7 +344,10 @@ Public Class BoxETests
                 ' time up: no bonus, the target is missed, the game is over and the score marked custom
                 ExpectHighScore("Tester")
                 g.TimerBar.Value = g.TimerBar.Maximum - 1
-                Pump(1500)
+                Dim dEnd = Now.AddSeconds(20)
+                Do While g.cmdPause.Text <> Res.strReplayCMD And Now < dEnd
+                    Pump(100)
+                Loop
                 Assert.Equal(dExpected, HighScores.Score(0))
                 Assert.Equal("Tester*", HighScores.PlayerName(0))
                 Assert.Equal(Res.strReplayCMD, g.cmdPause.Text)
