@@ -143,9 +143,9 @@ Partial Public Class frmWordScramble
             TimerBar.Maximum = intTimeLimit
 
             'Set window size
-            Me.Width = CInt(GetSetting("ZalbeVan's Game Suite", "Window Size", "Go 4 Elevens Width", CStr(808)))
+            Me.Width = CInt(GetSetting("ZalbeVan's Game Suite", "Window Size", "Word Scramble Width", CStr(808)))
             ' Width and height default to 808 by 604 when no size has been saved.
-            Me.Height = CInt(GetSetting("ZalbeVan's Game Suite", "Window Size", "Go 4 Elevens Height", CStr(604)))
+            Me.Height = CInt(GetSetting("ZalbeVan's Game Suite", "Window Size", "Word Scramble Height", CStr(604)))
 
             'Set global flags
             g_bPlayingAGame = False

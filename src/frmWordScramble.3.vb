@@ -271,8 +271,8 @@ Partial Public Class frmWordScramble
             ' round 1.
             InitializeRound()
 
-            UpDateScore(0)
             dScore = 0
+            UpDateScore(0)
             SetLetterValue()
             ' The "###,###" format turns 25000 into "25,000". A threshold of 0 would print as an
             ' empty string, because the format has only # placeholders.
@@ -407,6 +407,8 @@ Partial Public Class frmWordScramble
                 EnableVowels(True)
                 ' A value of -1 marks that no vowel has been picked yet.
                 intVowelSelected = -1
+                intConsonantsSelected = 0
+                intArrayTracker = 0
 
                 'disable the solve picture
                 cmdSolveIt.Enabled = False
@@ -468,6 +470,8 @@ Partial Public Class frmWordScramble
                 mnuOpenFile.Enabled = True
                 mnuPause.Text = My.Resources.strReplayCMD
                 cmdPause.Text = My.Resources.strReplayCMD 'if the player wants to replay
+                mnuPause.Enabled = True
+                cmdPause.Enabled = True
                 grpPhrase.Visible = False
                 ShowButtons(False)
                 PictureBox1.Visible = False
@@ -549,7 +553,7 @@ Partial Public Class frmWordScramble
                 ' In random mode the type is drawn every round, even on replay, where the stored
                 ' phrase is used anyway.
                 intPhraseType =
-                      CInt(GetRandomNumber(1, 7, 0))
+                      CInt(GetRandomNumber(1, 8, 0))
             End If
             ' A replay or opened save takes the phrase and topic stored for this round number
             ' instead of loading a new one.

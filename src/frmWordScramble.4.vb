@@ -237,6 +237,7 @@ Partial Public Class frmWordScramble
     ''' </summary>
     Private Sub cmdSolveIt_Click(sender As Object, e As System.EventArgs) Handles cmdSolveIt.Click, mnuSolveIt.Click
         bSolving = True 'disable the "solve it" menu item and button, disable the pause menu item and button
+        tmrGameTimer.Enabled = False
         'Better wrap it up now!
         cmdPause.Enabled = False
         ' The menu items are disabled together with their buttons, so neither route can reach the
@@ -356,7 +357,7 @@ Partial Public Class frmWordScramble
                     'get the phrase
                     If mnuRandom.Checked = True Then
                         'pick the phrase type to load
-                        intPhraseType = CType(Functions_Library.GetRandomNumber(1, 7, 0), Integer)
+                        intPhraseType = CType(Functions_Library.GetRandomNumber(1, 8, 0), Integer)
                     End If
                     'load the second Phrase with a value
                     LoadPhrase(strPhrase2)
@@ -367,12 +368,12 @@ Partial Public Class frmWordScramble
                 End If
 
                 ' Round 3's phrase is loaded the same way when it is still empty. With random
-                ' topics on, a phrase type from 1 to 7 is picked for each load.
+                ' topics on, a phrase type from 1 to 8 is picked for each load.
                 If strPhrase3 = "" Then
                     'get the phrase
                     If mnuRandom.Checked = True Then
                         'pick the phrase type to load
-                        intPhraseType = CType(Functions_Library.GetRandomNumber(1, 7, 0), Integer)
+                        intPhraseType = CType(Functions_Library.GetRandomNumber(1, 8, 0), Integer)
                     End If
                     'load the third Phrase with a value
                     LoadPhrase(strPhrase3)

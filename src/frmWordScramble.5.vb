@@ -168,6 +168,7 @@ Partial Public Class frmWordScramble
 						' scores its matches. bSolving is only set further down, so these replays
 						' also draw a new letter value after each letter, as ordinary guesses do.
 						Letter_Click(abtnLetterButtons(CInt(astrBonusLetterArray(intLetterCounter) - 65)), New System.EventArgs())
+						If bCompleted Then Exit Sub
 					Next 
 					
 					' All buttons are turned back on first, and then the six bonus letters are
@@ -475,7 +476,7 @@ Partial Public Class frmWordScramble
     End Sub
 
     ''' <summary>
-    ''' Walks every slot and swaps it with a slot chosen by GetRandomNumber between 1 and UBound. It
+    ''' Walks every slot and swaps it with a slot chosen by GetRandomNumber between 0 and UBound. It
     ''' returns False after logging any exception, which can leave the array partly shuffled.
     ''' </summary>
     Private Function ShuffleArray(ByRef ArrayName() As String) As Boolean
@@ -487,8 +488,8 @@ Partial Public Class frmWordScramble
             Dim Temp As String
             ' Loop through the array items
             For i = 0 To UBound(ArrayName)
-                ' Pick a random number between 1 and number of rows
-                j = GetRandomNumber(1, UBound(ArrayName), 0)
+                ' Pick a random number between 0 and the last row
+                j = GetRandomNumber(0, UBound(ArrayName), 0)
                 ' Store random item
                 Temp = ArrayName(i)
                 ' Assign new value to current array item
@@ -543,7 +544,7 @@ Partial Public Class frmWordScramble
 
 	''' <summary>
 	''' Sizes the array with ReDim to the count from GetPhraseCount and fills it line by line. The
-	''' header line is never stored, and slot 0 gets the first line only when that line is a phrase.
+	''' header line is never stored: slot 0 gets the first phrase, whether or not a header precedes it.
 	''' It returns False after logging any read or open failure.
 	''' </summary>
 	Private Function LoadPhraseArray(ByRef strGameFile As String, ByRef aArray() As String, ByRef lCurrentCount As Integer) As Boolean
@@ -553,12 +554,11 @@ Partial Public Class frmWordScramble
 			intFileNumber = FreeFile()
 			Dim lCounter As Integer = 0
 			FileOpen(intFileNumber, strGameFile, OpenMode.Input)
-			ReDim aArray(lCurrentCount)
+			ReDim aArray(lCurrentCount - 1)
 			Dim strInputLine As String
 			strInputLine = LineInput(intFileNumber)
-			If Strings.Left(strInputLine, Len(strCurrentPhrase)) <> strCurrentPhrase Then
-				aArray(lCounter) = strInputLine
-			End If
+			If Strings.Left(strInputLine, Len(strCurrentPhrase)) = strCurrentPhrase Then strInputLine = LineInput(intFileNumber)
+			aArray(lCounter) = strInputLine
 			For lCounter = 1 To lCurrentCount - 1
 				aArray(lCounter) = LineInput(intFileNumber)
 				

@@ -18,9 +18,9 @@ Partial Public Class frmWordScramble
 				' and the 11th tick spends the turn.
 				GuessBar.Value = GuessBar.Value + 1
 			Else
-				' Spending a turn needs both conditions. With intRound at 3 or bSolving True, a
-				' full bar goes straight to the reveal branch below.
-				If bSolving = False And intRound < 3 Then
+				' Spending a turn needs a guess to spare. With the last guess, intRound at 3 or
+				' bSolving True, a full bar goes straight to the reveal branch below.
+				If bSolving = False And intRound < 3 And intGuessNumber > 0 Then
 					'--------------------------------------------------------------------
 					'Display a sad face above the last space bar remaining.
 					'Clear the bar and reduce the guess number by 1.

@@ -31,17 +31,17 @@ Partial Public Class frmWordScramble
     Friend WithEvents lblMessage As Label
 
     ''' <summary>An array to hold the buttons that make up the game board</summary>
-    Private abtnLetterButtons As ButtonArray
+    Private abtnLetterButtons As New ButtonArray(Me)
     ''' <summary>An array to hold the picture box controls that show the progress
     ''' in guessing the phrase</summary>
-    Private apicGuess As PictureBoxArray
+    Private apicGuess As New PictureBoxArray(Me)
     ''' <summary>An array to hold all of the labels that will show the
     ''' progress in guessing the phrase</summary>
-    Private alblPhraseLabels As LabelArray
+    Private alblPhraseLabels As New LabelArray(Me)
 
     ''' <summary>The array the holds the letters that the player
     ''' is eligible to win in the Bonus Round</summary>
-    Private astrBonusLetterArray() As String
+    Private astrBonusLetterArray(5) As String
     'Booleans
     ''' <summary>Remembers if the phrase has been completely
     ''' guessed and solved</summary>
