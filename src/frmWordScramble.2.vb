@@ -38,7 +38,7 @@ Partial Public Class frmWordScramble
 #Region "Utility Routines"
 
     ''' <summary>
-    ''' Builds the whole file text in memory and writes it with one PrintLine, opening in Output
+    ''' Builds the whole file text in memory and writes it with one Print, opening in Output
     ''' mode so any earlier file of that name is replaced. The first line is CURRENT_PHRASE_NUMBER=
     ''' plus intCurrentNumber, for example 17 gives CURRENT_PHRASE_NUMBER=17, followed by one phrase
     ''' per line. The array is only read here, even though it is passed ByRef.
@@ -70,7 +70,7 @@ Partial Public Class frmWordScramble
             FileOpen(CInt(iFileNum), strPhraseFilePath & strFileName, OpenMode.Output)
             ' The file opened above is found through strPhraseFilePath, which Load sets to the app
             ' path plus Phrases\, so saving depends on Load having run first.
-            PrintLine(CInt(iFileNum), strOutput)
+            Print(CInt(iFileNum), strOutput)
             FileClose(CInt(iFileNum))
 
         Catch excep As Exception
