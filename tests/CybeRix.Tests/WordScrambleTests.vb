@@ -134,7 +134,7 @@ Public Class WordScrambleTests
     End Sub
 
     <Fact>
-    Public Sub LettersScoreEachOccurrenceMissesAndTheGuessTimerCostGuessesUpToTheLast()
+    Public Sub LettersScoreEachOccurrenceMissesAndTheGuessTimerCostGuessesUpToTheLastThenTheClockEndsTheGame()
         Dim oMain = StartMenu()
         Play(oMain,
             Sub(g)
@@ -166,7 +166,13 @@ Public Class WordScrambleTests
                 Pump(700)
                 Assert.Equal(Res.strRound & ": 2", g.lblRound.Text)
                 Assert.Equal(7, GuessNumber(g))
-                EndTheGame(g)
+                ' The clock runs out in round 2: game over, the name and the table.
+                Expect(Of frmUserName)(Sub(u) u.cmdOK.PerformClick())
+                Expect(Of frmHighScores)(Sub(h) h.cmdOK.PerformClick())
+                g.TimerBar.Value = g.TimerBar.Maximum - 1
+                Pump(1300)
+                Assert.Equal(Res.strTime & ": 0", g.lblTimeRemaining.Text)
+                Assert.Equal(Res.strReplayCMD, g.cmdPause.Text)
             End Sub)
         Assert.DoesNotContain("Error in", IO.File.ReadAllText(g_strLogFilePath))
         oMain.Close()
