@@ -38,7 +38,7 @@ Partial Public Class frmWordScramble
 #Region "Utility Routines"
 
     ''' <summary>
-    ''' Builds the whole file text in memory and writes it with one PrintLine, opening in Output
+    ''' Builds the whole file text in memory and writes it with one Print, opening in Output
     ''' mode so any earlier file of that name is replaced. The first line is CURRENT_PHRASE_NUMBER=
     ''' plus intCurrentNumber, for example 17 gives CURRENT_PHRASE_NUMBER=17, followed by one phrase
     ''' per line. The array is only read here, even though it is passed ByRef.
@@ -70,7 +70,7 @@ Partial Public Class frmWordScramble
             FileOpen(CInt(iFileNum), strPhraseFilePath & strFileName, OpenMode.Output)
             ' The file opened above is found through strPhraseFilePath, which Load sets to the app
             ' path plus Phrases\, so saving depends on Load having run first.
-            PrintLine(CInt(iFileNum), strOutput)
+            Print(CInt(iFileNum), strOutput)
             FileClose(CInt(iFileNum))
 
         Catch excep As Exception
@@ -143,9 +143,9 @@ Partial Public Class frmWordScramble
             TimerBar.Maximum = intTimeLimit
 
             'Set window size
-            Me.Width = CInt(GetSetting("ZalbeVan's Game Suite", "Window Size", "Go 4 Elevens Width", CStr(808)))
+            Me.Width = CInt(GetSetting("ZalbeVan's Game Suite", "Window Size", "Word Scramble Width", CStr(808)))
             ' Width and height default to 808 by 604 when no size has been saved.
-            Me.Height = CInt(GetSetting("ZalbeVan's Game Suite", "Window Size", "Go 4 Elevens Height", CStr(604)))
+            Me.Height = CInt(GetSetting("ZalbeVan's Game Suite", "Window Size", "Word Scramble Height", CStr(604)))
 
             'Set global flags
             g_bPlayingAGame = False
