@@ -111,7 +111,7 @@ Partial Public Class frmCrazyForEights
                 Case 8 : mnuMagenta.Checked = True
                 Case 5 : mnuRose.Checked = True
                 Case 9 : mnuSandDune.Checked = True
-                Case 2 : mnuDeck.Checked = True
+                Case 2 : mnuTurquoise.Checked = True
             End Select
 
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents

@@ -614,16 +614,13 @@ Partial Public Class frmCrazyForEights
     ''' One handler serves both the button and the menu item. cmdPause.Text works as a three-state
     ''' switch: the pause caption pauses, the resume caption resumes, and any other caption starts a
     ''' game. The menu handlers call it twice, once to pause and once to resume, and rely on the
-    ''' caption flipping between the two. bReplay is Static, so its value survives between calls.
+    ''' caption flipping between the two.
     ''' </summary>
     Private Sub cmdPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPause.Click, mnuPause.Click
         'PURPOSE: Pause a game in progress, resume a game, or play a new game, depending
         '         on the caption of the cmdPause button
         'ENTRY: None
         'EXIT: None
-
-        Static bReplay As Boolean    'Set to true if the user has paused playing a Bonus
-                                     'Round and the Bonus Round will be replayed
 
         Try
 

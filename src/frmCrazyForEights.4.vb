@@ -531,11 +531,11 @@ Partial Public Class frmCrazyForEights
 
             'Set the step for the move timer, so we can tick it down to zero.
             'The timer bar is 40 pixels wide
-            MoveBar.Step = CInt((intHighMoveTimerValue - intLowMoveTimerValue) / 40)
+            MoveBar.Step = Max(1, CInt((intHighMoveTimerValue - intLowMoveTimerValue) / 40))
 
             ' The move bar's step, set just above, spreads the move timer's range over 40 pixels.
             ' With a high limit of 100 and a low limit of 20 it is CInt(80 / 40) = 2. CInt rounds
-            ' halves to even, so a range of 20 or less gives a step of 0. The playing flag set
+            ' halves to even; Max keeps the step at least 1. The playing flag set
             ' here is what makes a later close ask EndGame first.
             g_bPlayingAGame = True
 

@@ -70,7 +70,7 @@ Partial Public Class frmCrazyForEights
         bMouseIsDown = False
     End Sub
 
-    Private Sub UpCard_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles UpCard1.MouseUp, UpCard3.MouseUp, UpCard4.MouseUp, UpCard5.MouseUp
+    Private Sub UpCard_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles UpCard1.MouseUp, UpCard2.MouseUp, UpCard3.MouseUp, UpCard4.MouseUp, UpCard5.MouseUp
         bMouseIsDown = False
     End Sub
 

@@ -247,9 +247,9 @@ Public Class frmCrazyForEightsOptions
     ''' with OK or Cancel.
     ''' </summary>
     Private Sub cmdResetWarnings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdResetWarnings.Click
-        SaveSetting("TimWin's Game Suite", "Crazy for Eights Warnings", "Custom Scoring On", CStr(True))
-        SaveSetting("TimWin's Game Suite", "Crazy for Eights Warnings", "Custom Scoring Off", CStr(True))
-        SaveSetting("TimWin's Game Suite", "Crazy for Eights Warnings", "No Legal Moves Remain", CStr(True))
+        SaveSetting("ZalbeVan's Game Suite", "Crazy for Eights Warnings", "Custom Scoring On", CStr(True))
+        SaveSetting("ZalbeVan's Game Suite", "Crazy for Eights Warnings", "Custom Scoring Off", CStr(True))
+        SaveSetting("ZalbeVan's Game Suite", "Crazy for Eights Warnings", "No Legal Moves Remain", CStr(True))
 
     End Sub
 
