@@ -18,9 +18,9 @@ Partial Public Class frmCrazyForEights
             Dim bPlus50 As Boolean = False
             Dim SelectCard As PictureBox
             SelectCard = FindSelectedUpCard()
-            ' With no highlighted up-card the click does nothing: no beep, no score and no timer
-            ' reset.
-            If SelectCard Is Nothing Then Exit Sub
+            ' With no highlighted up-card, or while paused, the click does nothing: no beep, no
+            ' score and no timer reset.
+            If SelectCard Is Nothing Or bGamePaused Then Exit Sub
 
 
             ' Check for if the upcard is an eight
