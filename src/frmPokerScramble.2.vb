@@ -110,7 +110,7 @@ Partial Public Class frmPokerScramble
                 Case 9
                     mnuSandDune.Checked = True
                 Case 2
-                    mnuDeck.Checked = True
+                    mnuTurquoise.Checked = True
             End Select
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents
             lblPartOf.Text = My.Resources.strPartOf & " ZalbeVan's Game Suite " &

@@ -212,28 +212,28 @@ Partial Public Class frmPokerScramble
                 ' Str puts a leading space before a positive number and Trim removes it. For
                 ' example, index 7 gives " 7", then "7", so the key is "High Score 7". The value
                 ' joins name, date and score with commas into one string.
-                SaveSetting("TimWin's Game Suite", "Poker Scramble High Scores", "High Score " & Trim(Str((LScoreCtr))), HighScores.PlayerName(LScoreCtr) & "," & HighScores.ScoreDate(LScoreCtr) & "," & HighScores.Score(LScoreCtr))
+                SaveSetting("ZalbeVan's Game Suite", "Poker Scramble High Scores", "High Score " & Trim(Str((LScoreCtr))), HighScores.PlayerName(LScoreCtr) & "," & HighScores.ScoreDate(LScoreCtr) & "," & HighScores.Score(LScoreCtr))
             Next LScoreCtr
 
             ' Save window sizes
-            SaveSetting("TimWin's Game Suite", "Window Size", "Poker Scramble Width", CStr(Me.Width))
+            SaveSetting("ZalbeVan's Game Suite", "Window Size", "Poker Scramble Width", CStr(Me.Width))
             ' Me.Width and Me.Height are saved exactly as they are when the form closes.
-            SaveSetting("TimWin's Game Suite", "Window Size", "Poker Scramble Height", CStr(Me.Height))
+            SaveSetting("ZalbeVan's Game Suite", "Window Size", "Poker Scramble Height", CStr(Me.Height))
 
             ' Update Stats
-            SaveSetting("TimWin's Game Suite", "Stats", "Poker Scramble Playcount", CStr(intPlayCount + 1))
+            SaveSetting("ZalbeVan's Game Suite", "Stats", "Poker Scramble Playcount", CStr(intPlayCount + 1))
 
             'Store Options
-            SaveSetting("TimWin's Game Suite", "Poker Scramble Options", "Time Limit", CStr(intTimeLimit))
+            SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Options", "Time Limit", CStr(intTimeLimit))
             ' Each option goes under its own key in the same options section, converted with CStr.
             ' The values are written only here, on close.
-            SaveSetting("TimWin's Game Suite", "Poker Scramble Options", "Overwrites Allowed", CStr(intAllowedOverwrites))
+            SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Options", "Overwrites Allowed", CStr(intAllowedOverwrites))
             ' The key reads "Cards Skips Allowed", and any code that reads this setting back must
             ' use that exact spelling.
-            SaveSetting("TimWin's Game Suite", "Poker Scramble Options", "Cards Skips Allowed", CStr(intCardSkipsAllowed))
+            SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Options", "Cards Skips Allowed", CStr(intCardSkipsAllowed))
             ' The tip number is saved in its own section, separate from the options.
-            SaveSetting("TimWin's Game Suite", "Poker Scramble Options", "Score For Bonus", CStr(dScoreforBonus))
-            SaveSetting("TimWin's Game Suite", "Poker Scramble Tips", "Tip Number", CStr(intTipNumber))
+            SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Options", "Score For Bonus", CStr(dScoreforBonus))
+            SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Tips", "Tip Number", CStr(intTipNumber))
 
             ' This line is reached only if every save above succeeded, so its absence in the log
             ' shows a save failed.

@@ -113,6 +113,7 @@ Partial Public Class frmPokerScramble
             End If
 
             ' Then, we will recalculate the score...
+            intRoundScore = 0
             CheckCards(aPlayCard, False)
 
             ' Added for gradual clearing...

@@ -140,15 +140,14 @@ Partial Public Class frmPokerScramble
       If Trips = 1 And Pairs = 1 Then Score = "Full House"
       ' Four of a kind is checked last, so it overrides every other result.
       If FourCards = 1 Then Score = "4 of a kind"
-      ' Points per hand; a line with no recognised hand adds nothing. As set here, a straight
-      ' (200) is worth more than a flush (90) or a full house (100).
+      ' Points per hand, as the rules table shows; a line with no recognised hand adds nothing.
       Select Case Score
         Case "1 Pair" : intRoundScore = intRoundScore + 50
         Case "2 Pair" : intRoundScore = intRoundScore + 70
         Case "3 of a kind" : intRoundScore = intRoundScore + 80
-        Case "Flush" : intRoundScore = intRoundScore + 90
-        Case "Full House" : intRoundScore = intRoundScore + 100
-        Case "Straight" : intRoundScore = intRoundScore + 200
+        Case "Straight" : intRoundScore = intRoundScore + 90
+        Case "Flush" : intRoundScore = intRoundScore + 100
+        Case "Full House" : intRoundScore = intRoundScore + 200
         Case "4 of a kind" : intRoundScore = intRoundScore + 300
         Case "St. Flush" : intRoundScore = intRoundScore + 400
         Case "Royal Flush" : intRoundScore = intRoundScore + 500

@@ -57,10 +57,9 @@ Partial Public Class frmPokerScramble
 #Region "Private Variables"
 
     ''' <summary>
-    ''' An array field declared without a size stays Nothing until it is allocated, so reading
-    ''' Length or an element before then throws NullReferenceException.
+    ''' The 25 field cards, indexes 0 to 24, in the order PopulateBoardArray stores them.
     ''' </summary>
-    Dim aPlayCard As String()
+    Dim aPlayCard(24) As String
 
     ''' <summary>
     ''' Boolean fields start as False, so a freshly created form counts as not opened from a saved
@@ -79,10 +78,9 @@ Partial Public Class frmPokerScramble
     ''' </summary>
     Dim dScore As Double                        '     THE ACTUAL SCORE OF THE GAME
     ''' <summary>
-    ''' GameDeck is Nothing until an instance is assigned, so any member access on it before then
-    ''' throws NullReferenceException.
+    ''' GameDeck is created with the form.
     ''' </summary>
-    Dim GameDeck As ConstantsAndObjects.Deck             '     OBJECT THAT HOLDS THE DECK OF CARDS
+    Dim GameDeck As New ConstantsAndObjects.Deck             '     OBJECT THAT HOLDS THE DECK OF CARDS
     Dim intCardsPassed As Integer                   '     TOTAL NUMBER OF UV CARDS THAT HAVE BEEN USED TO TEST FOR SCORE/SKIP
     ''' <summary>
     ''' Skips are tracked in two fields, intCardsSkipped and intCardSkipsAllowed, both starting at
@@ -108,10 +106,10 @@ Partial Public Class frmPokerScramble
     ''' </summary>
     Dim objSplashScreenObject As ConstantsAndObjects.SplashScreenObject    '     OBJECT THAT HELPS DISPLAY THE SPLASH SCREEN
     ''' <summary>
-    ''' UpCardStack is Nothing until allocated, and a Visual Basic array is sized by its upper
-    ''' bound, so New ConstantsAndObjects.Card(9) gives ten elements indexed 0 through 9.
+    ''' A Visual Basic array is sized by its upper bound, so UpCardStack(9) gives ten elements
+    ''' indexed 0 through 9, one for each card of the largest pass allowance.
     ''' </summary>
-    Dim UpCardStack As ConstantsAndObjects.Card()              '     HOLDS THE UPCARDS STACK THAT KEEPS TRACK OF  THE LAST 10 VIEWED CARDS
+    Dim UpCardStack(9) As ConstantsAndObjects.Card              '     HOLDS THE UPCARDS STACK THAT KEEPS TRACK OF  THE LAST 10 VIEWED CARDS
 #End Region
 
 End Class

@@ -179,8 +179,8 @@ Public Class frmPokerScrambleOptions
     Private Sub cmdResetWarnings_Click(sender As Object, e As EventArgs) Handles cmdResetWarnings.Click
         ' SaveSetting writes to the current user's Visual Basic program settings in the registry.
         ' Storing "True" for both keys turns both custom-scoring warnings back on at once.
-        SaveSetting("TimWin's Game Suite", "Poker Scramble Warnings", "Custom Scoring On", CStr(True))
-        SaveSetting("TimWin's Game Suite", "Poker Scramble Warnings", "Custom Scoring Off", CStr(True))
+        SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Warnings", "Custom Scoring On", CStr(True))
+        SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Warnings", "Custom Scoring Off", CStr(True))
     End Sub
 
     Private Sub cmdDefault_Click(sender As Object, e As EventArgs) Handles cmdDefault.Click
