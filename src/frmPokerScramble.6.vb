@@ -561,7 +561,7 @@ Partial Public Class frmPokerScramble
         Dim bStartPaused As Boolean = bGamePaused
         Try
             If g_bPlayingAGame And Not bGamePaused Then cmdPause_Click(sender, e)
-            ClearHighScores("Poker Scramble", "Kim, 4/3/2016, 100")
+            ClearHighScores("Poker Scramble", "ZalbeVan, 4/3/2016, 100")
             ' Shows the new top entry, HighScores.Score(0), with thousands separators, so 1234567
             ' appears as 1,234,567.
             lblHighScore.Text = My.Resources.strHighScore & ": " & Format(HighScores.Score(0), "#,###,###")
