@@ -102,8 +102,10 @@ Public Class PokerScrambleTests
         SaveSetting(g_strAppName, "General", "Deck Style", "2")
         SaveSetting(g_strAppName, "Poker Scramble High Scores", "High Score 0", "Ann,1/1/2020,5000")
         Dim oMain = StartMenu(False)
+        Dim game As frmPokerScramble = Nothing
         PlayTrial(Of frmPokerScramble)(oMain, oMain.cmdPokerScramble,
             Sub(g)
+                game = g
                 Assert.True(g.lblGameName.Visible And g.picSplashScreen1.Visible And g.tmrLogoTimer.Enabled)
                 Assert.Equal("Poker Scramble uses a standard 52 card deck", g.lblTip.Text)
                 Assert.Equal(Res.strHighScore & ": 5,000", g.lblHighScore.Text)
@@ -113,6 +115,8 @@ Public Class PokerScrambleTests
                 g.Width = 900
                 g.cmdExit.PerformClick()
             End Sub)
+        ' the closed window's timers stop with it
+        Assert.True(game.IsDisposed And Not game.tmrLogoTimer.Enabled And Not game.tmrStartBlinkTimer.Enabled)
         Assert.Equal({"2", "2", "40", "1", "5", "75000", "900"},
                      {Setting("Stats", "Poker Scramble Playcount"), Setting("Poker Scramble Tips", "Tip Number"),
                       Setting("Poker Scramble Options", "Time Limit"), Setting("Poker Scramble Options", "Overwrites Allowed"),
@@ -405,7 +409,7 @@ Public Class PokerScrambleTests
                 g.cmdPlay.PerformClick()
                 Dim back = g.Deck1.Image
                 g.mnuFish.PerformClick()
-                Assert.True(g.mnuFish.Checked And Not g.mnuGoldenRod.Checked)
+                Assert.Equal({g.mnuFish}, g.mnuDeck.DropDownItems.OfType(Of ToolStripMenuItem)().Where(Function(m) m.Checked))
                 Assert.NotSame(back, g.Deck1.Image)
                 Assert.Equal({"3", "3"}, {CStr(g_intDeckType), Setting("General", "Deck Style")})
                 g.mnuPlaySounds.PerformClick()
@@ -479,6 +483,7 @@ Public Class PokerScrambleTests
                 g.CheckHand({"3 S", "4 H", "5 C", "6 D", "7 S"}, 2, False)
                 Assert.Equal("Straight", g.lblCol2.Text)
             End Sub)
+        NoErrorLogged()
         oMain.Close()
     End Sub
 
@@ -511,6 +516,7 @@ Public Class PokerScrambleTests
         Assert.Equal({Res.strPrepareforRound2, Res.strPrepareforRound2, Res.strPrepareforBonusRound}, rounds)
         Assert.Contains("Low*", names)
         Assert.Equal("High*", names(names.Count \ 2))
+        NoErrorLogged()
         oMain.Close()
     End Sub
 End Class
