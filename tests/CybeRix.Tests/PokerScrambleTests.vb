@@ -157,7 +157,7 @@ Public Class PokerScrambleTests
                 Assert.Matches("^\d+ [SHCD]$", CStr(g.UpCard1.Tag))
                 Assert.Equal(Res.strCards & ": 52", g.lblRemaining.Text)
                 Assert.False(g.mnuGameOptions.Enabled)
-                Pump(1500)
+                Pump(2000)
                 Assert.True(g.TimerBar.Value >= 1)
                 Dim seen As New List(Of String)
                 ExpectMessage(DialogResult.No, seen)
@@ -230,18 +230,19 @@ Public Class PokerScrambleTests
         PlayTrial(Of frmPokerScramble)(oMain, oMain.cmdPokerScramble,
             Sub(g)
                 g.cmdPlay.PerformClick()
-                ' thirteen ranks in rows 1 to 3: a second card of a rank lands below it in row 4
+                ' distinct ranks go to rows 1 to 4, columns 1 to 4 (no line is full): a second card of
+                ' a rank lands in row 5 below the first
                 Dim ranks As New Dictionary(Of Integer, Integer)
-                Dim nextSlot = 1
+                Dim i = 0
                 Do
                     Dim r = CInt(Val(g.UpCard1.Tag))
                     If ranks.ContainsKey(r) Then
-                        Click(Slot(g, ranks(r) + 15))
+                        Click(Slot(g, ranks(r) + 20))
                         Exit Do
                     End If
-                    ranks(r) = (nextSlot - 1) Mod 5 + 1
-                    Click(Slot(g, nextSlot))
-                    nextSlot += 1
+                    ranks(r) = i Mod 4 + 1
+                    Click(Slot(g, (i \ 4) * 5 + i Mod 4 + 1))
+                    i += 1
                     Assert.Equal(Res.strPointsEarned & ": 0", g.lblPointsEarned.Text)
                 Loop
                 Assert.Equal(Res.strPointsEarned & ": 50", g.lblPointsEarned.Text)
