@@ -200,7 +200,7 @@ Partial Public Class frmPickAPair
                 Case 9
                     mnuSandDune.Checked = True
                 Case 2
-                    mnuDeck.Checked = True
+                    mnuTurquoise.Checked = True
             End Select
             ' let draw the opening screen
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents

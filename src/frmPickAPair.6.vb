@@ -88,7 +88,7 @@ Partial Public Class frmPickAPair
             If Not (CheckForDefaultSettings) Then
 
                 ' Custom scoring options selected - let player know they've gone custom - unless the message has been turned off.
-                If CBool(GetSetting("TimWin's Game Suite", "Pick a Pair Warnings", "Custom Scoring On", CStr(True))) Then
+                If CBool(GetSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring On", CStr(True))) Then
 
                     ' Create a new message form
                     Dim MessageForm As New frmCustomizedOptions
@@ -103,13 +103,13 @@ Partial Public Class frmPickAPair
                     If MessageForm.chkDoNotShow.Checked Then
 
                         ' Save the message to the registry
-                        SaveSetting("TimWin's Game Suite", "Pick a Pair Warnings", "Custom Scoring On", CStr(False))
+                        SaveSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring On", CStr(False))
                     End If
                 End If
             Else
 
                 ' If the options are set to default, play this code, unless the registry entry requests that the messsage not be played
-                If CBool(GetSetting("TimWin's Game Suite", "Pick a Pair Warnings", "Custom Scoring Off", CStr(True))) Then
+                If CBool(GetSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring Off", CStr(True))) Then
 
                     ' Create a new message form
                     Dim MessageForm As New frmCustomizedOptions
@@ -124,7 +124,7 @@ Partial Public Class frmPickAPair
                     If MessageForm.chkDoNotShow.Checked Then
 
                         ' Save the message to the registry
-                        SaveSetting("TimWin's Game Suite", "Pick a Pair Warnings", "Custom Scoring Off", CStr(False))
+                        SaveSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring Off", CStr(False))
                     End If
                 End If
             End If

@@ -42,10 +42,8 @@ Partial Public Class frmPickAPair
     Private intCardsUsed, intCurrentUpCard, intTipNumber, intRunCounter, intPairCounter,
         intCurrentUpCardCount As Integer, bMouseIsDown As Boolean
     ''' <summary>
-    ''' GameDeck and objSplashScreenObject are Nothing until assigned, and UpCardStack is declared
-    ''' without bounds, so it stays Nothing until it is given an array with ReDim or by assignment;
-    ''' indexing it before then throws NullReferenceException.
+    ''' GameDeck is created with the form, and UpCardStack has a slot for every card of the deck.
     ''' </summary>
-    Private GameDeck As ConstantsAndObjects.Deck, objSplashScreenObject As ConstantsAndObjects.SplashScreenObject,
-            UpCardStack() As ConstantsAndObjects.Card
+    Private GameDeck As New ConstantsAndObjects.Deck, objSplashScreenObject As ConstantsAndObjects.SplashScreenObject,
+            UpCardStack(52) As ConstantsAndObjects.Card
 End Class

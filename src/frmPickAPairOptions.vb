@@ -252,8 +252,8 @@ Public Class frmPickAPairOptions
         ' SaveSetting writes to the current user's Visual Basic program-settings registry area,
         ' storing True as the text "True". Both keys are written every time, whatever their
         ' current values.
-        SaveSetting("TimWin's Game Suite", "Pick a Pair Warnings", "Custom Scoring On", True)
-        SaveSetting("TimWin's Game Suite", "Pick a Pair Warnings", "Custom Scoring Off", True)
+        SaveSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring On", True)
+        SaveSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring Off", True)
 
     End Sub
     ''' <summary>
