@@ -105,7 +105,7 @@ Partial Public Class frmTriplePeaks
                 Case 9
                     mnuSandDune.Checked = True
                 Case 2
-                    mnuDeck.Checked = True
+                    mnuTurquoise.Checked = True
             End Select
             lblZalbeVanPresents.Text = My.Resources.strZalbeVanGamesPresents
             lblPartOf.Text = My.Resources.strPartOf & " ZalbeVan's Game Suite " & My.Resources.strVersion & " 9.1"

@@ -632,9 +632,7 @@ Partial Public Class frmTriplePeaks
                 intCardPoints = CInt(Val(frmTP.cboCardValue.Text))
                 intCardRunValue = CInt(Val(frmTP.cboRunPoints.Text))
                 intTimeRemainingPoints = CInt(Val(frmTP.cboTimeRemaining.Text))
-                ' Peak points are read back from the dialog's PeakPoints property, not from a
-                ' combo box's text like the other values.
-                intPeakPoints = CInt(Val(frmTP.PeakPoints))
+                intPeakPoints = CInt(Val(frmTP.cboPeakCompletion.Text))
                 dScoreforBonus = Val(frmTP.cboScoreForBonus.Text)
                 ' The bar's Maximum follows the new limit, so the bar and the tick handler's
                 ' remaining-time maths use the same number.
