@@ -79,8 +79,8 @@ Partial Public Class frmTriplePeaks
             statusMakeBonus.Text = My.Resources.strWelcomeTo & " Triple Peaks"
             statusCardTotald.Text = My.Resources.strVisitTheWebSiteFenreRix
             statusTimerInfo.Text = ""
-            ' Maps the global deck number to its menu item. No value checks mnuTurquoise, and a
-            ' number outside 1 to 12 leaves every deck item unchecked.
+            ' Maps the global deck number to its menu item. A number outside 1 to 12 leaves every
+            ' deck item unchecked.
             Select Case g_intDeckType
                 Case 10
                     mnuAstronaut.Checked = True
@@ -364,8 +364,7 @@ Partial Public Class frmTriplePeaks
         End Try
     End Sub
     ''' <summary>
-    ''' Unchecks all thirteen deck design items, including mnuTurquoise, which Load never checks. A
-    ''' caller can then check exactly one design.
+    ''' Unchecks all thirteen deck design items. A caller can then check exactly one design.
     ''' </summary>
     Private Sub ClearDeckMenuChecks()
         Try

@@ -224,7 +224,7 @@ Partial Public Class frmTriplePeaks
         Try
             'If the move is legal
 
-            If Not CheckForLegalMove(sender) Then
+            If bGamePaused Or Not CheckForLegalMove(sender) Then
                 If g_bPlaySounds Then
                     Beep()
                 End If

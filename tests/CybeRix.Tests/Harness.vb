@@ -6,22 +6,21 @@ Imports System.Collections.Generic
 ''' in ShowDialog or MsgBox meanwhile) and acts on it; the steps are taken in the order given.
 ''' </summary>
 Public Module Harness
-    Private ReadOnly Steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private ReadOnly Steps As New Queue(Of Timer)
     Private ReadOnly Errors As New List(Of Exception)
-    Private WithEvents Ticker As New Timer With {.Interval = 40}
-    Private dWaitingSince As Date = Date.MaxValue
+    ''' <summary>Closes what a failed step left open, so that the blocked caller returns.</summary>
+    Private WithEvents Cleaner As Timer
 
-    ''' <summary>Starts the menu on clean settings, as a first run does.</summary>
-    Public Function StartMenu() As frmMain
+    ''' <summary>Starts the menu on clean settings, as a first run does, or on those kept.</summary>
+    Public Function StartMenu(Optional bCleanSettings As Boolean = True) As frmMain
         For Each f In Application.OpenForms.OfType(Of Form)().ToList()
             f.Close()
         Next
         Try
-            DeleteSetting(g_strAppName)
+            If bCleanSettings Then DeleteSetting(g_strAppName)
         Catch ex As ArgumentException
         End Try
-        Steps.Clear()
-        Errors.Clear()
+        Finish()
         Dim oMain As New frmMain
         oMain.Show()
         Application.DoEvents()
@@ -33,9 +32,52 @@ Public Module Harness
     End Sub
 
     Public Sub Expect(match As Func(Of Form, Boolean), act As Action(Of Form))
-        If Steps.Count = 0 Then dWaitingSince = Now
-        Steps.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(match, act))
-        Ticker.Start()
+        ' Each step ticks on a timer of its own: a timer does not tick again while its own handler
+        ' runs, and a step's action may wait in a dialog that a later step answers.
+        Dim oTimer As New Timer With {.Interval = 40}
+        Dim dSince = Now
+        AddHandler oTimer.Tick,
+            Sub()
+                If Steps.Count = 0 OrElse Steps.Peek() IsNot oTimer Then
+                    dSince = Now
+                    Return
+                End If
+                If Now.Subtract(dSince).TotalSeconds > 20 Then
+                    Fail(New TimeoutException("No form came for a step"))
+                    Return
+                End If
+                Dim f = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso match(x))
+                If f Is Nothing Then Return
+                Steps.Dequeue()
+                oTimer.Stop()
+                Try
+                    act(f)
+                Catch ex As Exception
+                    Fail(ex)
+                End Try
+            End Sub
+        Steps.Enqueue(oTimer)
+        oTimer.Start()
+    End Sub
+
+    Private Sub Fail(ex As Exception)
+        Errors.Add(ex)
+        StopSteps()
+        Cleaner = New Timer With {.Interval = 40}
+        Cleaner.Start()
+    End Sub
+
+    Private Sub StopSteps()
+        For Each oTimer In Steps
+            oTimer.Stop()
+        Next
+        Steps.Clear()
+    End Sub
+
+    Private Sub Cleaner_Tick(sender As Object, e As EventArgs) Handles Cleaner.Tick
+        For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = DialogResult.Yes Else f.Close()
+        Next
     End Sub
 
     ''' <summary>Answers the next message box and adds its text to seen.</summary>
@@ -70,7 +112,8 @@ Public Module Harness
     ''' <summary>Fails the test when a step raised an error or an expected form never came.</summary>
     Public Sub Finish()
         Dim pending = Steps.Count
-        Steps.Clear()
+        StopSteps()
+        If Cleaner IsNot Nothing Then Cleaner.Stop()
         If Errors.Count > 0 Then
             Dim ex = Errors(0)
             Errors.Clear()
@@ -86,36 +129,5 @@ Public Module Harness
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
-    End Sub
-
-    Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
-        If Steps.Count = 0 Then
-            ' A test that gave up: close what is left open, so that the blocked caller returns.
-            If Errors.OfType(Of TimeoutException).Any() Then
-                For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
-                    If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = DialogResult.Yes Else f.Close()
-                Next
-            End If
-            Return
-        End If
-        If Now.Subtract(dWaitingSince).TotalSeconds > 20 Then
-            Errors.Add(New TimeoutException("No form for step " & Steps.Count))
-            Steps.Clear()
-            Return
-        End If
-        Dim oStep = Steps.Peek()
-        For Each f In Application.OpenForms.OfType(Of Form)().ToList()
-            If f.Visible AndAlso oStep.Key(f) Then
-                Steps.Dequeue()
-                dWaitingSince = Now
-                Try
-                    oStep.Value.Invoke(f)
-                Catch ex As Exception
-                    Errors.Add(ex)
-                End Try
-                dWaitingSince = Now
-                Return
-            End If
-        Next
     End Sub
 End Module
