@@ -483,13 +483,13 @@ Partial Class frmTriplePeaks
         '
         Me.lblGameTip.Location = New Point(10, 515)
         Me.lblGameTip.Name = "lblGameTip"
-        Me.lblGameTip.Size = New Size(51, 20)
+        Me.lblGameTip.Size = New Size(60, 20)
         '
         'lblTip
         '
-        Me.lblTip.Location = New Point(67, 515)
+        Me.lblTip.Location = New Point(73, 515)
         Me.lblTip.Name = "lblTip"
-        Me.lblTip.Size = New Size(618, 20)
+        Me.lblTip.Size = New Size(612, 20)
         '
         'lblScore
         '

@@ -119,7 +119,9 @@ Public Class TriplePeaksTests
     Public Sub OpenReadsTheSavedSettingsAndExitAsksThenSavesThemForTheNextOpen()
         Dim oMain = StartMenu()
         Dim seen As New List(Of String)
+        Dim oGame As frmTriplePeaks = Nothing
         Open(oMain, Sub(g)
+                        oGame = g
                         Assert.Equal("Triple Peaks - " & Res.strTrialEdition, g.lblGameName.Text)
                         Assert.True(g.picSplashScreen1.Visible AndAlso g.tmrLogoTimer.Enabled)
                         Assert.Equal("Triple Peaks uses a standard 52 card deck", g.lblTip.Text)
@@ -145,6 +147,8 @@ Public Class TriplePeaksTests
                         Assert.False(g.Visible)
                     End Sub)
         Assert.Equal({Res.strYouCurrentlyHaveGameInProgress, Res.strYouCurrentlyHaveGameInProgress}, seen)
+        ' The closed window's timers are disposed with it.
+        Assert.False(oGame.tmrLogoTimer.Enabled)
         Assert.Equal("2", Setting("Stats", "Triple Peaks Playcount"))
         Assert.Equal("3", Setting("Triple Peaks Tips", "Tip Number"))
         Assert.Equal("False", Setting("Triple Peaks Options", "Show Background Image"))
