@@ -54,14 +54,6 @@ Public Class BoxETests
         Throw New Exception("no group on the board")
     End Function
 
-    Private Shared Sub ExpectHighScore(name As String)
-        Expect(Of frmUserName)(Sub(u)
-                                   u.txtUserName.Text = name
-                                   u.cmdOK.PerformClick()
-                               End Sub)
-        Expect(Of frmHighScores)(Sub(h) h.Close())
-    End Sub
-
     ''' <summary>Scores the round's target with one click (one column of another colour stays), then takes the score.</summary>
     Private Shared Function NextRound(g As frmBoxE) As Double
         Dim last = Board(g).Columns
@@ -71,20 +63,6 @@ Public Class BoxETests
         Expect(Of frmNextRound)(Sub(n) n.cmdOK.PerformClick())
         g.cmdTakeScore.PerformClick()
         Return dExpected
-    End Function
-
-    Private Shared Sub AnswerFileDialog(title As String, path As String)
-        Expect(Function(f) f.Text = title,
-               Sub(f)
-                   Dim dlg = Application.OpenForms.OfType(Of frmBoxE)().Single()
-                   Dim fd As FileDialog = If(title = Res.strSaveGame, CType(dlg.dlgSaveFile, FileDialog), dlg.dlgOpenFile)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), ComboBox).Text = path
-                   CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), Button).PerformClick()
-               End Sub)
-    End Sub
-
-    Private Shared Function Setting(section As String, key As String) As String
-        Return GetSetting(g_strAppName, section, key, "")
     End Function
 
     Private Shared Sub NoErrorLogged()
@@ -369,7 +347,7 @@ Public Class BoxETests
                 rounds.Add(Colours(g))
                 ExpectMessage(DialogResult.Yes)
                 g.cmdPlay.PerformClick()
-                AnswerFileDialog(Res.strSaveGame, strFile)
+                AnswerFileDialog(g.dlgSaveFile, strFile)
                 g.mnuSaveFile.PerformClick()
                 Assert.True(IO.File.Exists(strFile))
                 g.cmdPause.PerformClick()
@@ -385,7 +363,7 @@ Public Class BoxETests
                 Assert.NotEqual(rounds(0), Colours(g))
                 ExpectMessage(DialogResult.Yes)
                 g.cmdPlay.PerformClick()
-                AnswerFileDialog(Res.strOpenSavedGame, strFile)
+                AnswerFileDialog(g.dlgOpenFile, strFile)
                 g.mnuOpenFile.PerformClick()
                 g.cmdPlay.PerformClick()
                 Assert.Equal(rounds(0), Colours(g))
@@ -500,7 +478,7 @@ Public Class BoxETests
         End Using
         PlayBoxE(
             Sub(g)
-                AnswerFileDialog(Res.strSelectBackgroundImage, strImage)
+                AnswerFileDialog(g.dlgOpenFile, strImage)
                 g.mnuSelectBackgroundImage.PerformClick()
                 Assert.Equal(7, g.PlayingSurface.Image.Width)
                 g.mnuShowBackgroundImage.PerformClick()

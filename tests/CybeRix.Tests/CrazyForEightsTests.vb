@@ -64,15 +64,6 @@ Public Class CrazyForEightsTests
         Return Not (From c In Cards(g) From s In {g.Pile1, g.Pile2, g.Pile3} Where Legal(c.Tag, s.Tag)).Any()
     End Function
 
-    ''' <summary>Answers the program's file dialog with a file in the Saved Games folder.</summary>
-    Private Shared Sub ExpectFile(strName As String, strButton As String)
-        Expect(Function(f) f.GetType().Name = "DialogForm",
-               Sub(f)
-                   f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = strName
-                   f.Controls.OfType(Of Button)().First(Function(b) b.Text = strButton).PerformClick()
-               End Sub)
-    End Sub
-
     Private Shared Function SavedGames() As String
         Return IO.Path.Combine(g_strAppPath.TrimEnd("\"c), "Saved Games")
     End Function
@@ -81,7 +72,7 @@ Public Class CrazyForEightsTests
     Private Shared Sub OpenSeeds(g As frmCrazyForEights)
         IO.Directory.CreateDirectory(SavedGames())
         IO.File.WriteAllText(IO.Path.Combine(SavedGames(), "rules.cf8"), strSeeds)
-        ExpectFile("rules.cf8", "Open")
+        AnswerFileDialog(g.dlgOpenFile, "rules.cf8")
         g.mnuOpenFile.PerformClick()
     End Sub
 
@@ -351,14 +342,14 @@ Public Class CrazyForEightsTests
                             Dim strBoard = Board(g)
                             ExpectMessage(DialogResult.Yes)
                             g.cmdPlay.PerformClick()
-                            ExpectFile("last.cf8", "Save")
+                            AnswerFileDialog(g.dlgSaveFile, "last.cf8")
                             g.mnuSaveFile.PerformClick()
                             Assert.Equal(3, IO.File.ReadAllText(strFile).Split(","c).Length)
                             g.cmdPlay.PerformClick()
                             Assert.NotEqual(strBoard, Board(g))
                             ExpectMessage(DialogResult.Yes)
                             g.cmdPlay.PerformClick()
-                            ExpectFile("last.cf8", "Open")
+                            AnswerFileDialog(g.dlgOpenFile, "last.cf8")
                             g.mnuOpenFile.PerformClick()
                             g.cmdPlay.PerformClick()
                             Assert.Equal(strBoard, Board(g))

@@ -236,16 +236,6 @@ Public Class FlipThreeTests
         oMain.Close()
     End Sub
 
-    ''' <summary>Answers the next file dialog of d with the file name.</summary>
-    Private Shared Sub ExpectFile(d As FileDialog, strFile As String)
-        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Expect(Function(f) f.GetType().Name = "DialogForm",
-               Sub(f)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(d), ComboBox).Text = strFile
-                   CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(d), Button).PerformClick()
-               End Sub)
-    End Sub
-
     <Fact>
     Public Sub SaveTheLastGameThenOpenItAndPlayDealsThatGame()
         Dim oMain = StartMenu()
@@ -265,13 +255,13 @@ Public Class FlipThreeTests
                 Expect(Of frmHighScores)(Sub(h) h.cmdOK.PerformClick())
                 g.cmdTakeScore.PerformClick()
                 Assert.Equal(Res.strReplayCMD, g.cmdPause.Text)
-                ExpectFile(g.dlgSaveFile, strFile)
+                AnswerFileDialog(g.dlgSaveFile, strFile)
                 g.mnuSaveFile.PerformClick()
                 Assert.Equal(3, IO.File.ReadAllText(strFile).Split(","c).Length)
                 g.cmdPlay.PerformClick()
                 ExpectMessage(DialogResult.Yes)
                 g.cmdPlay.PerformClick()
-                ExpectFile(g.dlgOpenFile, strFile)
+                AnswerFileDialog(g.dlgOpenFile, strFile)
                 g.mnuOpenFile.PerformClick()
                 g.cmdPlay.PerformClick()
                 Assert.Equal(c1, g.UpCard1.Tag)

@@ -62,28 +62,6 @@ Public Class GoForElevensTests
         Return If(n = 0, Res.strCurrentScore & ": 0", Res.strCurrentScore & ": " & Format(n, "#,###,###"))
     End Function
 
-    Private Shared Function Setting(section As String, key As String) As String
-        Return GetSetting(g_strAppName, section, key, "")
-    End Function
-
-    Private Shared Sub AnswerFileDialog(title As String, path As String)
-        Expect(Function(f) f.Text = title,
-               Sub(f)
-                   Dim g = Application.OpenForms.OfType(Of frmGoForElevens)().Single()
-                   Dim fd As FileDialog = If(title = Res.strSaveGame, CType(g.dlgSaveFile, FileDialog), g.dlgOpenFile)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), ComboBox).Text = path
-                   CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), Button).PerformClick()
-               End Sub)
-    End Sub
-
-    Private Shared Sub ExpectHighScore(name As String)
-        Expect(Of frmUserName)(Sub(u)
-                                   u.txtUserName.Text = name
-                                   u.cmdOK.PerformClick()
-                               End Sub)
-        Expect(Of frmHighScores)(Sub(h) h.Close())
-    End Sub
-
     <Fact>
     Public Sub OpenReadsTheSavedSettingsAndShowsSplashTipAndCustomNotice()
         Dim oMain = StartMenu()
@@ -331,12 +309,12 @@ Public Class GoForElevensTests
                         Dim strDeal = Deal(g)
                         Assert.False(g.mnuSaveFile.Enabled)
                         EndGame(g)
-                        AnswerFileDialog(Res.strSaveGame, strFile)
+                        AnswerFileDialog(g.dlgSaveFile, strFile)
                         g.mnuSaveFile.PerformClick()
                         Assert.Equal(3, IO.File.ReadAllText(strFile).Trim().Split(","c).Count(Function(s) IsNumeric(s)))
                         Assert.NotEqual(strDeal, Deal(g, 5))
                         EndGame(g)
-                        AnswerFileDialog(Res.strOpenSavedGame, strFile)
+                        AnswerFileDialog(g.dlgOpenFile, strFile)
                         g.mnuOpenFile.PerformClick()
                         Assert.Equal(strDeal, Deal(g, 5))
                         EndGame(g)

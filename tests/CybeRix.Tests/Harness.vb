@@ -124,6 +124,41 @@ Public Module Harness
         Assert.Equal(0, pending)
     End Sub
 
+    ''' <summary>Answers the next file dialog of d as a user does: types the file name and clicks Open or Save.</summary>
+    Public Sub AnswerFileDialog(d As FileDialog, strFile As String)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Expect(Function(f) f.GetType().Name = "DialogForm",
+               Sub(f)
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(d), ComboBox).Text = strFile
+                   CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(d), Button).PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Answers the name asked at game over, then closes the high-score table (after adding its names to names).</summary>
+    Public Sub ExpectHighScore(name As String, Optional names As List(Of String) = Nothing)
+        Expect(Of frmUserName)(Sub(u)
+                                   u.txtUserName.Text = name
+                                   u.cmdOK.PerformClick()
+                               End Sub)
+        Expect(Of frmHighScores)(Sub(h)
+                                     If names IsNot Nothing Then names.AddRange(h.HighScoreList.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+                                     h.Close()
+                                 End Sub)
+    End Sub
+
+    ''' <summary>Answers the next round's dialog, adding its message to messages.</summary>
+    Public Sub NextRound(messages As List(Of String))
+        Expect(Of frmNextRound)(Sub(n)
+                                    messages.Add(n.Message)
+                                    n.cmdOK.PerformClick()
+                                End Sub)
+    End Sub
+
+    ''' <summary>A setting the suite saved, "" when there is none.</summary>
+    Public Function Setting(section As String, key As String) As String
+        Return GetSetting(g_strAppName, section, key, "")
+    End Function
+
     ''' <summary>Lets the program run for ms milliseconds (timers tick, dialogs are answered).</summary>
     Public Sub Pump(ms As Integer)
         Dim dEnd = Now.AddMilliseconds(ms)

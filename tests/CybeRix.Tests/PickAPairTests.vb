@@ -64,35 +64,6 @@ Public Class PickAPairTests
         Return Res.strCurrentScore & ": " & Format(n, "###,###,###")
     End Function
 
-    Private Shared Function Setting(section As String, key As String) As String
-        Return GetSetting(g_strAppName, section, key, "")
-    End Function
-
-    Private Shared Sub AnswerFileDialog(title As String, path As String)
-        Expect(Function(f) f.Text = title,
-               Sub(f)
-                   Dim g = Application.OpenForms.OfType(Of frmPickAPair)().Single()
-                   Dim fd As FileDialog = If(title = Res.strSaveGame, CType(g.dlgSaveFile, FileDialog), g.dlgOpenFile)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), ComboBox).Text = path
-                   CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), Button).PerformClick()
-               End Sub)
-    End Sub
-
-    Private Shared Sub ExpectHighScore(name As String)
-        Expect(Of frmUserName)(Sub(u)
-                                   u.txtUserName.Text = name
-                                   u.cmdOK.PerformClick()
-                               End Sub)
-        Expect(Of frmHighScores)(Sub(h) h.Close())
-    End Sub
-
-    Private Shared Sub NextRound(messages As List(Of String))
-        Expect(Of frmNextRound)(Sub(n)
-                                    messages.Add(n.Message)
-                                    n.cmdOK.PerformClick()
-                                End Sub)
-    End Sub
-
     ''' <summary>The rank rule of a pair or a run: equal ranks, ranks one apart, or King and Ace.</summary>
     Private Shared Function Matches(a As Object, b As Object) As Boolean
         Dim x = Val(a), y = Val(b)
@@ -355,12 +326,12 @@ Public Class PickAPairTests
                         Dim strDeal = Deal(g)
                         Assert.False(g.mnuSaveFile.Enabled)
                         EndGame(g)
-                        AnswerFileDialog(Res.strSaveGame, strFile)
+                        AnswerFileDialog(g.dlgSaveFile, strFile)
                         g.mnuSaveFile.PerformClick()
                         Assert.Equal(3, IO.File.ReadAllText(strFile).Split(","c).Count(Function(s) IsNumeric(s)))
                         Assert.NotEqual(strDeal, Deal(g, 5))
                         EndGame(g)
-                        AnswerFileDialog(Res.strOpenSavedGame, strFile)
+                        AnswerFileDialog(g.dlgOpenFile, strFile)
                         g.mnuOpenFile.PerformClick()
                         Assert.Equal(strDeal, Deal(g, 5))
                         EndGame(g)

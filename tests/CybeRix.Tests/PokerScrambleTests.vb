@@ -35,17 +35,6 @@ Public Class PokerScrambleTests
         GetType(frmPokerScramble).GetField("dScore", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(g, d)
     End Sub
 
-    Private Shared Sub ExpectHighScore(name As String, Optional names As List(Of String) = Nothing)
-        Expect(Of frmUserName)(Sub(u)
-                                   u.txtUserName.Text = name
-                                   u.cmdOK.PerformClick()
-                               End Sub)
-        Expect(Of frmHighScores)(Sub(h)
-                                     If names IsNot Nothing Then names.AddRange(h.HighScoreList.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
-                                     h.Close()
-                                 End Sub)
-    End Sub
-
     Private Shared Sub TakeScore(g As frmPokerScramble, Optional seen As List(Of String) = Nothing)
         Expect(Of frmNextRound)(Sub(n)
                                     If seen IsNot Nothing Then seen.Add(n.Message)
@@ -66,16 +55,6 @@ Public Class PokerScrambleTests
         g.mnuGameOptions.PerformClick()
     End Sub
 
-    Private Shared Sub AnswerFileDialog(title As String, path As String)
-        Expect(Function(f) f.Text = title,
-               Sub(f)
-                   Dim g = Application.OpenForms.OfType(Of frmPokerScramble)().Single()
-                   Dim fd As FileDialog = If(title = Res.strSaveGame, CType(g.dlgSaveFile, FileDialog), g.dlgOpenFile)
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), ComboBox).Text = path
-                   CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), Button).PerformClick()
-               End Sub)
-    End Sub
-
     ''' <summary>The up card and the next three, each placed in row 5.</summary>
     Private Shared Function FirstCards(g As frmPokerScramble) As String
         Dim s = ""
@@ -84,10 +63,6 @@ Public Class PokerScrambleTests
             Click(Slot(g, n))
         Next
         Return s
-    End Function
-
-    Private Shared Function Setting(section As String, key As String) As String
-        Return GetSetting(g_strAppName, section, key, "")
     End Function
 
     Private Shared Sub NoErrorLogged()
@@ -330,14 +305,14 @@ Public Class PokerScrambleTests
                 Assert.Equal(game, FirstCards(g))
                 ExpectMessage(DialogResult.Yes)
                 g.cmdPlay.PerformClick()
-                AnswerFileDialog(Res.strSaveGame, strFile)
+                AnswerFileDialog(g.dlgSaveFile, strFile)
                 g.mnuSaveFile.PerformClick()
                 Assert.True(IO.File.Exists(strFile))
                 g.cmdPlay.PerformClick()
                 Assert.NotEqual(game, FirstCards(g))
                 ExpectMessage(DialogResult.Yes)
                 g.cmdPlay.PerformClick()
-                AnswerFileDialog(Res.strOpenSavedGame, strFile)
+                AnswerFileDialog(g.dlgOpenFile, strFile)
                 g.mnuOpenFile.PerformClick()
                 g.cmdPlay.PerformClick()
                 Assert.Equal(game, FirstCards(g))

@@ -89,16 +89,6 @@ Public Class RushTo21Tests
                                 End Sub)
     End Sub
 
-    ''' <summary>Answers the next file dialog of d with the file name.</summary>
-    Private Shared Sub ExpectFile(d As FileDialog, strFile As String)
-        Expect(Function(f) f.GetType().Name = "DialogForm",
-               Sub(f)
-                   Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(d), ComboBox).Text = strFile
-                   CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(d), Button).PerformClick()
-               End Sub)
-    End Sub
-
     Private Shared Sub ExpectNotice(strText As String, Optional bDoNotShow As Boolean = False)
         Expect(Of frmCustomizedOptions)(Sub(f)
                                             Assert.Equal(strText, f.lbInfo.Text)
@@ -297,7 +287,7 @@ Public Class RushTo21Tests
                               Assert.False(g.mnuSaveFile.Enabled Or g.mnuOpenFile.Enabled)
                               ExpectMessage(DialogResult.Yes)
                               g.cmdPlay.PerformClick()
-                              ExpectFile(g.dlgSaveFile, strFile)
+                              AnswerFileDialog(g.dlgSaveFile, strFile)
                               g.mnuSaveFile.PerformClick()
                               Assert.True(IO.File.Exists(strFile))
                               Assert.True(IO.Directory.Exists(g_strAppPath & "Saved Games"))
@@ -305,7 +295,7 @@ Public Class RushTo21Tests
                               Assert.NotEqual(strFirst, CStr(g.UpCard1.Tag))
                               ExpectMessage(DialogResult.Yes)
                               g.cmdPlay.PerformClick()
-                              ExpectFile(g.dlgOpenFile, strFile)
+                              AnswerFileDialog(g.dlgOpenFile, strFile)
                               g.mnuOpenFile.PerformClick()
                               Play(g, -9)
                               Assert.Equal(strFirst, CStr(g.UpCard1.Tag))
