@@ -139,11 +139,12 @@ Public Class frmHighScores
             End If
             LVItem.Selected = True
             ' The sorter is installed after the selection is made and starts on the rank column
-            ' ascending, so the first click on Rank reverses it.
+            ' ascending (set before it is installed, which sorts the list at once), so the rows
+            ' stand in rank order and the first click on Rank reverses it.
             lvwColumnSorter = New ListViewColumnSorter()
-            Me.HighScoreList.ListViewItemSorter = lvwColumnSorter
             lvwColumnSorter.SortColumn = 0
             lvwColumnSorter.Order = SortOrder.Ascending
+            Me.HighScoreList.ListViewItemSorter = lvwColumnSorter
         Catch ex As Exception
             oLogWriter.WriteLine("Error in frmHighScores_Load: " & ex.Message)
             oLogWriter.Flush()

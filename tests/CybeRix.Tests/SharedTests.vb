@@ -148,7 +148,8 @@ Public Class SharedTests
         Dim oTable As New frmHighScores With {.CurrentGameName = "Flip Three", .DefaultScoreValue = g_strDefaultFlipThreeHighScore}
         Expect(Of frmHighScores)(
             Sub(h)
-                Assert.Equal(50, h.HighScoreList.Items.Count)
+                Assert.Equal(Enumerable.Range(1, 50).Select(Function(n) n.ToString()),
+                             h.HighScoreList.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text.Trim()))
                 Assert.True(h.HighScoreList.Items(0).Selected)
                 Assert.True(h.HighScoreBlinkTimer.Enabled)
                 ExpectMessage(DialogResult.OK, seen)
