@@ -484,7 +484,7 @@ Partial Public Class frmBoxE
                         ' The timer is switched on along with the auto-jumble message.
                         tmrAutoJumble.Enabled = True
                         ' This branch does not reset MovesRemaining, so the loop repeats until the
-                        ' board reports that moves remain.
+                        ' board reports that moves remain or the jumbles run out.
                         cmdJumble_Click(sender, e)
                         PlayingSurface.Invalidate()
 
@@ -497,8 +497,8 @@ Partial Public Class frmBoxE
                     Else
 
                         ' Play ends only when boxes remain, none can be removed and every allowed
-                        ' jumble has been taken; otherwise a jumble is made.
-                        If objGameBoard.PercentCleared <> 100 And intJumblesTaken = intJumblesAllowed Then
+                        ' jumble has been taken or auto-jumble is off; otherwise a jumble is made.
+                        If objGameBoard.PercentCleared <> 100 And (intJumblesTaken = intJumblesAllowed Or Not bAutoJumble) Then
 
                             'No moves remain and no jumbles are left.
                             tmrGameTimer.Enabled = False
@@ -544,7 +544,7 @@ Partial Public Class frmBoxE
                             'Jumble to cause exit of this do while loop.
                             cmdJumble_Click(sender, e)
 
-                        End If 'objGameBoard.PercentCleared <> 100 And intJumblesTaken = intJumblesAllowed
+                        End If 'objGameBoard.PercentCleared <> 100 And (intJumblesTaken = intJumblesAllowed Or Not bAutoJumble)
 
                         'reset this flag
                         objGameBoard.MovesRemaining = True

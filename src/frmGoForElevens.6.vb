@@ -399,9 +399,9 @@ Partial Public Class frmGoForElevens
                         intUpCardValue = 600
                 End Select
             Else
-                ' When no field box is found, the hint reads 0 points. intUpCardValue keeps
-                ' whatever value it had before.
+                ' When no field box is found, the hint reads 0 points and the up card scores 0.
                 ToolTip1.SetToolTip(UpCard1, "0 " & My.Resources.strPoints)
+                intUpCardValue = 0
             End If
         Catch ex As Exception
             ' Errors are logged and swallowed, so a failure can leave the tooltip removed while

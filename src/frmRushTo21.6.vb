@@ -372,8 +372,8 @@ Partial Public Class frmRushTo21
                 Stack4e.Image = GameDeck.CurrentDesignImage
                 Exit Sub
             End If
-            ' The resume path turns the controls back on and redraws each stack card from the card
-            ' identity stored in its Tag.
+            ' The resume path turns the controls back on (Pass only while passes remain) and redraws
+            ' each stack card from the card identity stored in its Tag.
             If cmdPause.Text = My.Resources.Resources.strResumeCMD Then
                 cmdPause.Text = My.Resources.Resources.strPauseCMD
                 mnuPause.Text = My.Resources.Resources.strPauseCMD
@@ -382,7 +382,7 @@ Partial Public Class frmRushTo21
                 cmdHit2.Enabled = True
                 cmdHit3.Enabled = True
                 cmdHit4.Enabled = True
-                cmdPass.Enabled = True
+                cmdPass.Enabled = intPassedCardCount < intCardPassLimit
                 bGamePaused = False
                 lblMessage.Visible = False
                 ' The deck pile is rebuilt from how many cards have been dealt, because pausing

@@ -267,16 +267,21 @@ Public Class BoxETests
                 Assert.NotEqual(strChecker, Colours(g))
                 Assert.False(g.cmdJumble.Enabled)
                 ' no move and no jumble left: a notice ends the round, here the game
-                Rig(g, checker)
-                Dim strNotice As String = Nothing
-                Expect(Of frmCustomizedOptions)(Sub(c)
-                                                    strNotice = c.lbInfo.Text
-                                                    c.Close()
-                                                End Sub)
-                ExpectHighScore("Tester")
-                Mouse(g, 5, 5, True)
-                Assert.Equal(Res.strThereAreNoLegalMovesRemaining, strNotice)
-                Assert.Equal(Res.strReplayCMD, g.cmdPause.Text)
+                Dim noMoveEndsTheRound =
+                    Sub()
+                        Rig(g, checker)
+                        Dim strNotice As String = Nothing
+                        Expect(Of frmCustomizedOptions)(Sub(c)
+                                                            strNotice = c.lbInfo.Text
+                                                            c.Close()
+                                                        End Sub)
+                        ExpectHighScore("Tester")
+                        Mouse(g, 5, 5, True)
+                        Assert.Equal(Res.strThereAreNoLegalMovesRemaining, strNotice)
+                        Assert.Equal(strChecker, Colours(g))
+                        Assert.Equal(Res.strReplayCMD, g.cmdPause.Text)
+                    End Sub
+                noMoveEndsTheRound()
                 ' Jumble recolours the boxes, once a round
                 g.cmdPlay.PerformClick()
                 Dim strBefore = Colours(g)
@@ -294,7 +299,8 @@ Public Class BoxETests
                 Expect(Of frmCustomizedOptions)(Sub(c) c.Close())
                 g.mnuGameOptions.PerformClick()
                 g.cmdPlay.PerformClick()
-                ExpectMessage(DialogResult.Yes)
+                ' with it off and the jumble left, no move gives the notice and ends the round unjumbled
+                noMoveEndsTheRound()
             End Sub)
         Assert.Equal("False", Setting("Box E Options", "Jumble Allowed"))
     End Sub

@@ -22,6 +22,7 @@ Public Class GoForElevensTests
                     play(g)
                 Catch ex As Exception
                     oError = ex
+                    If g_bPlayingAGame Then ExpectMessage(DialogResult.Yes)
                 Finally
                     If g.Visible Then g.Close()
                 End Try
@@ -159,6 +160,16 @@ Public Class GoForElevensTests
                         Pump(1200)
                         Assert.True(g.TimerBar.Value >= 1)
                         Assert.Equal(Res.strTime & ": " & (90 - g.TimerBar.Value), g.lblTimeRemaining.Text)
+                        ' Three draws fill slots 8, 17 and 21: on a full field the up card pays nothing of its own.
+                        For i = 1 To 3
+                            Click(g.Deck28)
+                        Next
+                        Dim before = CInt(Val(Replace(Mid(g.lblScore.Text, Len(Res.strCurrentScore) + 3), ",", "")))
+                        g.UpCard1.Tag = "5 H"
+                        g.FieldCard21.Tag = "6 C"
+                        Click(g.UpCard1)
+                        Click(g.FieldCard21)
+                        Assert.Equal(Score(before + 100), g.lblScore.Text)
                         EndGame(g)
                     End Sub)
         oMain.Close()

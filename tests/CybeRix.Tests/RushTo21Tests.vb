@@ -251,7 +251,10 @@ Public Class RushTo21Tests
         Rush(StartMenu(), Sub(g)
                               Play(g)
                               Dim strFirst = CStr(g.UpCard1.Tag)
-                              Dim m As New Model
+                              For i = 1 To 3
+                                  g.cmdPass.PerformClick()
+                              Next
+                              Dim m As New Model With {.Used = 3}
                               PlayUntil(g, m, Function() m.TwentyOnes = 1)
                               Dim c = Array.FindIndex(m.Count, Function(n) n > 0), e = m.Cleared
                               Dim oShown = g.Controls("Stack" & c & "a"), oEmpty = g.Controls("Stack" & e & "a")
@@ -268,6 +271,8 @@ Public Class RushTo21Tests
                               Assert.Same(oCard, CType(oShown, PictureBox).Image)
                               Assert.Same(oBlank, CType(oEmpty, PictureBox).Image)
                               Assert.True(g.Deck1.Visible And g.cmdHit1.Enabled And g.tmrGameTimer.Enabled)
+                              ' Every pass was used before the pause.
+                              Assert.False(g.cmdPass.Enabled)
                               ExpectMessage(DialogResult.Yes)
                               g.cmdPlay.PerformClick()
                               Rnd(-5)
