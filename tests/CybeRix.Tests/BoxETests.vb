@@ -65,12 +65,6 @@ Public Class BoxETests
         Return dExpected
     End Function
 
-    Private Shared Sub NoErrorLogged()
-        Using r As New IO.StreamReader(New IO.FileStream(g_strLogFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
-            Assert.DoesNotContain("Error in", r.ReadToEnd())
-        End Using
-    End Sub
-
     ''' <summary>
     ''' Opens Box E from the menu (on clean settings, then setup) and runs play on it; a failing step
     ''' answers the question that closing a running game asks. Nothing may be logged as an error.
@@ -449,10 +443,8 @@ Public Class BoxETests
                 ExpectMessage(DialogResult.Yes)
                 g.mnuClearHighScores.PerformClick()
                 Assert.Equal(Res.strHighScore & ": 100", g.lblHighScore.Text)
-                If Not Split(Environ("PATH"), ":").Any(Function(d) d <> "" AndAlso IO.File.Exists(IO.Path.Combine(d, "xdg-open"))) Then
-                    ExpectMessage(DialogResult.OK, shown)
-                End If
-                g.mnuVisitTheHighScoreWebSite.PerformClick()
+                ExpectMessage(DialogResult.OK, shown)
+                WithoutBrowser(AddressOf g.mnuVisitTheHighScoreWebSite.PerformClick)
                 Expect(Of frmRegistration)(Sub(r)
                                                shown.Add("registration")
                                                r.Close()

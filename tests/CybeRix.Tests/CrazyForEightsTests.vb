@@ -422,12 +422,9 @@ Public Class CrazyForEightsTests
                             g.mnuClearHighScores.PerformClick()
                             Assert.Equal(Res.strHighScore & ": 100", g.lblHighScore.Text)
                             ' With no web browser on the PATH the program says so.
-                            Dim strPath = Environ("PATH")
                             Dim seen As New List(Of String)
-                            Environment.SetEnvironmentVariable("PATH", "")
                             ExpectMessage(DialogResult.OK, seen)
-                            g.mnuVisitTheHighScoreWebSite.PerformClick()
-                            Environment.SetEnvironmentVariable("PATH", strPath)
+                            WithoutBrowser(AddressOf g.mnuVisitTheHighScoreWebSite.PerformClick)
                             Assert.Equal("Unable To find Default web browser", seen(0))
                             Expect(Of frmRegistration)(Sub(r) r.Close())
                             g.mnuRegistration.PerformClick()

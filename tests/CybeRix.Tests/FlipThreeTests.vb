@@ -48,18 +48,7 @@ Public Class FlipThreeTests
                                 End Sub)
         oMain.cmdFlipThree.PerformClick()
         Finish()
-        Using r As New IO.StreamReader(New IO.FileStream(g_strLogFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
-            Assert.DoesNotContain("Error in", r.ReadToEnd())
-        End Using
-    End Sub
-
-    ''' <summary>Answers the next options notice, its text going to seen.</summary>
-    Private Shared Sub Notice(seen As List(Of String), Optional bDoNotShow As Boolean = False)
-        Expect(Of frmCustomizedOptions)(Sub(c)
-                                            seen.Add(c.lbInfo.Text)
-                                            c.chkDoNotShow.Checked = bDoNotShow
-                                            c.cmdOK.PerformClick()
-                                        End Sub)
+        NoErrorLogged()
     End Sub
 
     <Fact>

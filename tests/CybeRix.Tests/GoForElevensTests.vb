@@ -11,10 +11,7 @@ Public Class GoForElevensTests
         Dim oError As Exception = Nothing
         Dim oGame As frmGoForElevens = Nothing
         Expect(Of frmRegistration)(Sub(r) r.cmdPlayTrial.PerformClick())
-        If seen IsNot Nothing Then Expect(Of frmCustomizedOptions)(Sub(c)
-                                                                      seen.Add(c.lbInfo.Text)
-                                                                      c.cmdOK.PerformClick()
-                                                                  End Sub)
+        If seen IsNot Nothing Then Notice(seen)
         Expect(Of frmGoForElevens)(Sub(g) g.BeginInvoke(New MethodInvoker(
             Sub()
                 oGame = g
@@ -30,9 +27,7 @@ Public Class GoForElevensTests
         oMain.cmdGo4Elevens.PerformClick()
         Finish()
         If oError IsNot Nothing Then Throw New Exception("A step failed", oError)
-        Using r As New IO.StreamReader(New IO.FileStream(g_strLogFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
-            Assert.DoesNotContain("Error in", r.ReadToEnd())
-        End Using
+        NoErrorLogged()
         Return oGame
     End Function
 
@@ -337,11 +332,6 @@ Public Class GoForElevensTests
     Public Sub GameOptionsApplyOnOkKeepOnCancelAndResetToDefaultAndWarnings()
         Dim oMain = StartMenu()
         Dim seen As New List(Of String)
-        Dim Notice = Sub(hide As Boolean) Expect(Of frmCustomizedOptions)(Sub(c)
-                                                                              seen.Add(c.lbInfo.Text)
-                                                                              c.chkDoNotShow.Checked = hide
-                                                                              c.cmdOK.PerformClick()
-                                                                          End Sub)
         Open(oMain, Sub(g)
                         Deal(g)
                         Assert.False(g.mnuGameOptions.Enabled)
@@ -352,7 +342,7 @@ Public Class GoForElevensTests
                                                               o.cboElevensScore.Text = "2000"
                                                               o.cmdOK.PerformClick()
                                                           End Sub)
-                        Notice(True)
+                        Notice(seen, True)
                         g.mnuGameOptions.PerformClick()
                         Assert.Equal(60, g.TimerBar.Maximum)
                         Assert.Equal("False", Setting("Go 4 Elevens Warnings", "Custom Scoring On"))
@@ -378,7 +368,7 @@ Public Class GoForElevensTests
                                                               Assert.Equal("1000 (" & Res.strDefault & ")", o.cboElevensScore.Text)
                                                               o.cmdOK.PerformClick()
                                                           End Sub)
-                        Notice(False)
+                        Notice(seen)
                         g.mnuGameOptions.PerformClick()
                         Assert.Equal(90, g.TimerBar.Maximum)
                         Assert.Equal("True", Setting("Go 4 Elevens Warnings", "Custom Scoring On"))
@@ -414,14 +404,8 @@ Public Class GoForElevensTests
                         ExpectMessage(DialogResult.Yes, seen)
                         g.mnuClearHighScores.PerformClick()
                         Assert.Equal(Res.strHighScore & ": 100", g.lblHighScore.Text)
-                        Dim strPath = Environ("PATH")
-                        Environment.SetEnvironmentVariable("PATH", IO.Path.GetTempPath())
-                        Try
-                            ExpectMessage(DialogResult.OK, seen)
-                            g.mnuVisitTheHighScoreWebSite.PerformClick()
-                        Finally
-                            Environment.SetEnvironmentVariable("PATH", strPath)
-                        End Try
+                        ExpectMessage(DialogResult.OK, seen)
+                        WithoutBrowser(AddressOf g.mnuVisitTheHighScoreWebSite.PerformClick)
                         Expect(Of frmRegistration)(Sub(r) r.Close())
                         g.mnuRegistration.PerformClick()
                         Expect(Of frmRules)(Sub(r)

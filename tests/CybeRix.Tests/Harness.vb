@@ -124,6 +124,58 @@ Public Module Harness
         Assert.Equal(0, pending)
     End Sub
 
+    ''' <summary>Fails when the program logged an error.</summary>
+    Public Sub NoErrorLogged()
+        Using r As New IO.StreamReader(New IO.FileStream(g_strLogFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
+            Assert.DoesNotContain("Error in", r.ReadToEnd())
+        End Using
+    End Sub
+
+    ''' <summary>Answers the next options notice, its text going to seen.</summary>
+    Public Sub Notice(seen As List(Of String), Optional bDoNotShow As Boolean = False)
+        Expect(Of frmCustomizedOptions)(Sub(c)
+                                            seen.Add(c.lbInfo.Text)
+                                            c.chkDoNotShow.Checked = bDoNotShow
+                                            c.cmdOK.PerformClick()
+                                        End Sub)
+    End Sub
+
+    ''' <summary>Puts only a folder on the PATH whose xdg-open, when present, writes down the address it opens.</summary>
+    Public Function FakeBrowser(bPresent As Boolean) As String
+        Dim strDir = IO.Path.Combine(IO.Path.GetTempPath(), "cyberix-browser")
+        IO.Directory.CreateDirectory(strDir)
+        Dim strOpened = IO.Path.Combine(strDir, "opened.txt")
+        Dim strScript = IO.Path.Combine(strDir, "xdg-open")
+        IO.File.Delete(strOpened)
+        IO.File.Delete(strScript)
+        If bPresent Then
+            IO.File.WriteAllText(strScript, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & strOpened & """" & vbLf)
+            Process.Start("/bin/chmod", "+x " & strScript).WaitForExit()
+        End If
+        Environment.SetEnvironmentVariable("PATH", strDir)
+        Return strOpened
+    End Function
+
+    ''' <summary>Runs act with no web browser on the PATH.</summary>
+    Public Sub WithoutBrowser(act As Action)
+        Dim strPath = Environ("PATH")
+        Try
+            FakeBrowser(False)
+            act()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", strPath)
+        End Try
+    End Sub
+
+    ''' <summary>Waits until the file holds text, and returns it.</summary>
+    Public Function WaitForText(strFile As String) As String
+        Dim dEnd = Now.AddSeconds(5)
+        Do Until IO.File.Exists(strFile) AndAlso IO.File.ReadAllText(strFile) <> "" OrElse Now > dEnd
+            Pump(50)
+        Loop
+        Return IO.File.ReadAllText(strFile).Trim()
+    End Function
+
     ''' <summary>Answers the next file dialog of d as a user does: types the file name and clicks Open or Save.</summary>
     Public Sub AnswerFileDialog(d As FileDialog, strFile As String)
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance

@@ -34,9 +34,7 @@ Public Class PickAPairTests
         oMain.cmdPickAPair.PerformClick()
         Finish()
         If oError IsNot Nothing Then Throw New Exception("A step failed", oError)
-        Using r As New IO.StreamReader(New IO.FileStream(g_strLogFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
-            Assert.DoesNotContain("Error in", r.ReadToEnd())
-        End Using
+        NoErrorLogged()
         Return oGame
     End Function
 
@@ -343,11 +341,6 @@ Public Class PickAPairTests
     Public Sub GameOptionsApplyOnOkKeepOnCancelAndResetToDefaultAndWarnings()
         Dim oMain = StartMenu()
         Dim seen As New List(Of String)
-        Dim Notice = Sub(hide As Boolean) Expect(Of frmCustomizedOptions)(Sub(c)
-                                                                              seen.Add(c.lbInfo.Text)
-                                                                              c.chkDoNotShow.Checked = hide
-                                                                              c.cmdOK.PerformClick()
-                                                                          End Sub)
         Open(oMain, Sub(g)
                         Deal(g)
                         Assert.False(g.mnuGameOptions.Enabled)
@@ -359,7 +352,7 @@ Public Class PickAPairTests
                                                            o.cboScoreForBonus.Text = "40000"
                                                            o.cmdOK.PerformClick()
                                                        End Sub)
-                        Notice(True)
+                        Notice(seen, True)
                         g.mnuGameOptions.PerformClick()
                         Assert.Equal(90, g.TimerBar.Maximum)
                         Assert.Equal(Res.strMakeXForBonus1 & " 40,000 " & Res.strMakeXForBonus2, g.statusMakeBonus.Text)
@@ -389,7 +382,7 @@ Public Class PickAPairTests
                                                            Assert.Equal("3000 (" & Res.strDefault & ")", o.cboPairPoints.Text)
                                                            o.cmdOK.PerformClick()
                                                        End Sub)
-                        Notice(False)
+                        Notice(seen)
                         g.mnuGameOptions.PerformClick()
                         Assert.Equal(60, g.TimerBar.Maximum)
                         Assert.Equal("True", Setting("Pick a Pair Warnings", "Custom Scoring On"))
@@ -403,14 +396,8 @@ Public Class PickAPairTests
         Dim oMain = StartMenu()
         Dim seen As New List(Of String)
         Dim strPath = Environ("PATH")
-        Dim strDir = IO.Path.Combine(IO.Path.GetTempPath(), "pap-browser")
-        Dim strOpened = IO.Path.Combine(strDir, "opened.txt")
-        IO.Directory.CreateDirectory(strDir)
-        IO.File.Delete(strOpened)
-        IO.File.WriteAllText(IO.Path.Combine(strDir, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > """ & strOpened & """" & vbLf)
-        Process.Start("/bin/chmod", "+x " & IO.Path.Combine(strDir, "xdg-open")).WaitForExit()
+        Dim strOpened = FakeBrowser(True)
         Try
-            Environment.SetEnvironmentVariable("PATH", strDir)
             Open(oMain, Sub(g)
                             Deal(g)
                             Dim oBack = g.Deck1.Image
@@ -445,10 +432,7 @@ Public Class PickAPairTests
                             Expect(Of frmRegistration)(Sub(r) r.Close())
                             g.mnuRegistration.PerformClick()
                             g.mnuVisitTheHighScoreWebSite.PerformClick()
-                            Dim dEnd = Now.AddSeconds(5)
-                            Do Until IO.File.Exists(strOpened) OrElse Now > dEnd
-                                Pump(50)
-                            Loop
+                            WaitForText(strOpened)
                             EndGame(g)
                         End Sub)
         Finally

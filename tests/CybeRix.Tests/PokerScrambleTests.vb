@@ -65,12 +65,6 @@ Public Class PokerScrambleTests
         Return s
     End Function
 
-    Private Shared Sub NoErrorLogged()
-        Using r As New IO.StreamReader(New IO.FileStream(g_strLogFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
-            Assert.DoesNotContain("Error in", r.ReadToEnd())
-        End Using
-    End Sub
-
     <Fact>
     Public Sub OpenReadsWhatExitSaved()
         StartMenu().Close()
@@ -423,10 +417,8 @@ Public Class PokerScrambleTests
                 Assert.Contains("about", shown)
                 Assert.Contains(shown, Function(s) s.Contains("each lasting 70 seconds") And s.Contains("200,000 points") And s.Contains("Full House = 200"))
                 Assert.True(g.tmrGameTimer.Enabled)
-                If Not Split(Environ("PATH"), ":").Any(Function(d) d <> "" AndAlso IO.File.Exists(IO.Path.Combine(d, "xdg-open"))) Then
-                    ExpectMessage(DialogResult.OK, shown)
-                End If
-                g.mnuVisitTheHighScoreWebSite.PerformClick()
+                ExpectMessage(DialogResult.OK, shown)
+                WithoutBrowser(AddressOf g.mnuVisitTheHighScoreWebSite.PerformClick)
                 ExpectMessage(DialogResult.Yes)
             End Sub)
         Assert.StartsWith("ZalbeVan,", Setting("Poker Scramble High Scores", "High Score 0"))

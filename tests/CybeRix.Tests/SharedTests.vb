@@ -3,30 +3,6 @@ Imports System.Collections.Generic
 ''' <summary>The menu's own jobs, the trial check and the dialogs that every game shares.</summary>
 Public Class SharedTests
 
-    ''' <summary>Puts only a folder on the PATH whose xdg-open, when present, writes down the address it opens.</summary>
-    Private Function FakeBrowser(bPresent As Boolean) As String
-        Dim strDir = IO.Path.Combine(IO.Path.GetTempPath(), "cyberix-browser")
-        IO.Directory.CreateDirectory(strDir)
-        Dim strOpened = IO.Path.Combine(strDir, "opened.txt")
-        Dim strScript = IO.Path.Combine(strDir, "xdg-open")
-        IO.File.Delete(strOpened)
-        IO.File.Delete(strScript)
-        If bPresent Then
-            IO.File.WriteAllText(strScript, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & strOpened & """" & vbLf)
-            Process.Start("/bin/chmod", "+x " & strScript).WaitForExit()
-        End If
-        Environment.SetEnvironmentVariable("PATH", strDir)
-        Return strOpened
-    End Function
-
-    Private Function WaitForText(strFile As String) As String
-        Dim dEnd = Now.AddSeconds(5)
-        Do Until IO.File.Exists(strFile) AndAlso IO.File.ReadAllText(strFile) <> "" OrElse Now > dEnd
-            Pump(50)
-        Loop
-        Return IO.File.ReadAllText(strFile).Trim()
-    End Function
-
     <Fact>
     Public Sub MenuSmileyBlinksAndWebSiteOpensInTheBrowser()
         Dim oMain = StartMenu()

@@ -174,7 +174,7 @@ Public Class WordScrambleTests
                 Assert.Equal(Res.strTime & ": 0", g.lblTimeRemaining.Text)
                 Assert.Equal(Res.strReplayCMD, g.cmdPause.Text)
             End Sub)
-        Assert.DoesNotContain("Error in", IO.File.ReadAllText(g_strLogFilePath))
+        NoErrorLogged()
         oMain.Close()
     End Sub
 
@@ -288,7 +288,7 @@ Public Class WordScrambleTests
                 End Sub)
             Assert.Equal("CURRENT_PHRASE_NUMBER=3" & vbCrLf & "rainy day" & vbCrLf & "alarm clock" & vbCrLf & "cat nap" & vbCrLf,
                          IO.File.ReadAllText(strFile))
-            Assert.DoesNotContain("Error in", IO.File.ReadAllText(g_strLogFilePath))
+            NoErrorLogged()
         Finally
             IO.File.WriteAllText(strFile, strOld)
         End Try
@@ -466,17 +466,12 @@ Public Class WordScrambleTests
                     g.mnuClearHighScores.PerformClick()
                     Assert.Equal(Res.strHighScore & ": 100", g.lblHighScore.Text)
                     Assert.Equal("ZalbeVan, 4/3/2016, 100", GetSetting(g_strAppName, "Word Scramble High Scores", "High Score 0"))
-                    ' The page opens through xdg-open: a stand-in first on the PATH records the address.
-                    Dim strBin = IO.Path.Combine(IO.Path.GetTempPath(), "ws-bin")
-                    IO.Directory.CreateDirectory(strBin)
-                    IO.File.WriteAllText(strBin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > " & strBin & "/url" & vbLf)
-                    Process.Start("chmod", "+x " & strBin & "/xdg-open").WaitForExit()
+                    ' The page opens through xdg-open: a stand-in on the PATH records the address.
                     Dim strPath = Environ("PATH")
-                    Environment.SetEnvironmentVariable("PATH", strBin & ":" & strPath)
+                    Dim strOpened = FakeBrowser(True)
                     g.mnuVisitTheHighScoreWebSite.PerformClick()
                     Environment.SetEnvironmentVariable("PATH", strPath)
-                    Pump(1000)
-                    Assert.Contains("High%20Scores.htm", IO.File.ReadAllText(strBin & "/url"))
+                    Assert.Contains("High%20Scores.htm", WaitForText(strOpened))
                     Expect(Of frmRegistration)(Sub(r) r.Close())
                     g.mnuRegistration.PerformClick()
                     Expect(Of frmRules)(Sub(r)
@@ -498,7 +493,7 @@ Public Class WordScrambleTests
         Finally
             IO.File.WriteAllText(strFile, strOld)
         End Try
-        Assert.DoesNotContain("Error in", IO.File.ReadAllText(g_strLogFilePath))
+        NoErrorLogged()
         oMain.Close()
     End Sub
 
