@@ -44,63 +44,63 @@ Public Class clsBox
                 Select Case Color
                     Case ConstantsAndObjects.BoxColor.RedBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.RedGameBoxHighLited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.RedGameBoxHighLited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.RedGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.RedGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.GreenBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.GreenGameBoxHighLited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.GreenGameBoxHighLited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.GreenGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.GreenGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.BlueBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.BlueGameBoxHighLited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.BlueGameBoxHighLited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.BlueGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.BlueGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.YellowBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.YellowGameBoxHighLited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.YellowGameBoxHighLited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.YellowGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.YellowGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.MagentaBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.MagentaGameBoxHighlited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.MagentaGameBoxHighlited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.MagentaGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.MagentaGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.WhiteBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.WhiteGameBoxHighlited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.WhiteGameBoxHighlited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.WhiteGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.WhiteGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.CyanBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.CyanGameBoxHighlited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.CyanGameBoxHighlited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.CyanGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.CyanGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.OrangeBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.OrangeGameBoxHighlited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.OrangeGameBoxHighlited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.OrangeGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.OrangeGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.BlackBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.PukeGreenGameBoxHighlited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.PukeGreenGameBoxHighlited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.PukeGreenGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.PukeGreenGameBox, BoxSize)
                         End If
                     Case ConstantsAndObjects.BoxColor.BrownBox
                         If Highlite Then
-                            e.Graphics.DrawImage(My.Resources.BrownGameBoxHighlited, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.BrownGameBoxHighlited, BoxSize)
                         Else
-                            e.Graphics.DrawImage(My.Resources.BrownGameBox, Me.X, Me.Y, BoxSize, BoxSize)
+                            DrawTile(e.Graphics, My.Resources.BrownGameBox, BoxSize)
                         End If
                 End Select
             End If
@@ -114,6 +114,12 @@ Public Class clsBox
             ' Flushing at once keeps the message in the log even if the program ends soon after.
             ConstantsAndObjects.oLogWriter.Flush()
         End Try
+    End Sub
+
+    Private Sub DrawTile(ByVal g As System.Drawing.Graphics, ByVal img As System.Drawing.Image, ByVal BoxSize As Single)
+        Using img
+            g.DrawImage(img, Me.X, Me.Y, BoxSize, BoxSize)
+        End Using
     End Sub
     '*********************************************************************************
 End Class
