@@ -702,7 +702,7 @@ Module ConstantsAndObjects
     Public Aud_Plunk As String = "Aud_Plunk.wav"
     Public Aud_RoundOver As String = "Aud_RoundOver.wav"
     Public Aud_Slidedown As String = "Aud_Slidedown.wav"
-    Public Aud_Snap As String = "Aud_Snap"
+    Public Aud_Snap As String = "Aud_Snap.wav"
     Public Aud_Tick As String = "Aud_Tick.wav"
     Public Aud_Tone As String = "Aud_Tone.wav"
     Public Aud_TwentyOne As String = "Aud_TwentyOne.wav"
