@@ -67,6 +67,8 @@ Partial Public Class frm5Hand21
         Catch ex As System.Exception
             oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            GameOptions.Dispose()
         End Try
     End Sub
 #End Region
