@@ -521,7 +521,7 @@ Partial Class frm5Hand21
         Me.statusMakeBonus.BackColor = System.Drawing.SystemColors.Control
         Me.statusMakeBonus.Margin = New System.Windows.Forms.Padding(0, 3, 15, 2)
         Me.statusMakeBonus.Name = "statusMakeBonus"
-        Me.statusMakeBonus.Size = New System.Drawing.Size(intDefaultTimeBonusLow, 17)
+        Me.statusMakeBonus.Size = New System.Drawing.Size(100, 17)
         Me.statusMakeBonus.Text = "statusMakeBonus"
         '
         'statusCardTotald
@@ -2539,7 +2539,7 @@ Partial Class frm5Hand21
         Me.Deck0.Name = "Deck0"
         Me.Deck0.Size = New System.Drawing.Size(78, 109)
         Me.Deck0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.Deck0.TabIndex = intDefaultTimeBonusHigh
+        Me.Deck0.TabIndex = 300
         Me.Deck0.TabStop = False
         Me.Deck0.Visible = False
         '
