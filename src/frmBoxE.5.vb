@@ -71,7 +71,6 @@ Partial Public Class frmBoxE
             ' Must run after intBoxSize is known and before InitializeBoardArray, because the
             ' array is sized from intRows.
             CalculateRows() 'ChangeGridSize may have changed this, adjust the number of rows for the board size
-            lblGridSize.Text = My.Resources.strGridSize & ": " & intColumns.ToString() & " X " & intRows.ToString() & ", " & My.Resources.strPercentComplete & ": 0%"
 
             'Redimension and initialize the Game Board array for this round
             objGameBoard.InitializeBoardArray(intColumns - 1, intRows - 1, intBoxSize, intColorCount, intSpacing, intGroupSize)
@@ -110,6 +109,7 @@ Partial Public Class frmBoxE
                 End While
             End If
 
+            lblGridSize.Text = My.Resources.strGridSize & ": " & intColumns.ToString() & " X " & intRows.ToString() & ", " & My.Resources.strPercentComplete & ": 0%"
             'Position the score board
             lblGridSize.Top = PlayingSurface.Top + PlayingSurface.Height + 2
             ' The score board labels are placed only after the final surface size is known, so
@@ -538,10 +538,8 @@ Partial Public Class frmBoxE
             dlgSaveFile.FilterIndex = 1
             dlgSaveFile.Title = My.Resources.strSaveGame
             dlgSaveFile.InitialDirectory = sDir
-            ' The dialog's result is not checked; whether anything is written depends only on
-            ' FileName being set.
-            dlgSaveFile.ShowDialog()
-            If dlgSaveFile.FileName <> "" Then
+            ' A file is written only when the player confirms the dialog and FileName is set.
+            If dlgSaveFile.ShowDialog() = DialogResult.OK AndAlso dlgSaveFile.FileName <> "" Then
                 sDir = dlgSaveFile.FileName
                 ' False makes StreamWriter replace any existing file instead of adding to it.
                 Dim oSWriter As New StreamWriter(sDir, False)
