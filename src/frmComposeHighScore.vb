@@ -316,7 +316,7 @@ Public Class frmComposeHighScore
       ' For example, score 12500, name Ann, hometown Springfield, state Ohio and country USA gives
       ' "12,500 by Ann of Springfield, Ohio, USA". Empty hometown or country and the state "None"
       ' are each left out.
-      txtSample.Text = Format(Val(txtScore.Text), "###,###,###,##0") & " by " & txtName.Text
+      txtSample.Text = Format(GetValue(txtScore.Text), "###,###,###,##0") & " by " & txtName.Text
       If txtHomeTown.Text <> "" Then txtSample.Text = txtSample.Text & " of " & txtHomeTown.Text
       If cboState.Text <> "None" Then txtSample.Text = txtSample.Text & ", " & cboState.Text
       If txtCountry.Text <> "" Then txtSample.Text = txtSample.Text & ", " & txtCountry.Text
@@ -331,8 +331,8 @@ Public Class frmComposeHighScore
   End Sub
 
   ''' <summary>
-  ''' Returns 0 for an empty string, and also when conversion fails, because the Catch leaves the
-  ''' result at its default.
+  ''' Returns 0 for an empty string, and Long.MaxValue when conversion fails, so the Catch result
+  ''' is caught by the highest score check.
   ''' </summary>
   Private Function GetValue(ByVal Score As String) As Long
 
@@ -363,6 +363,7 @@ Public Class frmComposeHighScore
 
     Catch ex As Exception
 
+      GetValue = Long.MaxValue
       oLogWriter.WriteLine("Error in GetValue: " & ex.Message)
       oLogWriter.Flush()
 
