@@ -187,7 +187,7 @@ Partial Public Class frmCrazyForEights
             If GameDeck.CurrentCard.CardNumber < 41 Then
                 Deck12.Visible = True
             End If
-            If GameDeck.CurrentCard.CardNumber < intDefaultHighMoveTimerValue Then
+            If GameDeck.CurrentCard.CardNumber < 40 Then
                 Deck13.Visible = True
             End If
             If GameDeck.CurrentCard.CardNumber < 39 Then
