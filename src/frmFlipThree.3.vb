@@ -35,6 +35,8 @@ Partial Public Class frmFlipThree
         Catch excError As Exception
             ConstantsAndObjects.oLogWriter.WriteLine("Error in mnuAbout_Click: " & excError.Message)
             ConstantsAndObjects.oLogWriter.Flush()
+        Finally
+            frmNewAbout.Dispose()
         End Try
     End Sub
 
