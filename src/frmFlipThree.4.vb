@@ -109,7 +109,7 @@ Partial Public Class frmFlipThree
                 ' The whole file is read as one string and split on its first two commas. For
                 ' example, "-0.5,-0.25,-0.75" gives dRnd1Seed -0.5, leaves "-0.25,-0.75", then
                 ' gives dRnd2Seed -0.25. The rest, together with the line break written on save,
-                ' goes to dRnd3Seed through implicit conversion. With no comma, InStr returns 0
+                ' goes to dRnd3Seed, the parse ignoring the trailing whitespace. With no comma, InStr returns 0
                 ' and Left gets a length of -1, which throws. That error is caught and logged, and
                 ' bOpenedSavedGame keeps its old value.
                 myStream = New IO.StreamReader(dlgOpenFile.FileName)
@@ -118,15 +118,15 @@ Partial Public Class frmFlipThree
                 dlgOpenFile.Dispose()
                 'Parse the incoming String into the random seeds
                 '   Get the first Random seed value from the String
-                dRnd1Seed = VB.Left(inString, InStr(inString, ",") - 1)
+                dRnd1Seed = Double.Parse(VB.Left(inString, InStr(inString, ",") - 1), Globalization.CultureInfo.InvariantCulture)
                 '   Shave off the used portion of the in String
                 inString = Mid(inString, InStr(inString, ",") + 1)
                 '   Get the next Random seed value from the String
-                dRnd2Seed = VB.Left(inString, InStr(inString, ",") - 1)
+                dRnd2Seed = Double.Parse(VB.Left(inString, InStr(inString, ",") - 1), Globalization.CultureInfo.InvariantCulture)
                 '   Shave off the used portion of the in String
                 inString = Mid(inString, InStr(inString, ",") + 1)
                 '   Get the last Random seed value from the String
-                dRnd3Seed = inString
+                dRnd3Seed = Double.Parse(inString, Globalization.CultureInfo.InvariantCulture)
 
                 ' This flag stays set until TakeScore ends the game. Until then every round start
                 ' takes its seed from the loaded values.
@@ -164,6 +164,7 @@ Partial Public Class frmFlipThree
             dlgSaveFile.FilterIndex = 1
             dlgSaveFile.Title = My.Resources.strSaveGame
             dlgSaveFile.InitialDirectory = myPath
+            dlgSaveFile.FileName = ""
             ' The dialog result is not checked here. Whether anything is written depends only on
             ' FileName.
             dlgSaveFile.ShowDialog()
@@ -174,7 +175,7 @@ Partial Public Class frmFlipThree
                 ' False overwrites an existing file rather than appending to it, so each file
                 ' holds exactly one seed line.
                 myStream = New IO.StreamWriter(myPath, False)
-                myStream.WriteLine(dRnd1Seed.ToString & "," & dRnd2Seed.ToString & "," & dRnd3Seed.ToString)
+                myStream.WriteLine(dRnd1Seed.ToString(Globalization.CultureInfo.InvariantCulture) & "," & dRnd2Seed.ToString(Globalization.CultureInfo.InvariantCulture) & "," & dRnd3Seed.ToString(Globalization.CultureInfo.InvariantCulture))
                 myStream.Flush()
                 myStream.Close()
             End If
