@@ -460,8 +460,7 @@ Partial Public Class frmFlipThree
         ' Records the pause state before any change, so the game is resumed at the end only if
         ' this handler paused it.
         Dim bWasPaused = bGamePaused
-        ' The options dialog is created before the Try block. It is not disposed in the code shown
-        ' here.
+        ' The options dialog is created before the Try block and disposed in the Finally block.
         Dim frmOptions As New frmFlipThreeOptions
 
         Try
@@ -512,6 +511,7 @@ Partial Public Class frmFlipThree
                         ' settings has its own key.
                         SaveSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    l_Form.Dispose()
                 End If
             Else
                 ' When the settings match the defaults, a separate notice is shown once,
@@ -523,6 +523,7 @@ Partial Public Class frmFlipThree
                     If l_Form.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "Custom Scoring Off", CStr(False))
                     End If
+                    l_Form.Dispose()
                 End If
             End If
 
@@ -535,6 +536,8 @@ Partial Public Class frmFlipThree
         Catch ex As Exception
             oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            frmOptions.Dispose()
         End Try
 
     End Sub
