@@ -282,12 +282,13 @@ Partial Public Class frmFlipThree
                 ' SaveSetting. It defaults to True, so the warning shows until the player ticks
                 ' the checkbox not to see it again.
                 If GetSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "No Legal Moves Remain", CStr(True)) Then
-                    Dim frmCustForm As New frmCustomizedOptions
-                    frmCustForm.lbInfo.Text = My.Resources.strThereAreNoLegalMovesRemaining
-                    frmCustForm.ShowDialog()
-                    If frmCustForm.chkDoNotShow.Checked Then
-                        SaveSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "No Legal Moves Remain", CStr(False))
-                    End If
+                    Using frmCustForm As New frmCustomizedOptions
+                        frmCustForm.lbInfo.Text = My.Resources.strThereAreNoLegalMovesRemaining
+                        frmCustForm.ShowDialog()
+                        If frmCustForm.chkDoNotShow.Checked Then
+                            SaveSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "No Legal Moves Remain", CStr(False))
+                        End If
+                    End Using
                 End If
 
                 ' TakeScore runs whether or not the warning was shown.
