@@ -11,6 +11,7 @@ Partial Public Class frmFlipThree
             ' not return until the drop ends, and the drop target's DragDrop handler runs inside
             ' this call.
             sender.DoDragDrop(sender.Image, DragDropEffects.Move)
+            bMouseIsDown = False
         End If
     End Sub
 
