@@ -104,9 +104,9 @@ Partial Public Class frmGoForElevens
     ''' </summary>
     Private Sub Deck_MouseEnter(sender As Object, e As EventArgs) Handles Deck28.MouseEnter
         Try
-            ' The hand appears only while the current card number is below 51. Any number of 51 or
+            ' The hand appears only while the current card number is below 52. Any number of 52 or
             ' more leaves the default cursor.
-            If GameDeck.CurrentCard.CardNumber < 51 And Not bGamePaused Then
+            If GameDeck.CurrentCard.CardNumber < 52 And Not bGamePaused Then
                 sender.cursor = Cursors.Hand
             Else
                 Deck28.Cursor = Cursors.Default
