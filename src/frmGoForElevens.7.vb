@@ -269,13 +269,14 @@ Partial Public Class frmGoForElevens
             ' the user has already turned it off.
             If Not CheckForDefaultSettings() Then
                 If GetSetting("ZalbeVan's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring On", CStr(True)) Then
-                    Dim dlg As New frmCustomizedOptions
+                    Using dlg As New frmCustomizedOptions
 
-                    dlg.lbInfo.Text = My.Resources.strWarningCustomOptions
-                    dlg.ShowDialog()
-                    ' Saving False stops the warning for later sessions, because the check above
-                    ' reads this key with True as its default.
-                    If dlg.chkDoNotShow.Checked = True Then SaveSetting("ZalbeVan's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring On", CStr(False))
+                        dlg.lbInfo.Text = My.Resources.strWarningCustomOptions
+                        dlg.ShowDialog()
+                        ' Saving False stops the warning for later sessions, because the check above
+                        ' reads this key with True as its default.
+                        If dlg.chkDoNotShow.Checked = True Then SaveSetting("ZalbeVan's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring On", CStr(False))
+                    End Using
                 End If
             End If
         Catch ex As Exception
