@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Globalization
 Imports CybeRix.ConstantsAndObjects
 
 Partial Public Class frmGoForElevens
@@ -181,17 +182,15 @@ Partial Public Class frmGoForElevens
             dlgSaveFile.FilterIndex = 1
             dlgSaveFile.Title = My.Resources.strSaveGame
             dlgSaveFile.InitialDirectory = strPathName
-            dlgSaveFile.ShowDialog()
-            ' The write happens only when the dialog has a file name; the dialog's result itself
-            ' is not checked.
-            If dlgSaveFile.FileName <> "" Then
+            ' The write happens only when the dialog returns OK and has a file name.
+            If dlgSaveFile.ShowDialog() = DialogResult.OK And dlgSaveFile.FileName <> "" Then
                 strPathName = dlgSaveFile.FileName
                 ' Passing False overwrites any existing file rather than appending to it, so each
                 ' save file holds exactly one line.
                 sw = New StreamWriter(strPathName, False)
                 ' The format is one line with three comma-separated seeds, which is the layout
                 ' mnuOpenFile_Click parses field by field.
-                sw.WriteLine(dRnd1Seed.ToString & "," & dRnd2Seed.ToString & "," & dRnd3Seed.ToString)
+                sw.WriteLine(dRnd1Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd2Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd3Seed.ToString(CultureInfo.InvariantCulture))
                 sw.Flush()
                 sw.Close()
             End If
@@ -235,14 +234,14 @@ Partial Public Class frmGoForElevens
                 sr.Close()
                 dlgOpenFile.Dispose()
                 ' Sets delimited variables with saved values.
-                dRnd1Seed = CDbl(Microsoft.VisualBasic.Left(strCurrentLine, InStr(strCurrentLine, ",") - 1))
+                dRnd1Seed = Double.Parse(Microsoft.VisualBasic.Left(strCurrentLine, InStr(strCurrentLine, ",") - 1), CultureInfo.InvariantCulture)
                 ' Each pass drops the first field and its comma; for example, "0.5,0.25,0.75"
                 ' gives 0.5, then "0.25,0.75" gives 0.25, and the remaining "0.75" becomes the
                 ' third seed.
                 strCurrentLine = Mid(strCurrentLine, InStr(strCurrentLine, ",") + 1)
-                dRnd2Seed = CDbl(Microsoft.VisualBasic.Left(strCurrentLine, InStr(strCurrentLine, ",") - 1))
+                dRnd2Seed = Double.Parse(Microsoft.VisualBasic.Left(strCurrentLine, InStr(strCurrentLine, ",") - 1), CultureInfo.InvariantCulture)
                 strCurrentLine = Mid(strCurrentLine, InStr(strCurrentLine, ",") + 1)
-                dRnd3Seed = CDbl(strCurrentLine)
+                dRnd3Seed = Double.Parse(strCurrentLine, CultureInfo.InvariantCulture)
 
                 ' This flag is set only after all three seeds parse, so a malformed file raises an
                 ' exception that the Catch logs, and the flag is not set.
