@@ -2065,7 +2065,7 @@ Partial Class frmGoForElevens
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Upcard28.BackColor = System.Drawing.Color.Transparent
-        Me.Upcard28.Location = New System.Drawing.Point(515, 423)
+        Me.Upcard28.Location = New System.Drawing.Point(521, 423)
         Me.Upcard28.MaximumSize = New System.Drawing.Size(110, 150)
         Me.Upcard28.MinimumSize = New System.Drawing.Size(78, 109)
         Me.Upcard28.Name = "Upcard28"
@@ -2081,7 +2081,7 @@ Partial Class frmGoForElevens
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Upcard29.BackColor = System.Drawing.Color.Transparent
-        Me.Upcard29.Location = New System.Drawing.Point(521, 423)
+        Me.Upcard29.Location = New System.Drawing.Point(525, 423)
         Me.Upcard29.MaximumSize = New System.Drawing.Size(110, 150)
         Me.Upcard29.MinimumSize = New System.Drawing.Size(78, 109)
         Me.Upcard29.Name = "Upcard29"
