@@ -37,6 +37,7 @@ Public Class frmHighScores
                     Exit For
                 End If
             Next
+            If Not MyLVItem.Selected Then Exit Sub
             If Strings.Right(MyLVItem.SubItems(1).Text, 1) = "*" Then
                 MsgBox(My.Resources.strSorryCustomizedScoreTryAgain, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, strCurrentGameName)
             Else
