@@ -18,8 +18,10 @@ Public Class frmMain
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        oLogWriter.WriteLine("End Log: " & Now.ToShortDateString & " " & Now.ToShortTimeString)
-        oLogWriter.Flush()
+        If oLogWriter IsNot Nothing Then
+            oLogWriter.WriteLine("End Log: " & Now.ToShortDateString & " " & Now.ToShortTimeString)
+            oLogWriter.Flush()
+        End If
 
     End Sub
 
@@ -119,8 +121,10 @@ Public Class frmMain
         Catch Excep As Exception
             ' Any exception skips the rest of the setup, including the product code and the
             ' registration label. The message is flushed at once, as the writer stays open.
-            oLogWriter.WriteLine("Error in Main_Load: " & Excep.Message)
-            oLogWriter.Flush()
+            If oLogWriter IsNot Nothing Then
+                oLogWriter.WriteLine("Error in Main_Load: " & Excep.Message)
+                oLogWriter.Flush()
+            End If
         End Try
     End Sub
 
