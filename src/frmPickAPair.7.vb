@@ -357,6 +357,7 @@ Partial Public Class frmPickAPair
         FieldCard2.Tag = ""
         FieldCard3.Tag = ""
         FieldCard4.Tag = ""
+        FieldCard5.Tag = ""
         FieldCard6.Tag = ""
         FieldCard7.Tag = ""
         FieldCard8.Tag = ""
