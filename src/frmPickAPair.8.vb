@@ -2,6 +2,7 @@ Option Explicit On
 
 Imports System.Windows.Forms
 Imports System.IO
+Imports System.Globalization
 
 Partial Public Class frmPickAPair
   Inherits System.Windows.Forms.Form
@@ -71,9 +72,9 @@ Partial Public Class frmPickAPair
         strFile = dlgSaveFile.FileName
         ' False means an existing file of the same name is overwritten, not appended to.
         oStreamWriter = New StreamWriter(strFile, False)
-        oStreamWriter.WriteLine(dRnd1Seed.ToString & "," & _
-                              dRnd2Seed.ToString & "," & _
-                              dRnd3Seed.ToString)
+        oStreamWriter.WriteLine(dRnd1Seed.ToString(CultureInfo.InvariantCulture) & "," & _
+                              dRnd2Seed.ToString(CultureInfo.InvariantCulture) & "," & _
+                              dRnd3Seed.ToString(CultureInfo.InvariantCulture))
 
         'Close file.
         oStreamWriter.Flush()
@@ -124,13 +125,13 @@ Partial Public Class frmPickAPair
 
 
         'Get Rnd Seeds
-        dRnd1Seed = CDbl(Microsoft.VisualBasic.Left(strFile, InStr(strFile, ",") - 1))
+        dRnd1Seed = Double.Parse(Microsoft.VisualBasic.Left(strFile, InStr(strFile, ",") - 1), CultureInfo.InvariantCulture)
         ' This cuts off the first seed and its comma. For 0.25,0.5,0.75 the first seed became 0.25
         ' and 0.5,0.75 remains. The next two lines take 0.5 and leave 0.75 for the third seed.
         strFile = Mid(strFile, InStr(strFile, ",") + 1)
-        dRnd2Seed = CDbl(Microsoft.VisualBasic.Left(strFile, InStr(strFile, ",") - 1))
+        dRnd2Seed = Double.Parse(Microsoft.VisualBasic.Left(strFile, InStr(strFile, ",") - 1), CultureInfo.InvariantCulture)
         strFile = Mid(strFile, InStr(strFile, ",") + 1)
-        dRnd3Seed = CDbl(strFile)
+        dRnd3Seed = Double.Parse(strFile, CultureInfo.InvariantCulture)
 
         ' This is reached only when all three conversions succeed. A missing comma (InStr gives 0,
         ' so Left gets length -1) or non-numeric text throws first, and the catch logs it without
