@@ -45,6 +45,11 @@ Partial Public Class frmPokerScramble
         Try
             ' While paused, every board click is ignored before any counter or card changes.
             If bGamePaused Then Exit Sub
+            ' If the deck is exhausted and no card is left to place, beep and exit...
+            If intCurrentUpCardCount = 0 And GameDeck.CurrentCard.CardNumber = 52 And UpCard1.Tag = "" Then
+                If g_bPlaySounds Then Beep()
+                Exit Sub
+            End If
             ' If they have already made too many overwrites, beep and exit...
             If intOverwrites = intAllowedOverwrites And sender.tag <> "" Then
                 ' A non-empty Tag means the clicked slot already holds a card, so the click is an
@@ -89,9 +94,14 @@ Partial Public Class frmPokerScramble
             Else
                 ' If there are no more cards in the bottom pile...
                 If GameDeck.CurrentCard.CardNumber = 52 Then
-                    ' With no waiting cards and the deck exhausted, the up card shows the empty
-                    ' image and the clicked slot is not filled.
+                    ' With no waiting cards and the deck exhausted, the last up card fills the
+                    ' clicked slot and the up card then shows the empty image.
+                    If g_bPlaySounds Then MyAPI.sndPlaySound(Aud_DealOne, 1)
+                    sender.Image = UpCard1.Image
+                    sender.Tag = UpCard1.Tag
+                    PopulateBoardArray(sender)
                     UpCard1.Image = My.Resources.PhydeauxEmpty
+                    UpCard1.Tag = ""
                 Else
                     ' Lastly, there are cards in the deck remaining to be dealt...
                     ' First lets check to make sure they havent reached the end of the deck...
