@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Globalization
 Partial Public Class frmPokerScramble
 	Inherits System.Windows.Forms.Form
 
@@ -18,14 +19,13 @@ Partial Public Class frmPokerScramble
 			dlgSaveFile.FilterIndex = 1
 			dlgSaveFile.Title = My.Resources.strSaveGame
 			dlgSaveFile.InitialDirectory = strPath
-			dlgSaveFile.ShowDialog()
-			' A file is written only when the dialog holds a file name.
-			If dlgSaveFile.FileName <> "" Then
+			' A file is written only when the dialog is confirmed and holds a file name.
+			If dlgSaveFile.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso dlgSaveFile.FileName <> "" Then
 				strPath = dlgSaveFile.FileName
 				'Open file for writing
 				frmWrite = New StreamWriter(strPath, False)
 				' Write Seed information
-				frmWrite.WriteLine(dRnd1Seed.ToString & "," & dRnd2Seed.ToString & "," & dRnd3Seed.ToString)
+				frmWrite.WriteLine(dRnd1Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd2Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd3Seed.ToString(CultureInfo.InvariantCulture))
 				' The writer is flushed and closed before the dialog is disposed, so the single
 				' seed record reaches disk. For seeds 0.25, 0.5 and 0.75 the line reads
 				' 0.25,0.5,0.75.
@@ -74,11 +74,11 @@ Partial Public Class frmPokerScramble
 				' after that comma. The same is done for seed 2, and whatever remains becomes seed
 				' 3. For 0.25,0.5,0.75 this gives 0.25, 0.5 and 0.75. If there is no comma, InStr
 				' returns 0 and Left gets a length of -1, so it throws and the error is logged.
-				dRnd1Seed = CDbl(Strings.Left(strLine, InStr(strLine, ",") - 1))
+				dRnd1Seed = Double.Parse(Strings.Left(strLine, InStr(strLine, ",") - 1), CultureInfo.InvariantCulture)
 				strLine = Mid(strLine, InStr(strLine, ",") + 1)
-				dRnd2Seed = CDbl(Strings.Left(strLine, InStr(strLine, ",") - 1))
+				dRnd2Seed = Double.Parse(Strings.Left(strLine, InStr(strLine, ",") - 1), CultureInfo.InvariantCulture)
 				strLine = Mid(strLine, InStr(strLine, ",") + 1)
-				dRnd3Seed = CDbl(strLine)
+				dRnd3Seed = Double.Parse(strLine, CultureInfo.InvariantCulture)
 				' Reached only when all three conversions succeed. A failure part way leaves the
 				' earlier seeds already overwritten and this flag unchanged.
 				bOpenedSavedGame = True
