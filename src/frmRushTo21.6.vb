@@ -485,7 +485,7 @@ Partial Public Class frmRushTo21
             If GameDeck.CurrentCard.CardNumber < 13 Then Deck40.Visible = True
             If GameDeck.CurrentCard.CardNumber < 12 Then Deck41.Visible = True
             If GameDeck.CurrentCard.CardNumber < 11 Then Deck42.Visible = True
-            If GameDeck.CurrentCard.CardNumber < intDefaultTwentyOneTimer Then Deck43.Visible = True
+            If GameDeck.CurrentCard.CardNumber < 10 Then Deck43.Visible = True
             If GameDeck.CurrentCard.CardNumber < 9 Then Deck44.Visible = True
             If GameDeck.CurrentCard.CardNumber < 8 Then Deck45.Visible = True
             If GameDeck.CurrentCard.CardNumber < 7 Then Deck46.Visible = True
