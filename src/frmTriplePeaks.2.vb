@@ -157,12 +157,14 @@ Partial Public Class frmTriplePeaks
                     If frmCustom.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Triple Peaks Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    frmCustom.Dispose()
                 End If
             End If
             Cursor = Cursors.Default
         Catch ex As Exception
             oLogWriter.WriteLine("Error in frmTriplePeaks_Load: " & ex.Message)
             oLogWriter.Flush()
+            Cursor = Cursors.Default
         End Try
     End Sub
     ''' <summary>
