@@ -653,6 +653,7 @@ Partial Public Class frmTriplePeaks
                     If frmWarn.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Triple Peaks Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    frmWarn.Dispose()
                 End If
             Else
                 ' check to see if we want to even show this warning
@@ -663,6 +664,7 @@ Partial Public Class frmTriplePeaks
                     If frmReset.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Triple Peaks Warnings", "Custom Scoring Off", CStr(False))
                     End If
+                    frmReset.Dispose()
                 End If
             End If
             ' Resumes only a game that was running and unpaused when the menu was clicked. A game
@@ -671,6 +673,8 @@ Partial Public Class frmTriplePeaks
         Catch ex As Exception
             ConstantsAndObjects.oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             ConstantsAndObjects.oLogWriter.Flush()
+        Finally
+            frmTP.Dispose()
         End Try
     End Sub
 
