@@ -237,7 +237,7 @@ Partial Public Class frmTriplePeaks
             dlgSaveFile.FilterIndex = 1
             dlgSaveFile.Title = My.Resources.strSaveGame
             dlgSaveFile.InitialDirectory = strPath
-            dlgSaveFile.ShowDialog()
+            If dlgSaveFile.ShowDialog() <> DialogResult.OK Then dlgSaveFile.FileName = ""
             ' Only the three random seeds are saved, on one line separated by commas. Reopening
             ' re-creates the same deal from those seeds, not the state of a game in progress.
             ' False for append overwrites any existing file.
