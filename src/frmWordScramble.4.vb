@@ -438,19 +438,22 @@ Partial Public Class frmWordScramble
                 ' calls that follow.
                 oFileNum = FreeFile()
                 FileOpen(CType(oFileNum, Integer), dlgOpenFile.FileName, OpenMode.Input)
-                ' Lines are read in the order they were saved: three seeds converted to Double,
-                ' then phrase and topic pairs. If the file has fewer lines, LineInput throws and
-                ' the error is logged, and fields read before that point keep their new values.
-                dRnd1Seed = CType(LineInput(CType(oFileNum, Integer)), Double)
-                dRnd2Seed = CType(LineInput(CType(oFileNum, Integer)), Double)
-                dRnd3Seed = CType(LineInput(CType(oFileNum, Integer)), Double)
-                strPhrase1 = LineInput(CType(oFileNum, Integer))
-                strTopic1 = LineInput(CType(oFileNum, Integer))
-                strPhrase2 = LineInput(CType(oFileNum, Integer))
-                strTopic2 = LineInput(CType(oFileNum, Integer))
-                strPhrase3 = LineInput(CType(oFileNum, Integer))
-                strTopic3 = LineInput(CType(oFileNum, Integer))
-                FileClose(CType(oFileNum, Integer))
+                Try
+                    ' Lines are read in the order they were saved: three seeds converted to Double,
+                    ' then phrase and topic pairs. If the file has fewer lines, LineInput throws and
+                    ' the error is logged, and fields read before that point keep their new values.
+                    dRnd1Seed = CType(LineInput(CType(oFileNum, Integer)), Double)
+                    dRnd2Seed = CType(LineInput(CType(oFileNum, Integer)), Double)
+                    dRnd3Seed = CType(LineInput(CType(oFileNum, Integer)), Double)
+                    strPhrase1 = LineInput(CType(oFileNum, Integer))
+                    strTopic1 = LineInput(CType(oFileNum, Integer))
+                    strPhrase2 = LineInput(CType(oFileNum, Integer))
+                    strTopic2 = LineInput(CType(oFileNum, Integer))
+                    strPhrase3 = LineInput(CType(oFileNum, Integer))
+                    strTopic3 = LineInput(CType(oFileNum, Integer))
+                Finally
+                    FileClose(CType(oFileNum, Integer))
+                End Try
                 ' The flag is set only after all nine lines are read, so a failed read leaves it
                 ' unchanged.
                 bOpenedSavedGame = True
