@@ -44,7 +44,7 @@ Partial Class frmWordScramble
                     Loop
                     ' A letter in the last column followed by a letter in the next row's first
                     ' column means a word straddles the row boundary.
-                    If Mid$(strGamePhrase, burptses + 1, 1) <> " " And Mid$(strGamePhrase, burptses + 2, 1) <> " " Then
+                    If Mid$(strGamePhrase, burptses + 1, 1) <> " " And Mid$(strGamePhrase, burptses + 2, 1) <> " " And Len(strGamePhrase) > burptses + 1 Then
                         ' Walks forward one match at a time so spaceIndex ends on the last space
                         ' within the first burptses characters.
                         Do While InStr(CInt(spaceIndex) + 1, Strings.Left(strGamePhrase, burptses), " ", 1) <> 0
@@ -145,7 +145,7 @@ Partial Class frmWordScramble
                 End If
                 ' Only characters outside the letter range get their text written here, so
                 ' punctuation shows at once while letter tiles keep their existing text.
-                If Asc(letter.ToUpper) < 65 Or Asc(letter.ToUpper) > 91 Then
+                If Asc(letter.ToUpper) < 65 Or Asc(letter.ToUpper) > 90 Then
                     alblPhraseLabels(count).Text = letter.ToUpper
                 End If
             Next count
@@ -168,6 +168,7 @@ Partial Class frmWordScramble
             ' times 2 / 250 = 40. A count of zero makes this line throw, so the Catch returns
             ' False.
             lMaximumValue = CLng(Int(100000 / intGamePhraseLength) * 2 / 250)
+            ShowPhrase = True
 
         Catch ex As Exception
             ShowPhrase = False
