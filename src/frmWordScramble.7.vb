@@ -169,6 +169,8 @@ Partial Public Class frmWordScramble
 		Catch ex As Exception
 			oLogWriter.WriteLine("Error in mnuRules_Click: " & ex.Message)
 			oLogWriter.Flush()
+		Finally
+			rule.Dispose()
 		End Try
 
 	End Sub
