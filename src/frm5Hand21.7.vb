@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Globalization
 
 Partial Public Class frm5Hand21
     Inherits System.Windows.Forms.Form
@@ -564,15 +565,15 @@ Partial Public Class frm5Hand21
                 ' than three commas, InStr returns 0, Left is given -1 and throws. The exception
                 ' is logged, some seeds may already have been overwritten, and bOpenedSavedGame
                 ' stays as it was.
-                dRnd1Seed = Strings.Left(strSegment, InStr(strSegment, ",") - 1)
+                dRnd1Seed = Double.Parse(Strings.Left(strSegment, InStr(strSegment, ",") - 1), CultureInfo.InvariantCulture)
                 strSegment = Mid(strSegment, InStr(strSegment, ",") + 1)
-                dRnd2Seed = Strings.Left(strSegment, InStr(strSegment, ",") - 1)
+                dRnd2Seed = Double.Parse(Strings.Left(strSegment, InStr(strSegment, ",") - 1), CultureInfo.InvariantCulture)
                 strSegment = Mid(strSegment, InStr(strSegment, ",") + 1)
-                dRnd3Seed = Strings.Left(strSegment, InStr(strSegment, ",") - 1)
+                dRnd3Seed = Double.Parse(Strings.Left(strSegment, InStr(strSegment, ",") - 1), CultureInfo.InvariantCulture)
                 strSegment = Mid(strSegment, InStr(strSegment, ",") + 1)
                 ' The fourth seed takes everything left, including the line break from WriteLine.
-                ' The load succeeds only if assigning that text to dRnd4Seed converts it.
-                dRnd4Seed = strSegment
+                ' The load succeeds only if that text parses as a number.
+                dRnd4Seed = Double.Parse(strSegment, CultureInfo.InvariantCulture)
                 bOpenedSavedGame = True
             End If
         Catch ex As Exception
@@ -607,7 +608,7 @@ Partial Public Class frm5Hand21
                 ' The writer was opened with append set to False, so an existing file is replaced
                 ' by this single line. The order of the seeds must match the order the open
                 ' handler parses them in.
-                objWriter.WriteLine(dRnd1Seed.ToString & "," & CStr(dRnd2Seed) & "," & CStr(dRnd3Seed) & "," & CStr(dRnd4Seed))
+                objWriter.WriteLine(dRnd1Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd2Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd3Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd4Seed.ToString(CultureInfo.InvariantCulture))
                 objWriter.Flush()
                 objWriter.Close()
             End If

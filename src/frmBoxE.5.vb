@@ -1,6 +1,7 @@
 Option Explicit On
 
 Imports System.IO
+Imports System.Globalization
 
 Partial Public Class frmBoxE
     Inherits System.Windows.Forms.Form
@@ -545,12 +546,12 @@ Partial Public Class frmBoxE
                 Dim oSWriter As New StreamWriter(sDir, False)
                 ' Each seed uses Double.ToString, and they are joined in order from 1 to 30 with
                 ' commas between them.
-                oSWriter.WriteLine(dRnd1Seed.ToString() & "," & dRnd2Seed.ToString() & "," & dRnd3Seed.ToString() & "," & dRnd4Seed.ToString() & "," & dRnd5Seed.ToString() & "," &
-                dRnd6Seed.ToString() & "," & dRnd7Seed.ToString() & "," & dRnd8Seed.ToString() & "," & dRnd9Seed.ToString() & "," & dRnd10Seed.ToString() & "," &
-                dRnd11Seed.ToString() & "," & dRnd12Seed.ToString() & "," & dRnd13Seed.ToString() & "," & dRnd14Seed.ToString() & "," & dRnd15Seed.ToString() & "," &
-                dRnd16Seed.ToString() & "," & dRnd17Seed.ToString() & "," & dRnd18Seed.ToString() & "," & dRnd19Seed.ToString() & "," & dRnd20Seed.ToString() & "," &
-                dRnd21Seed.ToString() & "," & dRnd22Seed.ToString() & "," & dRnd23Seed.ToString() & "," & dRnd24Seed.ToString() & "," & dRnd25Seed.ToString() & "," &
-                dRnd26Seed.ToString() & "," & dRnd27Seed.ToString() & "," & dRnd28Seed.ToString() & "," & dRnd29Seed.ToString() & "," & dRnd30Seed.ToString())
+                oSWriter.WriteLine(dRnd1Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd2Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd3Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd4Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd5Seed.ToString(CultureInfo.InvariantCulture) & "," &
+                dRnd6Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd7Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd8Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd9Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd10Seed.ToString(CultureInfo.InvariantCulture) & "," &
+                dRnd11Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd12Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd13Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd14Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd15Seed.ToString(CultureInfo.InvariantCulture) & "," &
+                dRnd16Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd17Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd18Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd19Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd20Seed.ToString(CultureInfo.InvariantCulture) & "," &
+                dRnd21Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd22Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd23Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd24Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd25Seed.ToString(CultureInfo.InvariantCulture) & "," &
+                dRnd26Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd27Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd28Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd29Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd30Seed.ToString(CultureInfo.InvariantCulture))
                 oSWriter.Flush()
                 oSWriter.Close()
             End If

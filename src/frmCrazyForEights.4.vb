@@ -1,6 +1,7 @@
 Imports Microsoft.VisualBasic.Interaction
 Imports System.Math
 Imports System.IO
+Imports System.Globalization
 Imports System.Threading
 
 Partial Public Class frmCrazyForEights
@@ -356,19 +357,19 @@ Partial Public Class frmCrazyForEights
                 dlgOpenFile.Dispose()
 
                 'Parse and assign the RND seeds
-                dRnd1Seed = CDbl(Strings.Left(strFileContents, InStr(strFileContents, ",") - 1))
+                dRnd1Seed = Double.Parse(Strings.Left(strFileContents, InStr(strFileContents, ",") - 1), CultureInfo.InvariantCulture)
                 ' The file holds one line, "seed1,seed2,seed3". The text before the first comma
                 ' becomes dRnd1Seed and the rest is kept; for example, "-0.5,0.25,0.75" leaves
                 ' "0.25,0.75". If no comma is found, InStr returns 0 and Left gets a length of -1
                 ' and throws, so a malformed file is only logged.
                 strFileContents = Mid(strFileContents, InStr(strFileContents, ",") + 1)
 
-                dRnd2Seed = CDbl(Strings.Left(strFileContents, InStr(strFileContents, ",") - 1))
+                dRnd2Seed = Double.Parse(Strings.Left(strFileContents, InStr(strFileContents, ",") - 1), CultureInfo.InvariantCulture)
                 ' After this second cut only the third value remains, still followed by the saved
                 ' line break.
                 strFileContents = Mid(strFileContents, InStr(strFileContents, ",") + 1)
 
-                dRnd3Seed = CDbl(strFileContents)
+                dRnd3Seed = Double.Parse(strFileContents, CultureInfo.InvariantCulture)
 
                 ' The flag is set last, only once all three seeds have parsed. A failure partway
                 ' through can leave dRnd1Seed or dRnd2Seed already overwritten while the flag
@@ -438,7 +439,7 @@ Partial Public Class frmCrazyForEights
                 outfile = New StreamWriter(strFile, False)
 
                 'Format the RND seeds
-                strLine = dRnd1Seed.ToString & "," & dRnd2Seed.ToString & "," & dRnd3Seed.ToString
+                strLine = dRnd1Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd2Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd3Seed.ToString(CultureInfo.InvariantCulture)
                 ' For seeds -0.5, 0.25 and 0.75 the line is "-0.5,0.25,0.75". The order must stay
                 ' in step with the parse in mnuOpenFile_Click.
                 outfile.WriteLine(strLine)

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Globalization
 Imports System.Windows.Forms
 Imports Functions_Library.MyAPI
 
@@ -37,13 +38,13 @@ Partial Public Class frmRushTo21
                     ' of -1, which throws. The catch then logs the error, and any seeds assigned
                     ' before that point keep their new values while bOpenedSavedGame stays
                     ' unchanged.
-                    dRnd1Seed = Strings.Left(strSettings, InStr(strSettings, ",") - 1)
+                    dRnd1Seed = Double.Parse(Strings.Left(strSettings, InStr(strSettings, ",") - 1), CultureInfo.InvariantCulture)
                     strSettings = Mid(strSettings, InStr(strSettings, ",") + 1)
-                    dRnd2Seed = Strings.Left(strSettings, InStr(strSettings, ",") - 1)
+                    dRnd2Seed = Double.Parse(Strings.Left(strSettings, InStr(strSettings, ",") - 1), CultureInfo.InvariantCulture)
                     strSettings = Mid(strSettings, InStr(strSettings, ",") + 1)
-                    dRnd3Seed = Strings.Left(strSettings, InStr(strSettings, ",") - 1)
+                    dRnd3Seed = Double.Parse(Strings.Left(strSettings, InStr(strSettings, ",") - 1), CultureInfo.InvariantCulture)
                     strSettings = Mid(strSettings, InStr(strSettings, ",") + 1)
-                    dRnd4Seed = strSettings
+                    dRnd4Seed = Double.Parse(strSettings, CultureInfo.InvariantCulture)
                     bOpenedSavedGame = True
                 End If
             End With
@@ -86,7 +87,7 @@ Partial Public Class frmRushTo21
                     oStreamWriter = New StreamWriter(strSavedGamesPath, False)
                     ' The order here must match the parse in mnuOpenFile_Click: seeds 1 to 4,
                     ' separated by commas, on one line.
-                    oStreamWriter.WriteLine(dRnd1Seed.ToString & "," & dRnd2Seed & "," & dRnd3Seed & "," & dRnd4Seed)
+                    oStreamWriter.WriteLine(dRnd1Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd2Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd3Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd4Seed.ToString(CultureInfo.InvariantCulture))
                     oStreamWriter.Flush()
                     oStreamWriter.Close()
                 End If

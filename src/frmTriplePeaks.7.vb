@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Globalization
 Imports CybeRix.Functions_Library
 
 Partial Public Class frmTriplePeaks
@@ -244,7 +245,7 @@ Partial Public Class frmTriplePeaks
             If dlgSaveFile.FileName <> "" Then
                 strPath = dlgSaveFile.FileName
                 objWriter = New StreamWriter(strPath, False)
-                objWriter.WriteLine(dRnd1Seed.ToString & "," & dRnd2Seed.ToString & "," & dRnd3Seed.ToString)
+                objWriter.WriteLine(dRnd1Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd2Seed.ToString(CultureInfo.InvariantCulture) & "," & dRnd3Seed.ToString(CultureInfo.InvariantCulture))
                 objWriter.Flush()
                 objWriter.Close()
             End If
@@ -283,11 +284,11 @@ Partial Public Class frmTriplePeaks
                 ' "0.5,0.25,0.75" gives 0.5, 0.25 and 0.75. If a comma is missing, InStr returns 0
                 ' and Left gets a length of -1, which throws. The error is logged and
                 ' bOpenedSavedGame is left unchanged.
-                dRnd1Seed = CDbl(Strings.Left(strData, InStr(strData, ",") - 1))
+                dRnd1Seed = Double.Parse(Strings.Left(strData, InStr(strData, ",") - 1), CultureInfo.InvariantCulture)
                 strData = Mid(strData, InStr(strData, ",") + 1)
-                dRnd2Seed = CDbl(Strings.Left(strData, InStr(strData, ",") - 1))
+                dRnd2Seed = Double.Parse(Strings.Left(strData, InStr(strData, ",") - 1), CultureInfo.InvariantCulture)
                 strData = Mid(strData, InStr(strData, ",") + 1)
-                dRnd3Seed = CDbl(strData)
+                dRnd3Seed = Double.Parse(strData, CultureInfo.InvariantCulture)
 
                 ' This is set only after all three seeds parsed, so a malformed file never marks a
                 ' saved game as opened.
