@@ -599,8 +599,8 @@ Partial Public Class frm5Hand21
             dlgSaveFile.FilterIndex = 1
             dlgSaveFile.Title = My.Resources.strSaveGame
             dlgSaveFile.InitialDirectory = strSavePath
-            dlgSaveFile.ShowDialog()
-            ' An empty name, such as a cancel on the first use, writes nothing.
+            If dlgSaveFile.ShowDialog() <> DialogResult.OK Then dlgSaveFile.FileName = ""
+            ' An empty name, as after a cancel, writes nothing.
             If dlgSaveFile.FileName <> "" Then
                 strGameFileName = dlgSaveFile.FileName
                 ' Save the seeds that allow the random sequences to be saved

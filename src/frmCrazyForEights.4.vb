@@ -426,9 +426,9 @@ Partial Public Class frmCrazyForEights
             dlgSaveFile.FilterIndex = 1
             dlgSaveFile.Title = My.Resources.strSaveGame
             dlgSaveFile.InitialDirectory = strSaveFolder
-            dlgSaveFile.ShowDialog()
+            If dlgSaveFile.ShowDialog() <> DialogResult.OK Then dlgSaveFile.FileName = ""
 
-            ' An empty FileName is treated as nothing chosen, and no file is written.
+            ' An empty FileName, as after a cancel, is treated as nothing chosen, and no file is written.
             If dlgSaveFile.FileName <> "" Then
 
                 ' The StreamWriter is opened with append set to False, so choosing an existing

@@ -78,9 +78,9 @@ Partial Public Class frmRushTo21
                 .FilterIndex = 1
                 .Title = My.Resources.strSaveGame
                 .InitialDirectory = strSavedGamesPath
-                .ShowDialog()
-                ' The return value of ShowDialog is not checked; only a non-empty FileName decides
-                ' whether the file is written.
+                If .ShowDialog() <> DialogResult.OK Then .FileName = ""
+                ' A cancel empties FileName, and only a non-empty FileName decides whether the file
+                ' is written.
                 If .FileName <> "" Then
                     strSavedGamesPath = .FileName
                     ' False makes the writer replace an existing file instead of appending to it.

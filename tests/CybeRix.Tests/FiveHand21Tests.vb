@@ -267,10 +267,7 @@ Public Class FiveHand21Tests
                  g.cmdPlay.PerformClick()
                  Dim first = g.UpCard1.Tag
                  EndGame(g)
-                 Expect(Function(f) f.Text = Res.strSaveGame, Sub(f)
-                                                                  g.dlgSaveFile.FileName = strFile
-                                                                  f.Close()
-                                                              End Sub)
+                 AnswerFileDialog(g.dlgSaveFile, strFile)
                  g.mnuSaveFile.PerformClick()
                  Assert.Equal(4, IO.File.ReadAllText(strFile).Split(","c).Length)
                  Do
