@@ -15,7 +15,7 @@ Partial Public Class frm5Hand21
             Me.Text = "5 Hand 21"
             Me.Icon = My.Resources.Phydeaux
             ' The wait cursor covers the settings reads, the splash screen and the optional
-            ' warning dialog, and is set back to default only at the end of the Try block.
+            ' warning dialog, and is set back to default at the end of the Try block or in the Catch.
             Me.Cursor = Cursors.WaitCursor
 
             ' Flushing right after writing puts the entry in the log file even if a later step
@@ -211,8 +211,7 @@ Partial Public Class frm5Hand21
                 End If
             End If
 
-            ' This is the only place the wait cursor is cleared, so any new step that must run
-            ' under the wait cursor belongs above this line.
+            ' Any new step that must run under the wait cursor belongs above this line.
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
@@ -220,6 +219,7 @@ Partial Public Class frm5Hand21
             ' exception is not rethrown.
             oLogWriter.WriteLine("Error in frm5Hand21_Load: " & ex.Message)
             oLogWriter.Flush()
+            Me.Cursor = Cursors.Default
         End Try
 
     End Sub

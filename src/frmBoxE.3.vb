@@ -12,8 +12,8 @@ Partial Public Class frmBoxE
             Me.Text = "Box E"
             Me.Icon = My.Resources.Phydeaux
 
-            ' The wait cursor stays up for the whole load and is reset to the default only by the
-            ' last step of the Try block.
+            ' The wait cursor stays up for the whole load and is reset to the default by the last
+            ' step of the Try block, or by the Catch.
             Me.Cursor = Cursors.WaitCursor
 
             ' The board and splash objects are created first because the splash set-up near the
@@ -225,6 +225,7 @@ Partial Public Class frmBoxE
         Catch ex As Exception
             oLogWriter.WriteLine("Error in frmBoxE_Load: " & ex.Message)
             oLogWriter.Flush()
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 

@@ -11,8 +11,8 @@ Partial Public Class frmFlipThree
             'set the text to be displayed in the title bar
             Text = "Flip Three"
             Icon = My.Resources.Phydeaux
-            ' The wait cursor is only put back by the last step of this Try, so any exception
-            ' before that leaves the wait cursor showing while the Catch logs the error.
+            ' The wait cursor is put back by the last step of this Try, or by the Catch after it
+            ' logs the error.
             Cursor = Cursors.WaitCursor
             ' Flushing after each write makes the entry reach the log at once, so it is kept even
             ' if the program stops soon after; every Catch in this form does the same.
@@ -192,6 +192,7 @@ Partial Public Class frmFlipThree
         Catch y As Exception
             oLogWriter.WriteLine("Error in frmFlipThree_Load: " & y.Message)
             oLogWriter.Flush()
+            Cursor = Cursors.Default
         End Try
     End Sub
 

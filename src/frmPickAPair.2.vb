@@ -249,12 +249,12 @@ Partial Public Class frmPickAPair
                     End If
                 End If
             End If
-            ' The normal cursor is restored only when every step above has finished without an
-            ' exception.
+            ' The normal cursor is restored here, or by the Catch after an exception.
             Cursor = Cursors.Default
         Catch Ex As Exception
             oLogWriter.WriteLine("Error in frmPickAPair_Load: " & Ex.Message)
             oLogWriter.Flush()
+            Cursor = Cursors.Default
         End Try
     End Sub
 #End Region

@@ -17,8 +17,8 @@ Partial Public Class frmPokerScramble
     ''' <summary>
     ''' The order of steps matters. The deck is created and the splash arrays are sized before
     ''' ShowSplashScreen uses them, and the options are read before the time bar and the
-    ''' default-settings check. Any exception skips every remaining step, including resetting the
-    ''' cursor, and is only written to the log.
+    ''' default-settings check. Any exception skips every remaining step and is written to the log;
+    ''' the Catch puts the cursor back.
     ''' </summary>
     Private Sub frmPokerScramble_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -168,6 +168,7 @@ Partial Public Class frmPokerScramble
         Catch ex As Exception
             oLogWriter.WriteLine("Error in frmPokerScramble_Load: " & ex.Message)
             oLogWriter.Flush()
+            Cursor = Cursors.Default
         End Try
     End Sub
     ''' <summary>

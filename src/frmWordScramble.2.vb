@@ -275,6 +275,7 @@ Partial Public Class frmWordScramble
         Catch excep As Exception
             oLogWriter.WriteLine("Error in frmWordScramble_Load: " & excep.Message)
             oLogWriter.Flush()
+            Cursor = Cursors.Default
         End Try
 
     End Sub
