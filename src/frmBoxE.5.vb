@@ -422,6 +422,8 @@ Partial Public Class frmBoxE
             oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             oLogWriter.Flush()
 
+        Finally
+            frmTemp.Dispose()
         End Try
     End Sub
     ''' <summary>

@@ -516,6 +516,8 @@ Partial Public Class frmCrazyForEights
         Catch ex As Exception
             oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            GameOptionsDlg.Dispose()
         End Try
     End Sub
     ''' <summary>

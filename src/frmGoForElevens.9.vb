@@ -374,6 +374,8 @@ Partial Public Class frmGoForElevens
             oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             oLogWriter.Flush()
 
+        Finally
+            frmGoForElevensOptions.Dispose()
         End Try
 
     End Sub

@@ -142,6 +142,8 @@ Partial Public Class frmPickAPair
             ' Flushing right after each write puts the entry in the log at once, even if the
             ' program ends soon after.
             oLogWriter.Flush()
+        Finally
+            PickAPairOptionsForm.Dispose()
         End Try
     End Sub
 

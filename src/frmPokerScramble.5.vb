@@ -829,6 +829,8 @@ Partial Public Class frmPokerScramble
             ' paused.
             oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            frmOptions.Dispose()
         End Try
     End Sub
 

@@ -174,6 +174,8 @@ Partial Public Class frmRushTo21
         Catch ex As Exception
             oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            frmGameOptions.Dispose()
         End Try
     End Sub
 

@@ -217,6 +217,8 @@ Partial Public Class frmWordScramble
         Catch ex As Exception
             oLogWriter.WriteLine("Error in mnuGameOptions_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            objWordScrambleOptions.Dispose()
         End Try
     End Sub
 
