@@ -250,6 +250,8 @@ Partial Public Class frm5Hand21
         Catch ex As Exception
             oLogWriter.WriteLine("Error in mnuAbout_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            objAboutBox.Dispose()
         End Try
 
     End Sub

@@ -390,6 +390,8 @@ Partial Public Class frmBoxE
             oLogWriter.WriteLine("Error in mnuAbout_Click: " & ex.Message)
             oLogWriter.Flush()
 
+        Finally
+            dlgAbout.Dispose()
         End Try
 
     End Sub

@@ -557,6 +557,8 @@ Partial Public Class frmCrazyForEights
             'Output the error message to the log file
             oLogWriter.WriteLine("Error in mnuAbout_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            objAboutBox.Dispose()
         End Try
     End Sub
 

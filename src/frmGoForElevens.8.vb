@@ -569,6 +569,7 @@ Partial Public Class frmGoForElevens
         ' The play count is handed to the about box along with the game name.
         DisplayAboutBox.PlayCount = intPlayCount
         DisplayAboutBox.ShowDialog()
+        DisplayAboutBox.Dispose()
         ' The comparison uses the pause state captured before the about box opened, so only a game
         ' this handler paused is toggled again.
         If g_bPlayingAGame And (Not bPaused) Then

@@ -274,6 +274,8 @@ Partial Public Class frmPickAPair
     Catch exError As Exception
       oLogWriter.WriteLine("Error in mnuAbout_Click: " & exError.Message)
       oLogWriter.Flush()
+    Finally
+      frmA.Dispose()
     End Try
   End Sub
 

@@ -246,6 +246,8 @@ Partial Public Class frmPokerScramble
 		Catch ex As Exception
 			oLogWriter.WriteLine("Error in mnuAbout_Click: " & ex.Message)
 			oLogWriter.Flush()
+		Finally
+			frmAbout.Dispose()
 		End Try
 	End Sub
 	Private Function CompletedField() As Boolean

@@ -280,6 +280,7 @@ Partial Public Class frmRushTo21
         ' Shows this game's stored play count, not the combined count that the trial check uses.
         ThisForm.PlayCount = intPlayCount
         ThisForm.ShowDialog()
+        ThisForm.Dispose()
 
         If g_bPlayingAGame And Not bTempPaused Then
             Call cmdPause_Click(sender, e)

@@ -444,6 +444,8 @@ Good luck and have fun!
         Catch ex As Exception
             oLogWriter.WriteLine("Error in mnuAbout_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            frmShowCredits.Dispose()
         End Try
     End Sub
 

@@ -627,6 +627,8 @@ Partial Public Class frmWordScramble
         Catch ex As Exception
             oLogWriter.WriteLine("Error in mnuAbout_Click: " & ex.Message)
             oLogWriter.Flush()
+        Finally
+            objAboutBox.Dispose()
         End Try
     End Sub
 
