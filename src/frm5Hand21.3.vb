@@ -208,6 +208,7 @@ Partial Public Class frm5Hand21
                     objfrmOptions.lbInfo.Text = My.Resources.strWarningCustomOptions
                     objfrmOptions.ShowDialog()
                     If objfrmOptions.chkDoNotShow.Checked = True Then SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Warnings", "Custom Scoring On", False)
+                    objfrmOptions.Dispose()
                 End If
             End If
 

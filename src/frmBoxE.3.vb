@@ -218,6 +218,7 @@ Partial Public Class frmBoxE
                     ' ShowDialog blocks the rest of the load until the player closes the warning.
                     CustomizedOptionsMessage.ShowDialog()
                     If CustomizedOptionsMessage.chkDoNotShow.Checked Then SaveSetting("ZalbeVan's Game Suite", "Box E Warnings", "Custom Scoring On", False)
+                    CustomizedOptionsMessage.Dispose()
                 End If
             End If
 

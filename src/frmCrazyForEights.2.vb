@@ -168,6 +168,7 @@ Partial Public Class frmCrazyForEights
                 ' Saving False stops the warning on later launches.
                 If frmMessage.chkDoNotShow.Checked Then SaveSetting("ZalbeVan's Game Suite", "Crazy for Eights Warnings", _
                                  "Custom Scoring On", CStr(False))
+                frmMessage.Dispose()
             End If
 
             ' Restores the normal cursor set at the start of the load.

@@ -185,6 +185,7 @@ Partial Public Class frmFlipThree
                     If x.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Flip Three Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    x.Dispose()
                 End If
             End If
 

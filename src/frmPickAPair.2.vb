@@ -247,6 +247,7 @@ Partial Public Class frmPickAPair
                     If frm.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    frm.Dispose()
                 End If
             End If
             ' The normal cursor is restored here, or by the Catch after an exception.

@@ -162,6 +162,7 @@ Partial Public Class frmPokerScramble
                     If objFrmCustomizedOPtions.chkDoNotShow.Checked Then _
                         SaveSetting("ZalbeVan's Game Suite",
                             "Poker Scramble Warnings", "Custom Scoring On", False)
+                    objFrmCustomizedOPtions.Dispose()
                 End If
             End If
             Cursor = Cursors.Default

@@ -192,6 +192,7 @@ Partial Public Class frmRushTo21
                     If CustomOptions.chkDoNotShow.Checked = True Then
                         SaveSetting("ZalbeVan's Game Suite", "Rush to 21 Warnings", "Custom Scoring On", False)
                     End If
+                    CustomOptions.Dispose()
                 End If
             End If
 

@@ -266,6 +266,7 @@ Partial Public Class frmWordScramble
                 ' Ticking the checkbox stores False, so later loads skip the warning even while
                 ' custom scoring stays on.
                 If ofrmCustomizedOptions.chkDoNotShow.Checked Then SaveSetting("ZalbeVan's Game Suite", "Word Scramble Warnings", "Custom Scoring On", CStr(False))
+                ofrmCustomizedOptions.Dispose()
 
             End If
 
