@@ -48,6 +48,7 @@ Partial Public Class frm5Hand21
                         ' default-settings message uses its own key.
                         SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    CustomInfoFrm.Dispose()
                 End If
             Else
                 If CBool(GetSetting("ZalbeVan's Game Suite", "5 Hand 21 Warnings", "Custom Scoring Off", CStr(True))) Then
@@ -58,6 +59,7 @@ Partial Public Class frm5Hand21
                     If NormalInfoFrm.chkDoNotShow.Checked = True Then
                         SaveSetting("ZalbeVan's Game Suite", "5 Hand 21 Warnings", "Custom Scoring Off", CStr(False))
                     End If
+                    NormalInfoFrm.Dispose()
                 End If
             End If
 

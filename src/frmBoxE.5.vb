@@ -402,6 +402,7 @@ Partial Public Class frmBoxE
                     If frmCustomWarning.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Box E Warnings", "Custom Scoring On", False)
                     End If
+                    frmCustomWarning.Dispose()
 
                 End If
             Else
@@ -412,6 +413,7 @@ Partial Public Class frmBoxE
                     If frmCustomWarning.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Box E Warnings", "Custom Scoring Off", False)
                     End If
+                    frmCustomWarning.Dispose()
 
                 End If
 

@@ -501,6 +501,7 @@ Partial Public Class frmCrazyForEights
                     WarningDlg.lbInfo.Text = My.Resources.strWarningCustomOptions
                     WarningDlg.ShowDialog()
                     If WarningDlg.chkDoNotShow.Checked = True Then SaveSetting("ZalbeVan's Game Suite", "Crazy for Eights Warnings", "Custom Scoring On", CStr(False))
+                    WarningDlg.Dispose()
                 End If
             Else
                 If CBool(GetSetting("ZalbeVan's Game Suite", "Crazy for Eights Warnings", "Custom Scoring Off", CStr(True))) = True Then
@@ -508,6 +509,7 @@ Partial Public Class frmCrazyForEights
                     WarningDlg.lbInfo.Text = My.Resources.strGameOptionsAreNowSetToDefault
                     WarningDlg.ShowDialog()
                     If WarningDlg.chkDoNotShow.Checked = True Then SaveSetting("ZalbeVan's Game Suite", "Crazy for Eights Warnings", "Custom Scoring Off", CStr(False))
+                    WarningDlg.Dispose()
                 End If
             End If
             If g_bPlayingAGame = True And bPausedAlready = False Then

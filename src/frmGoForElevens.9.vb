@@ -349,6 +349,7 @@ Partial Public Class frmGoForElevens
                     If frmCustomizedOptions.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    frmCustomizedOptions.Dispose()
                 End If
             Else
                 ' The notice that defaults are back in force has its own registry value, so
@@ -360,6 +361,7 @@ Partial Public Class frmGoForElevens
                     If frmCustomizedOptions.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Go 4 Elevens Warnings", "Custom Scoring Off", CStr(False))
                     End If
+                    frmCustomizedOptions.Dispose()
                 End If
             End If
 

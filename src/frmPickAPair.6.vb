@@ -105,6 +105,7 @@ Partial Public Class frmPickAPair
                         ' Save the message to the registry
                         SaveSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    MessageForm.Dispose()
                 End If
             Else
 
@@ -126,6 +127,7 @@ Partial Public Class frmPickAPair
                         ' Save the message to the registry
                         SaveSetting("ZalbeVan's Game Suite", "Pick a Pair Warnings", "Custom Scoring Off", CStr(False))
                     End If
+                    MessageForm.Dispose()
                 End If
             End If
 

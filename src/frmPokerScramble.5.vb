@@ -806,6 +806,7 @@ Partial Public Class frmPokerScramble
                     If dlgWarningMessage.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Warnings", "Custom Scoring On", False)
                     End If
+                    dlgWarningMessage.Dispose()
                 End If
             Else
                 If GetSetting("ZalbeVan's Game Suite", "Poker Scramble Warnings", "Custom Scoring Off", True) Then
@@ -816,6 +817,7 @@ Partial Public Class frmPokerScramble
                     If dlgWarningMessage.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Poker Scramble Warnings", "Custom Scoring Off", False)
                     End If
+                    dlgWarningMessage.Dispose()
                 End If
             End If
 

@@ -154,6 +154,7 @@ Partial Public Class frmRushTo21
                     If fResponse.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Rush to 21 Warnings", "Custom Scoring On", CStr(False))
                     End If
+                    fResponse.Dispose()
                 End If
             Else
                 ' Inform user that they are using default settings.
@@ -164,6 +165,7 @@ Partial Public Class frmRushTo21
                     If fResponse.chkDoNotShow.Checked Then
                         SaveSetting("ZalbeVan's Game Suite", "Rush to 21 Warnings", "Custom Scoring Off", CStr(False))
                     End If
+                    fResponse.Dispose()
                 End If
             End If
             ' cmdPause_Click is called again only if this method paused the game itself, which

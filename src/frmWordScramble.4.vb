@@ -190,6 +190,7 @@ Partial Public Class frmWordScramble
                         ' False, so this notice is suppressed from then on.
                         SaveSetting("ZalbeVan's Game Suite", "Word Scramble Warnings", "Custom Scoring On", CType(False, String))
                     End If
+                    frmWarningBox.Dispose()
                 End If
             Else
                 'if so, show the warning if the it is flagged to display
@@ -204,6 +205,7 @@ Partial Public Class frmWordScramble
                         ' custom-scoring flag is unaffected.
                         SaveSetting("ZalbeVan's Game Suite", "Word Scramble Warnings", "Custom Scoring Off", CType(False, String))
                     End If
+                    frmWarningBox.Dispose()
                 End If
             End If
 
