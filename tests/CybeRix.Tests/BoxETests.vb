@@ -350,6 +350,13 @@ Public Class BoxETests
                 AnswerFileDialog(g.dlgSaveFile, strFile)
                 g.mnuSaveFile.PerformClick()
                 Assert.True(IO.File.Exists(strFile))
+                ' A second save that is cancelled leaves the file as it was.
+                Dim strSaved = IO.File.ReadAllText(strFile)
+                IO.File.WriteAllText(strFile, "kept")
+                AnswerFileDialog(g.dlgSaveFile, Nothing)
+                g.mnuSaveFile.PerformClick()
+                Assert.Equal("kept", IO.File.ReadAllText(strFile))
+                IO.File.WriteAllText(strFile, strSaved)
                 g.cmdPause.PerformClick()
                 Assert.Equal(rounds(0), Colours(g))
                 NextRound(g)

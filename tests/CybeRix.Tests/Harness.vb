@@ -176,11 +176,15 @@ Public Module Harness
         Return IO.File.ReadAllText(strFile).Trim()
     End Function
 
-    ''' <summary>Answers the next file dialog of d as a user does: types the file name and clicks Open or Save.</summary>
+    ''' <summary>Answers the next file dialog of d as a user does: types the file name and clicks Open or Save, or with none clicks Cancel.</summary>
     Public Sub AnswerFileDialog(d As FileDialog, strFile As String)
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Expect(Function(f) f.GetType().Name = "DialogForm",
                Sub(f)
+                   If strFile Is Nothing Then
+                       CType(GetType(FileDialog).GetField("cancelButton", flags).GetValue(d), Button).PerformClick()
+                       Return
+                   End If
                    CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(d), ComboBox).Text = strFile
                    CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(d), Button).PerformClick()
                End Sub)

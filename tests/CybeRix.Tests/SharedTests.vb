@@ -137,11 +137,15 @@ Public Class SharedTests
                 h.cmdClear.PerformClick()
                 Assert.Equal(50, h.HighScoreList.Items.Count)
                 Assert.All(h.HighScoreList.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal("ZalbeVan", i.SubItems(1).Text))
-                h.HighScoreList.Items(3).Selected = True
+                ' With no row selected Submit does nothing; the form comes for the row selected next.
+                h.HighScoreList.SelectedItems.Clear()
                 Expect(Of frmComposeHighScore)(Sub(c)
+                                                    Assert.True(h.HighScoreList.Items(3).Selected)
                                                     Assert.Equal("ZalbeVan", c.txtName.Text)
                                                     c.cmdCancel.PerformClick()
                                                 End Sub)
+                h.cmdSubmit.PerformClick()
+                h.HighScoreList.Items(3).Selected = True
                 h.cmdSubmit.PerformClick()
                 h.cmdOK.PerformClick()
             End Sub)
@@ -167,8 +171,14 @@ Public Class SharedTests
                                             c.cboState.Text = "Ohio"
                                             c.txtCountry.Text = "USA"
                                             Assert.Equal("12,500 by Ann of Springfield, Ohio, USA", c.txtSample.Text)
+                                            c.txtScore.Text = "12,000"
+                                            Assert.Equal("12,000 by Ann of Springfield, Ohio, USA", c.txtSample.Text)
                                             ExpectMessage(DialogResult.OK, seen)
                                             c.txtScore.Text = "13,000"
+                                            Assert.Equal("12500", c.txtScore.Text)
+                                            ' A number too long to read is capped too.
+                                            ExpectMessage(DialogResult.OK, seen)
+                                            c.txtScore.Text = "99999999999999999999"
                                             Assert.Equal("12500", c.txtScore.Text)
                                             ExpectMessage(DialogResult.OK, seen)
                                             c.cmdSend.PerformClick()
@@ -177,7 +187,8 @@ Public Class SharedTests
         oCompose.ShowDialog()
         Finish()
         Assert.Equal(Res.strHighestScoreAppearsToBe1 & "12,500" & Res.strHighestScoreAppearsToBe2, seen(0))
-        Assert.Equal(Res.strMessageHasBeenPlacedInOutbox, seen(1))
+        Assert.Equal(seen(0), seen(1))
+        Assert.Equal(Res.strMessageHasBeenPlacedInOutbox, seen(2))
         Assert.Equal("highscores@submissions.example" & vbCrLf & Res.strHighScoreListingFor & " Pick a Pair" & vbCrLf & vbCrLf &
                      "12,500 by Ann of Springfield, Ohio, USA" & vbCrLf & vbCrLf, IO.File.ReadAllText(IO.Directory.GetFiles(strOutbox).Single()))
         Assert.Equal("Ohio", GetSetting(g_strAppName, "General", "Player State", ""))
@@ -197,7 +208,7 @@ Public Class SharedTests
         Finally
             IO.File.Delete(strOutbox)
         End Try
-        Assert.StartsWith(Res.strErrorAccessingEmail1, seen(2))
+        Assert.StartsWith(Res.strErrorAccessingEmail1, seen(3))
         Assert.Contains(Res.strMailTo & ": highscores@submissions.example", Clipboard.GetText())
         oMain.Close()
     End Sub
