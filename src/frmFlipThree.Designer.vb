@@ -373,7 +373,7 @@ Partial Class frmFlipThree
         '
         'tmrStartBlinkTimer
         '
-        Me.tmrStartBlinkTimer.Interval = intDefaultFlushPoints
+        Me.tmrStartBlinkTimer.Interval = 5000
         '
         'mnuVisitTheHighScoreWebSite
         '
@@ -1392,7 +1392,7 @@ Partial Class frmFlipThree
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Deck33.BackColor = System.Drawing.Color.Transparent
-        Me.Deck33.Location = New System.Drawing.Point(intDefaultCardDeductionPoints, 428)
+        Me.Deck33.Location = New System.Drawing.Point(250, 428)
         Me.Deck33.MaximumSize = New System.Drawing.Size(110, 150)
         Me.Deck33.MinimumSize = New System.Drawing.Size(78, 109)
         Me.Deck33.Name = "Deck33"

@@ -516,7 +516,7 @@ Partial Class frmGoForElevens
         Me.statusMakeBonus.BackColor = System.Drawing.SystemColors.Control
         Me.statusMakeBonus.Margin = New System.Windows.Forms.Padding(0, 3, 15, 2)
         Me.statusMakeBonus.Name = "statusMakeBonus"
-        Me.statusMakeBonus.Size = New System.Drawing.Size(intDefaultSecondsScore, 17)
+        Me.statusMakeBonus.Size = New System.Drawing.Size(100, 17)
         Me.statusMakeBonus.Text = "statusMakeBonus"
         '
         'statusCardTotal
@@ -663,7 +663,7 @@ Partial Class frmGoForElevens
         Me.cmdPause.Location = New System.Drawing.Point(691, 456)
         Me.cmdPause.Name = "cmdPause"
         Me.cmdPause.Size = New System.Drawing.Size(89, 37)
-        Me.cmdPause.TabIndex = intDefaultTimeLimit
+        Me.cmdPause.TabIndex = 90
         Me.cmdPause.Text = "cmdPause"
         Me.cmdPause.UseVisualStyleBackColor = True
         '
@@ -2101,7 +2101,7 @@ Partial Class frmGoForElevens
         Me.picDecorative1.Name = "picDecorative1"
         Me.picDecorative1.Size = New System.Drawing.Size(103, 78)
         Me.picDecorative1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.picDecorative1.TabIndex = intDefaultSecondsScore
+        Me.picDecorative1.TabIndex = 100
         Me.picDecorative1.TabStop = False
         Me.picDecorative1.Visible = False
         '

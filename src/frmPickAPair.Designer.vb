@@ -2305,7 +2305,7 @@ Partial Class frmPickAPair
         Me.statusMakeBonus.BackColor = System.Drawing.SystemColors.Control
         Me.statusMakeBonus.Margin = New System.Windows.Forms.Padding(0, 3, 15, 2)
         Me.statusMakeBonus.Name = "statusMakeBonus"
-        Me.statusMakeBonus.Size = New System.Drawing.Size(intDefaultTimeRemainingPoints, 17)
+        Me.statusMakeBonus.Size = New System.Drawing.Size(100, 17)
         Me.statusMakeBonus.Text = "statusMakeBonus"
         '
         'statusCardTotald

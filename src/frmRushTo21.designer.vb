@@ -626,7 +626,7 @@ Partial Class frmRushTo21
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TimerBar.BackColor = System.Drawing.SystemColors.Control
         Me.TimerBar.Location = New System.Drawing.Point(15, 51)
-        Me.TimerBar.MarqueeAnimationSpeed = intDefaultTwentyOnePoints
+        Me.TimerBar.MarqueeAnimationSpeed = 1000
         Me.TimerBar.Maximum = intDefaultTimeLimit
         Me.TimerBar.Name = "TimerBar"
         Me.TimerBar.Size = New System.Drawing.Size(418, intDefaultTwentyOneTimer)
