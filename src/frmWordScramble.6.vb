@@ -22,39 +22,39 @@ Partial Class frmWordScramble
             ' Holds a character position as text; it is converted back to a number each time it is
             ' used in InStr, Right or subtraction.
             Dim spaceIndex As String
-            Dim burptses As Short
-            Dim popsicicle As Short
+            Dim rowEndIndex As Short
+            Dim phraseLength As Short
 
 #End Region
 
             'get space index and word
             spaceIndex = "0"
-            ' Visits each 15-character row: the row starts at position burptses - 13 and ends at
-            ' burptses + 1 (1-based), so 14 covers 1 to 15 and 89 covers 76 to 90.
-            For burptses = 14 To 89 Step 15
+            ' Visits each 15-character row: the row starts at position rowEndIndex - 13 and ends at
+            ' rowEndIndex + 1 (1-based), so 14 covers 1 to 15 and 89 covers 76 to 90.
+            For rowEndIndex = 14 To 89 Step 15
                 ' True while the phrase reaches this row's last column, so the row may need
                 ' wrapping; otherwise this is the final row and the Else branch pads it and ends
                 ' the loop.
-                If burptses + 1 <= Len(strGamePhrase) Then
+                If rowEndIndex + 1 <= Len(strGamePhrase) Then
                     ' Removes spaces at the row's first column, so a space carried over from the
                     ' previous row's break cannot start the row.
-                    Do While Mid$(strGamePhrase, burptses - 13, 1) = " "
+                    Do While Mid$(strGamePhrase, rowEndIndex - 13, 1) = " "
                         'strip any leading spaces
-                        strGamePhrase = Strings.Left(strGamePhrase, burptses - 14) + Mid$(strGamePhrase, burptses - 12)
+                        strGamePhrase = Strings.Left(strGamePhrase, rowEndIndex - 14) + Mid$(strGamePhrase, rowEndIndex - 12)
                     Loop
                     ' A letter in the last column followed by a letter in the next row's first
                     ' column means a word straddles the row boundary.
-                    If Mid$(strGamePhrase, burptses + 1, 1) <> " " And Mid$(strGamePhrase, burptses + 2, 1) <> " " And Len(strGamePhrase) > burptses + 1 Then
+                    If Mid$(strGamePhrase, rowEndIndex + 1, 1) <> " " And Mid$(strGamePhrase, rowEndIndex + 2, 1) <> " " And Len(strGamePhrase) > rowEndIndex + 1 Then
                         ' Walks forward one match at a time so spaceIndex ends on the last space
-                        ' within the first burptses characters.
-                        Do While InStr(CInt(spaceIndex) + 1, Strings.Left(strGamePhrase, burptses), " ", 1) <> 0
-                            spaceIndex = InStr(CInt(spaceIndex) + 1, Strings.Left(strGamePhrase, burptses), " ", 1)
+                        ' within the first rowEndIndex characters.
+                        Do While InStr(CInt(spaceIndex) + 1, Strings.Left(strGamePhrase, rowEndIndex), " ", 1) <> 0
+                            spaceIndex = InStr(CInt(spaceIndex) + 1, Strings.Left(strGamePhrase, rowEndIndex), " ", 1)
                         Loop
-                        If spaceIndex <> burptses + 1 Then
+                        If spaceIndex <> rowEndIndex + 1 Then
                             ' Number of characters from just after that space to the row's end,
                             ' which is the straddling word's part in this row and also the spaces
                             ' needed to push the word to the next row.
-                            TestLength = burptses + 1 - spaceIndex
+                            TestLength = rowEndIndex + 1 - spaceIndex
                             ' Fourteen or more characters after the last space means the word
                             ' cannot be moved down and still fit, so the phrase is rejected.
                             If TestLength > 14 Then
@@ -66,23 +66,23 @@ Partial Class frmWordScramble
                                 ' MORNING EVERYONE" the last space is at 13, TestLength is 2, and
                                 ' row one becomes one space, "GOOD MORNING ", one space, with
                                 ' "EVERYONE" starting the next row.
-                                strGamePhrase = Strings.Left(strGamePhrase, burptses - 14) + Space$(TestLength / 2) + Mid$(strGamePhrase, burptses + 1 - 14, 15 - TestLength) + Space$(TestLength / 2) + Strings.Right(strGamePhrase, Len(strGamePhrase) - spaceIndex)
+                                strGamePhrase = Strings.Left(strGamePhrase, rowEndIndex - 14) + Space$(TestLength / 2) + Mid$(strGamePhrase, rowEndIndex + 1 - 14, 15 - TestLength) + Space$(TestLength / 2) + Strings.Right(strGamePhrase, Len(strGamePhrase) - spaceIndex)
                             Else
                                 ' Odd padding puts the extra space on the left, so TestLength 3
                                 ' gives two spaces before and one after.
-                                strGamePhrase = Strings.Left(strGamePhrase, burptses - 14) + Space$((TestLength + 1) / 2) + Mid$(strGamePhrase, burptses + 1 - 14, 15 - TestLength) + Space$((TestLength - 1) / 2) + Strings.Right(strGamePhrase, Len(strGamePhrase) - spaceIndex)
+                                strGamePhrase = Strings.Left(strGamePhrase, rowEndIndex - 14) + Space$((TestLength + 1) / 2) + Mid$(strGamePhrase, rowEndIndex + 1 - 14, 15 - TestLength) + Space$((TestLength - 1) / 2) + Strings.Right(strGamePhrase, Len(strGamePhrase) - spaceIndex)
                             End If
-                            If burptses = 15 Then
-                                burptses = burptses - 1
+                            If rowEndIndex = 15 Then
+                                rowEndIndex = rowEndIndex - 1
                             End If
                         End If
                     End If
                     ' The next row's search for a space starts after this row's last column.
-                    spaceIndex = burptses + 1
+                    spaceIndex = rowEndIndex + 1
                 Else
                     ' Strip out any leading spaces at the front
-                    Do While Mid$(strGamePhrase, burptses - 13, 1) = " "
-                        strGamePhrase = Strings.Left(strGamePhrase, burptses - 14) + Mid$(strGamePhrase, burptses - 12)
+                    Do While Mid$(strGamePhrase, rowEndIndex - 13, 1) = " "
+                        strGamePhrase = Strings.Left(strGamePhrase, rowEndIndex - 14) + Mid$(strGamePhrase, rowEndIndex - 12)
                     Loop
                     ' Spaces needed to fill the final row, being fifteen minus the length of the
                     ' text after spaceIndex. For "EVERYONE" this is 15 - 8 = 7.
@@ -91,25 +91,25 @@ Partial Class frmWordScramble
                     If TestLength <> 15 Then
                         If TestLength Mod 2 = 0 Then
                             If TestLength > 0 Then
-                                strGamePhrase = Strings.Left(strGamePhrase, burptses - 14) + Space$(TestLength / 2) + Strings.Right(strGamePhrase, Len(strGamePhrase) - spaceIndex)
+                                strGamePhrase = Strings.Left(strGamePhrase, rowEndIndex - 14) + Space$(TestLength / 2) + Strings.Right(strGamePhrase, Len(strGamePhrase) - spaceIndex)
                             End If
                         Else
                             If TestLength > 0 Then
                                 ' Odd padding again puts the extra space in front, so "EVERYONE"
                                 ' gets four leading spaces.
-                                strGamePhrase = Strings.Left(strGamePhrase, burptses - 14) + Space$((TestLength + 1) / 2) + Strings.Right(strGamePhrase, Len(strGamePhrase) - spaceIndex)
+                                strGamePhrase = Strings.Left(strGamePhrase, rowEndIndex - 14) + Space$((TestLength + 1) / 2) + Strings.Right(strGamePhrase, Len(strGamePhrase) - spaceIndex)
                             End If
                         End If
                     End If
-                    ' Leaves the loop with burptses still naming the last row used, which the
+                    ' Leaves the loop with rowEndIndex still naming the last row used, which the
                     ' Select below reads.
                     Exit For
                 End If
-            Next burptses
+            Next rowEndIndex
 
             'pad beginning of phrase
-            Select Case Strings.Left(Trim(Str(burptses)), 1)
-                ' The first digit of burptses shows how many rows were used. One or two rows (14,
+            Select Case Strings.Left(Trim(Str(rowEndIndex)), 1)
+                ' The first digit of rowEndIndex shows how many rows were used. One or two rows (14,
                 ' 29) are pushed down two rows, three or four rows (44, 59) one row, and five or
                 ' six rows get no padding, so short phrases sit nearer the middle of the grid.
                 Case 1
@@ -124,15 +124,15 @@ Partial Class frmWordScramble
                     strGamePhrase = Space(15) + strGamePhrase
             End Select
             'get total length
-            popsicicle = Trim(CStr(Len(strGamePhrase)))
+            phraseLength = Trim(CStr(Len(strGamePhrase)))
             spaceIndex = "0"
             ' The grid has ninety labels, so a longer result cannot be shown.
-            If popsicicle > 90 Then
+            If phraseLength > 90 Then
                 ShowPhrase = False
                 Exit Function
             End If
             'show and center playfield
-            For count = 0 To popsicicle - 1
+            For count = 0 To phraseLength - 1
                 ' Index count is row * 15 + column, matching the label order built by
                 ' LoadLabelArray.
                 Dim letter As String = UCase(Mid$(strGamePhrase, count + 1, 1))
