@@ -203,8 +203,7 @@ Partial Public Class frmRushTo21
                 End If
             End If
             Tick += 1
-            Dim after2 = intTimeLimit - TimerBar.Value
-            lblTimeRemaining.Text = My.Resources.strTime & ": " & Int(after2).ToString
+            lblTimeRemaining.Text = My.Resources.strTime & ": " & Int(intTimeLimit - TimerBar.Value).ToString
             Dim timeRemaining = CInt(intTimeLimit - TimerBar.Value)
             ' The colour follows the time left. For example, with intTimeLimit 120 and
             ' TimerBar.Value 100, 20 seconds remain, so the label turns yellow with the hurry

@@ -286,10 +286,9 @@ Partial Public Class frmRushTo21
 
     Private Sub UpCard1_MouseMove(sender As Object, e As MouseEventArgs) Handles UpCard1.MouseMove
         If bMouseIsDown = True Then
-            Dim effdragdropeffects As DragDropEffects
             ' DoDragDrop does not return until the drop ends, so by then the stack's DragDrop
             ' handler has run, and Refresh redraws the card box after it.
-            sender.DoDragDrop(UpCard1.Image, effdragdropeffects.Move)
+            sender.DoDragDrop(UpCard1.Image, DragDropEffects.Move)
             sender.Refresh()
         End If
         ' Cleared after every move, so a drag needs a new mouse press to start.
