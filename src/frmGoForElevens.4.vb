@@ -194,9 +194,7 @@ Partial Public Class frmGoForElevens
                     ' compared in upper case because CardName was upper-cased above.
                     Select Case CardName
                         Case "FIELDCARD21", "FIELDCARD22"
-                            ' This tier subtracts intDefaultSecondsScore rather than a literal
-                            ' amount. The label still shows -100.
-                            intScore -= intDefaultSecondsScore
+                            intScore -= 100
                             lblCardScore7.Text = "-100"
                         Case "FIELDCARD17", "FIELDCARD18", "FIELDCARD19", "FIELDCARD20"
                             intScore -= 200

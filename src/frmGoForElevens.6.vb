@@ -308,13 +308,12 @@ Partial Public Class frmGoForElevens
                                 lblCardScore4.Visible = True
                                 ShowCardScore()
                             End If
-                        ' Bottom tier. The points come from intDefaultSecondsScore, but the label
-                        ' text is a literal "100", so the two must be changed together.
+                        ' Bottom tier.
                         Case "FIELDCARD21"
                             If ctrlCurrentPictureBox.BorderStyle <> BorderStyle.None Then
                                 ClearCard(ctrlCurrentPictureBox)
 
-                                intScore += intDefaultSecondsScore
+                                intScore += 100
                                 lblCardScore1.Text = "100"
                                 lblCardScore1.Left = ctrlCurrentPictureBox.Left + ctrlCurrentPictureBox.Width / 2 - lblCardScore1.Width / 2
                                 lblCardScore1.Top = ctrlCurrentPictureBox.Top + 3 * ctrlCurrentPictureBox.Height / 4
@@ -325,7 +324,7 @@ Partial Public Class frmGoForElevens
                             If ctrlCurrentPictureBox.BorderStyle <> BorderStyle.None Then
                                 ClearCard(ctrlCurrentPictureBox)
 
-                                intScore += intDefaultSecondsScore
+                                intScore += 100
                                 lblCardScore2.Text = "100"
                                 lblCardScore2.Left = ctrlCurrentPictureBox.Left + ctrlCurrentPictureBox.Width / 2 - lblCardScore2.Width / 2
                                 lblCardScore2.Top = ctrlCurrentPictureBox.Top + 3 * ctrlCurrentPictureBox.Height / 4
@@ -381,7 +380,7 @@ Partial Public Class frmGoForElevens
                     ' or the tooltip would promise a different value than the one scored.
                     Case "FIELDCARD21", "FIELDCARD22"
                         ToolTip1.SetToolTip(UpCard1, "100 " & My.Resources.strPoints)
-                        intUpCardValue = intDefaultSecondsScore
+                        intUpCardValue = 100
                     Case "FIELDCARD17", "FIELDCARD18", "FIELDCARD19", "FIELDCARD20"
                         ToolTip1.SetToolTip(UpCard1, "200 " & My.Resources.strPoints)
                         intUpCardValue = 200
