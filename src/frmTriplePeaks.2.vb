@@ -175,24 +175,24 @@ Partial Public Class frmTriplePeaks
     ''' have sized the logo arrays and created the deck first.
     ''' </summary>
     Private Sub ShowSplashScreen(ByVal Show As Boolean)
-        Dim intIndext As Integer
+        Dim intIndex As Integer
         Try
             If Show Then
-                For intIndext = 0 To objSplashScreenObject.LogoNumber
+                For intIndex = 0 To objSplashScreenObject.LogoNumber
                     ' The start area matches the region MoveSplashScreenObject bounces within. It
                     ' begins 30 pixels from the left edge and ends 30 pixels short of the Play
                     ' button, less one picture width. Vertically it runs from 30 pixels below
                     ' lblPartOf to 90 pixels above the form's bottom edge, less one picture
                     ' height.
-                    objSplashScreenObject.LogoLeft(intIndext) = Functions_Library.GetRandomNumber(30, cmdPlay.Left - 30 - picSplashScreen1.Width)
-                    objSplashScreenObject.LogoTop(intIndext) = Functions_Library.GetRandomNumber(lblPartOf.Top + lblPartOf.Height + 30, Me.Height - picSplashScreen1.Height - 90)
+                    objSplashScreenObject.LogoLeft(intIndex) = Functions_Library.GetRandomNumber(30, cmdPlay.Left - 30 - picSplashScreen1.Width)
+                    objSplashScreenObject.LogoTop(intIndex) = Functions_Library.GetRandomNumber(lblPartOf.Top + lblPartOf.Height + 30, Me.Height - picSplashScreen1.Height - 90)
                     ' Int(2 * Rnd()) yields 0 or 1, so each direction flag is a coin toss.
-                    objSplashScreenObject.LogoMoveLeft(intIndext) = (Int(2 * Rnd()) = 0)
-                    objSplashScreenObject.LogoMoveUp(intIndext) = (Int(2 * Rnd()) = 0)
+                    objSplashScreenObject.LogoMoveLeft(intIndex) = (Int(2 * Rnd()) = 0)
+                    objSplashScreenObject.LogoMoveUp(intIndex) = (Int(2 * Rnd()) = 0)
                     ' Int(10 * Rnd()) + 1 gives a step size of 1 to 10 pixels per move on each
                     ' axis.
-                    objSplashScreenObject.LogoXDiff(intIndext) = Int(10 * Rnd()) + 1
-                    objSplashScreenObject.LogoYDiff(intIndext) = Int(10 * Rnd()) + 1
+                    objSplashScreenObject.LogoXDiff(intIndex) = Int(10 * Rnd()) + 1
+                    objSplashScreenObject.LogoYDiff(intIndex) = Int(10 * Rnd()) + 1
                 Next
                 ' Card keys are a rank, a space and a suit letter, for example "7 H". The suits
                 ' cycle H, S, C, D across the ten pictures.
