@@ -296,6 +296,13 @@ Public Class RushTo21Tests
                               g.mnuSaveFile.PerformClick()
                               Assert.True(IO.File.Exists(strFile))
                               Assert.True(IO.Directory.Exists(g_strAppPath & "Saved Games"))
+                              ' A second save that is cancelled leaves the file as it was.
+                              Dim strSaved = IO.File.ReadAllText(strFile)
+                              IO.File.WriteAllText(strFile, "kept")
+                              AnswerFileDialog(g.dlgSaveFile, Nothing)
+                              g.mnuSaveFile.PerformClick()
+                              Assert.Equal("kept", IO.File.ReadAllText(strFile))
+                              IO.File.WriteAllText(strFile, strSaved)
                               Play(g, -7)
                               Assert.NotEqual(strFirst, CStr(g.UpCard1.Tag))
                               ExpectMessage(DialogResult.Yes)
